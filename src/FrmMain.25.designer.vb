@@ -1,0 +1,54 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ctrEFLowTms_G2_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ctrEFLowIDMTCurve_G2_MK2200L As System.Windows.Forms.ComboBox
+    Friend WithEvents ctrEFLowDlyType_G2_MK2200L As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_sec4Grp2 As System.Windows.Forms.Label
+    Friend WithEvents ctrEFLowDly_G2_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lbl_tlo4Grp2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ktlo4Grp2_MK2200L As System.Windows.Forms.Label
+    Friend WithEvents lbl_IDMTCurve4Grp2 As System.Windows.Forms.Label
+    Friend WithEvents ctrEFLowNo_G2_MK2200L As System.Windows.Forms.RadioButton
+    Friend WithEvents ctrEFLowYes_G2_MK2200L As System.Windows.Forms.RadioButton
+    Friend WithEvents lbl_xln4Grp2 As System.Windows.Forms.Label
+    Friend WithEvents ctrEFLowThreshold_G2_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblDelayType4Grp2 As System.Windows.Forms.Label
+    Friend WithEvents lblThreshold4Grp2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_lo_Grp2_MK2200L As System.Windows.Forms.Label
+    Friend WithEvents GroupBox29 As System.Windows.Forms.GroupBox
+    Friend WithEvents ctrEFHighNo_G2_MK2200L As System.Windows.Forms.RadioButton
+    Friend WithEvents ctrEFHighYes_G2_MK2200L As System.Windows.Forms.RadioButton
+    Friend WithEvents lbl_xln5Grp2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_sec5Grp2 As System.Windows.Forms.Label
+    Friend WithEvents ctrEFHighThreshold_G2_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ctrEFHighDly_G2_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lbl_tlo5Grp2 As System.Windows.Forms.Label
+    Friend WithEvents lblThreshold5Grp2 As System.Windows.Forms.Label
+    Friend WithEvents Label134 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox30 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox31 As System.Windows.Forms.GroupBox
+    Friend WithEvents lbl_xln3Grp2 As System.Windows.Forms.Label
+    Friend WithEvents ctrIxHighThreshold_G2_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ctrIxHighSample_G2_MK2200L As System.Windows.Forms.ComboBox
+    Friend WithEvents ctrIxHighNo_G2_MK2200L As System.Windows.Forms.RadioButton
+    Friend WithEvents ctrIxHighYes_G2_MK2200L As System.Windows.Forms.RadioButton
+    Friend WithEvents lbl_sec3Grp2 As System.Windows.Forms.Label
+    Friend WithEvents ctrIxHighDly_G2_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lbl_tl3Grp2 As System.Windows.Forms.Label
+    Friend WithEvents lblThreshold3Grp2 As System.Windows.Forms.Label
+    Friend WithEvents lblSample3Grp2 As System.Windows.Forms.Label
+    Friend WithEvents Label140 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox32 As System.Windows.Forms.GroupBox
+    Friend WithEvents ctrILowTms_G2_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ctrILowIDMTCurve_G2_MK2200L As System.Windows.Forms.ComboBox
+    Friend WithEvents ctrILowDlyType_G2_MK2200L As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_sec1Grp2 As System.Windows.Forms.Label
+    Friend WithEvents ctrILowDly_G2_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lbl_tl1Grp2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ktl1Grp2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_IDMTCurve1Grp2 As System.Windows.Forms.Label
+    Friend WithEvents ctrILowNo_G2_MK2200L As System.Windows.Forms.RadioButton
+    Friend WithEvents ctrILowYes_G2_MK2200L As System.Windows.Forms.RadioButton
+    Friend WithEvents lbl_xln1Grp2 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,61 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblSampleGrp1 As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox23 As System.Windows.Forms.GroupBox
+    Friend WithEvents ctrILowTms_G1_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ctrILowIDMTCurve_G1_MK2200L As System.Windows.Forms.ComboBox
+    Friend WithEvents ctrILowDlyType_G1_MK2200L As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_secGrp1 As System.Windows.Forms.Label
+    Friend WithEvents ctrILowDly_G1_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lbl_tlGrp1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ktlGrp1 As System.Windows.Forms.Label
+    Friend WithEvents lblIDMTCurveGrp1 As System.Windows.Forms.Label
+    Friend WithEvents ctrILowNo_G1_MK2200L As System.Windows.Forms.RadioButton
+    Friend WithEvents ctrILowYes_G1_MK2200L As System.Windows.Forms.RadioButton
+    Friend WithEvents lbl_xlnGrp1 As System.Windows.Forms.Label
+    Friend WithEvents ctrILowThreshold_G1_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblDelayTypeGrp1 As System.Windows.Forms.Label
+    Friend WithEvents lblThreshold1_Grp1_MK2200L As System.Windows.Forms.Label
+    Friend WithEvents lbl_l_MK2200L As System.Windows.Forms.Label
+    Friend WithEvents GroupBox24 As System.Windows.Forms.GroupBox
+    Friend WithEvents ctrIHighNo_G1_MK2200L As System.Windows.Forms.RadioButton
+    Friend WithEvents ctrIHighYes_G1_MK2200L As System.Windows.Forms.RadioButton
+    Friend WithEvents lbl_xln1Grp1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_sec1Grp1 As System.Windows.Forms.Label
+    Friend WithEvents ctrIHighThreshold_G1_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ctrIHighDly_G1_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lbl_tl1Grp1_MK2200L As System.Windows.Forms.Label
+    Friend WithEvents lblThreshold1Grp1_MK2200L As System.Windows.Forms.Label
+    Friend WithEvents lbl_l2_MK2200L As System.Windows.Forms.Label
+    Friend WithEvents btnWriteProGrp1Set_MK2200L As System.Windows.Forms.Button
+    Friend WithEvents UiTabPage11 As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox25 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox26 As System.Windows.Forms.GroupBox
+    Friend WithEvents ctrThml_T_G2_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblTheta6_3Grp2_MK2200L As System.Windows.Forms.Label
+    Friend WithEvents lblTheta6_2Grp2 As System.Windows.Forms.Label
+    Friend WithEvents lblTheta6_1Grp2 As System.Windows.Forms.Label
+    Friend WithEvents lblMin6Grp2 As System.Windows.Forms.Label
+    Friend WithEvents lblPercentage6_1Grp2_MK2200L As System.Windows.Forms.Label
+    Friend WithEvents ctrThml_k_G2_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblTheta6_4Grp2_MK2200L As System.Windows.Forms.Label
+    Friend WithEvents ctrThml_Trip_G2_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblPersentage6_2Grp2_MK2200L As System.Windows.Forms.Label
+    Friend WithEvents ctrThml_Alrm_G2_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblAlarm6Grp2 As System.Windows.Forms.Label
+    Friend WithEvents lblTrip6Grp2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_k6Grp2 As System.Windows.Forms.Label
+    Friend WithEvents ctrThmlNo_G2_MK2200L As System.Windows.Forms.RadioButton
+    Friend WithEvents ctrThmlYes_G2_MK2200L As System.Windows.Forms.RadioButton
+    Friend WithEvents lbl_xln6Grp2 As System.Windows.Forms.Label
+    Friend WithEvents ctrThmlThreshold_G2_MK2200L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lbl_T6Grp2 As System.Windows.Forms.Label
+    Friend WithEvents lblThreshold6Grp2 As System.Windows.Forms.Label
+    Friend WithEvents lblThermal1_Grp2_MK2200L As System.Windows.Forms.Label
+    Friend WithEvents GroupBox27 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox28 As System.Windows.Forms.GroupBox
+
+End Class

@@ -69,7 +69,7 @@ Partial Public Class FrmMain
     ' the lookup fails at run time.
     If MK2200L_Model Then
       explorerBarHome.Groups("GrpMK2200L").Text = "MK2200L"
-      explorerBarHome.Groups("GrpLanreBexELR").Visible = False
+      explorerBarHome.Groups("GrpMerCsELR").Visible = False
       explorerBarHome.Groups("GrpX30").Visible = False
       explorerBarHome.Groups("GrpX20").Visible = False
       explorerBarHome.Groups("GrpX15").Visible = False
@@ -80,7 +80,7 @@ Partial Public Class FrmMain
       explorerBarHome.Groups("GrpMK2200L").Visible = False
       explorerBarHome.Groups("GrpX30").Visible = True
       explorerBarHome.Groups("GrpX30").Text = "MK1000L"
-      explorerBarHome.Groups("GrpLanreBexELR").Visible = False
+      explorerBarHome.Groups("GrpMerCsELR").Visible = False
       explorerBarHome.Groups("GrpX20").Visible = False
       explorerBarHome.Groups("GrpX15").Visible = False
       explorerBarHome.Groups("GrpX10").Visible = False
@@ -89,7 +89,7 @@ Partial Public Class FrmMain
     ElseIf LanreBex_MK1000L_Model Then
       explorerBarHome.Groups("GrpMK2200L").Visible = True
       explorerBarHome.Groups("GrpMK2200L").Text = "LanreBex"
-      explorerBarHome.Groups("GrpLanreBexELR").Visible = False
+      explorerBarHome.Groups("GrpMerCsELR").Visible = False
       explorerBarHome.Groups("GrpX30").Visible = False
       explorerBarHome.Groups("GrpX20").Visible = False
       explorerBarHome.Groups("GrpX15").Visible = False
@@ -97,35 +97,35 @@ Partial Public Class FrmMain
       UiTab1.TabPages("MK2200L_Status").Text = "Status Information"
       UiTab1.TabPages("MK2200L_Config").Text = "Configuration"
     ElseIf LanreBex_ELR_Model Then
-      explorerBarHome.Groups("GrpLanreBexELR").Visible = True
-      explorerBarHome.Groups("GrpLanreBexELR").Text = "Vantor ELR"
+      explorerBarHome.Groups("GrpMerCsELR").Visible = True
+      explorerBarHome.Groups("GrpMerCsELR").Text = "Vantor ELR"
       explorerBarHome.Groups("GrpMK2200L").Visible = False
       explorerBarHome.Groups("GrpX30").Visible = False
       explorerBarHome.Groups("GrpX20").Visible = False
       explorerBarHome.Groups("GrpX15").Visible = False
       explorerBarHome.Groups("GrpX10").Visible = False
-      UiTab1.TabPages("LanreBex_ELR_Status").Text = "Status Information"
+      UiTab1.TabPages("MerCs_ELR_Status").Text = "Status Information"
     ElseIf X10_Model Then
-      explorerBarHome.Groups("GrpLanreBexELR").Visible = False
+      explorerBarHome.Groups("GrpMerCsELR").Visible = False
       explorerBarHome.Groups("GrpX10").Text = "X10"
       explorerBarHome.Groups("GrpMK2200L").Visible = False
       explorerBarHome.Groups("GrpX30").Visible = False
       explorerBarHome.Groups("GrpX20").Visible = False
       explorerBarHome.Groups("GrpX15").Visible = False
       explorerBarHome.Groups("GrpX10").Visible = True
-      UiTab1.TabPages("LanreBex_ELR_Status").Text = "Status Information"
+      UiTab1.TabPages("MerCs_ELR_Status").Text = "Status Information"
     ElseIf X15_Model Then
-      explorerBarHome.Groups("GrpLanreBexELR").Visible = False
+      explorerBarHome.Groups("GrpMerCsELR").Visible = False
       explorerBarHome.Groups("GrpX15").Text = "X15"
       explorerBarHome.Groups("GrpMK2200L").Visible = False
       explorerBarHome.Groups("GrpX30").Visible = False
       explorerBarHome.Groups("GrpX20").Visible = False
       explorerBarHome.Groups("GrpX15").Visible = True
       explorerBarHome.Groups("GrpX10").Visible = False
-      UiTab1.TabPages("LanreBex_ELR_Status").Text = "Status Information"
+      UiTab1.TabPages("MerCs_ELR_Status").Text = "Status Information"
     Else
       explorerBarHome.Groups("GrpMK2200L").Text = "X60"
-      explorerBarHome.Groups("GrpLanreBexELR").Visible = False
+      explorerBarHome.Groups("GrpMerCsELR").Visible = False
       explorerBarHome.Groups("GrpX30").Visible = True
       explorerBarHome.Groups("GrpX20").Visible = True
       explorerBarHome.Groups("GrpX10").Visible = True
@@ -141,7 +141,7 @@ Partial Public Class FrmMain
     explorerBarHome.Groups("GrpX30").Items("X30_Config").ToolTipText = "View and Change Settings of X30 Combined Overcurrent and Earth Fault Relay"
     explorerBarHome.Groups("GrpX20").Items("X20_Status").ToolTipText = "View Status of X20 Earth Fault Relay"
     explorerBarHome.Groups("GrpX20").Items("X20_Config").ToolTipText = "View and Change Settings of X20 Earth Fault Relay"
-    explorerBarHome.Groups("GrpLanreBexELR").Items("LanreBex_ELR_Status").ToolTipText = "View and Change Settings of MK2200L Earth Leakage Relay"
+    explorerBarHome.Groups("GrpMerCsELR").Items("MerCs_ELR_Status").ToolTipText = "View and Change Settings of MK2200L Earth Leakage Relay"
     explorerBarHome.Groups("GrpAnalyse").Items("FaultRecords").ToolTipText = "View Fault Records"
     explorerBarHome.Groups("GrpAnalyse").Items("EventRecords").ToolTipText = "View Event Records"
     explorerBarHome.Groups("GrpAdmin").Items("Password").ToolTipText = "Set/Change Password"

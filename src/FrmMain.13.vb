@@ -370,7 +370,7 @@ close:
         ' Same rule as the X30 read: 1 accepts, 2 stops at once as the wrong relay, anything else
         ' is retried up to six times.
         For i As Integer = 0 To 5
-            ModelCheck = check_model_1_Iraq_Mikro()
+            ModelCheck = check_model_1_Iraq_Dorlaria()
             If (ModelCheck = 1) Then
                 ModelCheckSuccess = True
                 rtn = 0

@@ -50,7 +50,7 @@ Partial Public Class FrmMain
 
 #End Region
 
-    Private Sub Show_Status1(ByVal Text As String, ByVal x As Integer)
+    Private Sub Show_Status1(ByVal Text As String, Optional ByVal x As Integer = 0)
         ' 1 shows the text in red as an error, and any other value in black.
         If x = 1 Then
             StatusLabel1.ForeColor = Color.Red
@@ -331,11 +331,16 @@ cannot_write:
 
     Private Sub tsbExportRecords_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbExportRecords.Click
         ' Any value other than 1 uses the generic export.
-        If MerCs_ELR_Model = 1 Then
+        If LanreBex_ELR_Model = 1 Then
             ExportRecordsMerCsELR()
         Else
             ExportRecords()
         End If
+    End Sub
+
+    ' The status pages' alarm records, written by the Export Records menu's writer of the page shown.
+    Private Sub ExportRecords()
+        ExportRecordsToolStripMenuItem_Click(tsbExportRecords, EventArgs.Empty)
     End Sub
 
     Private Sub ExportRecordsMerCsELR()
@@ -382,7 +387,7 @@ cannot_write:
                                 hhString = dtValue.ToString("HH:mm:ss")
                                 ' The record number printed is slot position plus one, so empty
                                 ' slots leave gaps in the numbering.
-                                desString = RECORD_CODE_MerCsELR(RCRD_code(i))
+                                desString = RECORD_CODE_LanreBexELR(RCRD_code(i))
 
                                 trippedByString = ""
 
@@ -416,7 +421,7 @@ cannot_write:
                                 dtValue = New DateTime(RCRD_Year(i) + 2000, RCRD_Month(i), RCRD_Day(i), RCRD_Hour(i), RCRD_Minute(i), RCRD_mSecond(i))
                                 s = s & dtValue.ToString("dd/MM/yy HH:mm:ss") & ", "
 
-                                s = s & RECORD_CODE_MerCsELR(RCRD_code(i))
+                                s = s & RECORD_CODE_LanreBexELR(RCRD_code(i))
 
                                 sw.WriteLine(s)
 

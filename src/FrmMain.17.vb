@@ -23,6 +23,17 @@ Partial Public Class FrmMain
 #Region " VARIABLES "
 
     Private u As Single
+    Private l, m As Single
+    Private bd, be, bf, bg, bh, bi, bj, bk, bl, bm, bn As Single
+    Private cc, cd, ce, cf, cg, ch, ci, cn As Single
+    Private pre_EFHighDly_G1, pre_ThmlThreshold_G1, pre_ILowThreshold_G2, pre_ILowTms_G2, pre_ILowDly_G2, pre_IHighThreshold_G2, pre_IHighDly_G2 As Single
+    Private pre_IxHighThreshold_G2, pre_IxHighDly_G2, pre_EFLowThreshold_G2, pre_EFLowTms_G2, pre_EFLowDly_G2, pre_EFHighThreshold_G2, pre_EFHighDly_G2 As Single
+    Private oldctrILowThreshold_G1, oldctrILowTms_G1, oldctrILowDly_G1, oldctrIHighThreshold_G1, oldctrIHighDly_G1, oldctrIxHighThreshold_G1 As Single
+    Private oldctrIxHighDly_G1, oldctrEFLowThreshold_G1, oldctrEFLowTMS_G1, oldctrEFLowDly_G1, oldctrEFHighThreshold_G1 As Single
+    Private bak_Op2CBFP_Dly, bak_Op3CBFP_Dly, bak_Op4CBFP_Dly, bak_ECTPri, bak_CLPUDelay, bak_EFLowThreshold_G1 As Single
+    Private ef_low_thres_adj_X20_G1, ef_low_tms_adj_X20_G1, ef_low_dly_adj_X20_G1, ef_high_thres_adj_X20_G1, ef_high_dly_adj_X20_G1, ef_low_thres_adj_X20_G2 As Single
+    Private last_val_ctrIp2AuxTimer_X30, last_val_ctrIp2TCSDly_X30, last_val_ctrOp2CBFP_Dly_X30, last_val_ctrOp3CBFP_Dly_X30 As Single
+    Private last_val_ctrOp4CBFP_Dly_X30, last_val_ctrECTPri_X20, last_val_ctrCLPUDelay_X20 As Single
 
 #End Region
 

@@ -212,9 +212,94 @@ show_err:
         bypass_auto_update = 0
         ResetThmlRq = 0
     End Sub
+    ''' <summary>
+    ''' Remote trip: the same flow as RstThml_X30, sending command 1. Each model runs it with its
+    ''' own auto-update box, model check and status read.
+    ''' </summary>
+    Private Sub ControlTrip_MK2200L()
+        ControlTrip(OCEF_RLY_MK2200L, ctrAutoUpdate_MK2200L)
+    End Sub
+    Private Sub ControlTrip_X30()
+        ControlTrip(OCEF_RLY_X30, ctrAutoUpdate_X30)
+    End Sub
+    Private Sub ControlTrip_X20()
+        ControlTrip(EF_RLY_X20, ctrAutoUpdate_X20)
+    End Sub
+    Private Sub ControlTrip_X10()
+        ControlTrip(EL_RLY_X10, ctrAutoUpdate_X10)
+    End Sub
+    Private Sub ControlTrip(ByVal model As String, ByVal autoUpdateBox As CheckBox)
+        Dim retrys, checkmodel_success As Int32
+        Dim cmd_buff() As Byte
+        Dim err_code As Int32
+
+        err_code = 0
+        If ReEntry <> 0 Then
+            If autoUpdateBox.Checked Then
+                ControlTripRq = 1
+            End If
+            Exit Sub
+        End If
+
+        If OpenSerialPort = False Then GoTo show_err
+        bypass_auto_update = 1
+        FailCount = 0
+
+        checkmodel_success = 0
+        For retrys = 0 To 5
+            Select Case model
+                Case OCEF_RLY_MK2200L : err_code = check_model_1_Iraq_Dorlaria()
+                Case OCEF_RLY_X30 : err_code = check_model_X30()
+                Case EF_RLY_X20 : err_code = check_model_X20()
+                Case Else : err_code = check_model_X10()
+            End Select
+            If err_code = 1 Then
+                checkmodel_success = 1
+                err_code = 0
+                Exit For
+            ElseIf err_code = 2 Then
+                err_code = 1
+                Exit For
+            End If
+        Next
+        If checkmodel_success = 0 Then GoTo show_err
+
+        checkmodel_success = 0
+        For retrys = 0 To 5
+            cmd_buff = New Byte() {RelayAddress, &H6, &H1, &H0, &H1, &H0, &H0, &H0}
+            If SendSerialData(cmd_buff) = 1 Then
+                checkmodel_success = 1
+                Exit For
+            End If
+        Next
+        If checkmodel_success = 0 Then
+            GoTo show_err
+        End If
+        Select Case model
+            Case OCEF_RLY_MK2200L : ReadStatus_MK2200L()
+            Case OCEF_RLY_X30 : ReadStatus_X30()
+            Case EF_RLY_X20 : ReadStatus_X20()
+            Case Else : ReadStatus_X10()
+        End Select
+        Show_Status1("Remote Trip OK")
+
+        bypass_auto_update = 0
+        ControlTripRq = 0
+
+        Exit Sub
+
+show_err:
+        If err_code = 1 Then
+            Show_Status1("Error! Wrong target relay!", 1)
+        Else
+            Show_Status1("Write Error", 1)
+        End If
+        bypass_auto_update = 0
+        ControlTripRq = 0
+    End Sub
 
     Private Sub tsbAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmAbout.Click
-        AboutBox.ShowDialog()
+        AboutDialog()
     End Sub
 
     Private Sub ctrLCTPri_MK2200L_ValueChanged(sender As Object, e As EventArgs) Handles ctrLCTPri_MK2200L.ValueChanged

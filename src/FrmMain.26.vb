@@ -126,7 +126,7 @@ Partial Public Class FrmMain
         ' error text at Write_error. Six results of any other kind leave it 0, which reports a
         ' plain write error.
         For count = 0 To 5
-            temp1 = check_model_1_Iraq_Mikro()
+            temp1 = check_model_1_Iraq_Dorlaria()
             If temp1 = Model_Values.OK Then
                 check_ok = True
                 check_relay_addr = 0
@@ -349,6 +349,86 @@ Write_error:
 #End Region
 
 #Region "Grp2 MK2200L"
+    Private Sub btnWriteProGrp2Set_MK2200L_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteProGrp2Set_MK2200L.Click
+        If Confirm_write_setting("Protection Group 2") = MsgBoxResult.Ok Then
+            If OpenSerialPort() Then
+                Disble_buttons_MK2200L()
+                Protection_G2_to_Relay_MK2200L()
+                Enable_buttons_MK2200L()
+            End If
+        End If
+    End Sub
+
+    'Write Protection Group 2 settings to Relay
+    Private Function Protection_G2_to_Relay_MK2200L()
+        ' The same five blocks as Protection_G1_to_Relay_MK2200L, filled from the _G2 fields and
+        ' sent 0x100 higher, at 0x0400-0x0442. Each block is its start register, then its values.
+        Dim blocks()() As UInteger
+        Dim aTxBuff() As Byte
+        Dim check_relay_addr As Integer = 0
+        Dim check_ok As Boolean
+        Dim count, j, temp1 As Integer
+
+        Protection_G2_to_Set_MK2200L()
+        blocks = New UInteger()() {New UInteger() {&H400, ThmlYesNo_G2, ThmlThreshold_G2, Thml_T_G2, Thml_k_G2, Thml_Trip_G2, Thml_Alrm_G2}, _
+            New UInteger() {&H410, ILowYesNo_G2, ILowThreshold_G2, ILowDlyType_G2, ILowDly_G2, ILowIDMTCurve_G2, ILowTms_G2}, _
+            New UInteger() {&H420, IHighYesNo_G2, IHighThreshold_G2, IHighDly_G2, 0, 0, 0, 0, 0, 0, 0, IxHighYesNo_G2, IxHighSample_G2, IxHighThreshold_G2, IxHighDly_G2}, _
+            New UInteger() {&H430, EFLowYesNo_G2, EFLowThreshold_G2, EFLowDlyType_G2, EFLowDly_G2, EFLowIDMTCurve_G2, EFLowTms_G2}, _
+            New UInteger() {&H440, EFHighYesNo_G2, EFHighThreshold_G2, EFHighDly_G2}}
+
+        Me.Cursor = Cursors.WaitCursor
+        StopAutoUpdate()
+
+        'check model and version
+        check_ok = False
+        For count = 0 To 5
+            temp1 = check_model_1_Iraq_Dorlaria()
+            If temp1 = Model_Values.OK Then
+                check_ok = True
+                Exit For
+            End If
+            If temp1 = Model_Values.wrong_model Then
+                check_relay_addr = 1
+                Exit For
+            End If
+        Next
+        If check_ok = False Then GoTo Write_error
+        Show_Status1("Writing to Relay...", 0)
+
+        For Each block As UInteger() In blocks
+            ' Header, two bytes per register (high byte first), then the two CRC bytes.
+            aTxBuff = New Byte(2 * block.Length + 6) {}
+            aTxBuff(0) = RelayAddress
+            aTxBuff(1) = &H10
+            Split_Int(block(0), aTxBuff(2), aTxBuff(3))
+            aTxBuff(5) = block.Length - 1
+            aTxBuff(6) = 2 * (block.Length - 1)
+            For j = 1 To block.Length - 1
+                Split_Int(block(j), aTxBuff(5 + 2 * j), aTxBuff(6 + 2 * j))
+            Next
+            check_ok = False
+            For j = 0 To 10
+                If SendSerialData(aTxBuff) = 1 Then
+                    check_ok = True
+                    Exit For
+                End If
+            Next
+            If check_ok = False Then GoTo Write_error
+        Next
+
+        Show_Status1("Write OK", 0)
+        Me.Cursor = Cursors.Default
+        Return True
+Write_error:
+        If check_relay_addr = 1 Then
+            Show_Status1("Error! Wrong target relay!", 1)
+        Else
+            Show_Status1("Write Error", 1)
+        End If
+        Me.Cursor = Cursors.Default
+        Return False
+    End Function
+
     '=================================  Grp 2
     Private Sub ctrILowThreshold_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrILowThreshold_G2_MK2200L.ValueChanged
         ' Same order as the group 1 handlers: VarStep, then decimal places, then the stored

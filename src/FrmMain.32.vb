@@ -358,9 +358,9 @@ Err:
         Loop While i <= 45
         Check_RCRD_Limits()
         ' VB's Or evaluates both operands, so check_model_X10 and check_model_X15 always both run.
-        ' The nested single-line Else belongs to the inner If, so MerCs_ELR_Model is only
+        ' The nested single-line Else belongs to the inner If, so LanreBex_ELR_Model is only
         ' consulted when neither check returns 1.
-        If check_model_X10() = 1 Or check_model_X15() = 1 Then RCRD_to_Display_FaultRecords_X10() Else If MerCs_ELR_Model = 1 Then RCRD_to_Display_FaultRecords_MerCsELR() Else RCRD_to_Display_FaultRecords()
+        If check_model_X10() = 1 Or check_model_X15() = 1 Then RCRD_to_Display_FaultRecords_X10() Else If LanreBex_ELR_Model = 1 Then RCRD_to_Display_FaultRecords_MerCsELR() Else RCRD_to_Display_FaultRecords()
         Show_Status1("Read OK", 0)
         BtnUpdateRecord_FaultRecords.Enabled = True
         Me.Cursor = Cursors.Default
@@ -686,10 +686,10 @@ err1:
         ' Fifteen blocks of 16 records start at 0, 16 … 224, which fills indices 0 to 239. The
         ' request further down starts at 240, right after the last block.
         For i = 0 To 224 Step 16
-            ' This uses the MerCs_ELR_Model flag to pick the parse layout, while the display
+            ' This uses the LanreBex_ELR_Model flag to pick the parse layout, while the display
             ' choice below calls check_model_MerCsELR(). Both must agree for the fields to land in
             ' the right arrays.
-            If MerCs_ELR_Model Then result = Read_EventRecord_MerCsELR(i) Else result = Read_EventRecord(i)
+            If LanreBex_ELR_Model Then result = Read_EventRecord_MerCsELR(i) Else result = Read_EventRecord(i)
             If result = False Then GoTo Err
         Next
         Dim modelCorrect As Boolean = False
@@ -705,7 +705,7 @@ err1:
             tmp_data(7) = 0
             If SendSerialData(tmp_data) = 1 Then
                 modelCorrect = True
-                If MerCs_ELR_Model Then Comm_to_EventRCRD_last_MerCsELR() Else Comm_to_EventRCRD_last()
+                If LanreBex_ELR_Model Then Comm_to_EventRCRD_last_MerCsELR() Else Comm_to_EventRCRD_last()
                 Exit For
             End If
         Next

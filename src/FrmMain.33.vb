@@ -63,7 +63,7 @@ Partial Public Class FrmMain
                 ' In a .NET custom format "/" is replaced by the current culture's date separator,
                 ' so the text can differ between machines.
                 Rcrd_no += d.ToString("dd/MM/yy HH:mm:ss") & ", "
-                Rcrd_no += RECORD_CODE_MerCsELR(RCRD_code(i))
+                Rcrd_no += RECORD_CODE_LanreBexELR(RCRD_code(i))
                 Rcrd_no += Show_RCRD_value_MerCsELR(i, 0)
                 dt.Rows.Add(Rcrd_no)
                 j += 1

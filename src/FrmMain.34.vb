@@ -738,12 +738,17 @@ Partial Public Class FrmMain
 
 
 
-    Private Sub StatusLabel2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StatusLabel2.Click
+    Private Sub StatusLabel2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StatusLabel2.Click, tsbCommSetting.Click
         ' ShowDialog blocks until the settings window closes, so the status bar is refreshed with
         ' the values just chosen.
         Frm_comm_setting.ShowDialog()
         Show_Comm_setting()
 
+    End Sub
+
+    ' Port, baud rate, parity, stop bits and relay address, as Read_Comm_setting loaded them.
+    Private Sub Show_Comm_setting()
+        StatusLabel2.Text = CommPort & ", " & BRATE(BaudRate) & ", " & PRITY_SHOW(Parity) & ", " & SBIT(StopBit) & ", Address " & RelayAddress
     End Sub
 
     Public Sub StopAutoUpdate()

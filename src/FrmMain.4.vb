@@ -2,6 +2,8 @@ Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 
     Private Password As String
+    Private Password_user As String
+    Private objMutex As System.Threading.Mutex
     Private RlyStatus As UInteger
     Private RlyLEDStatus As UInteger
     Private InputStatus As UInteger
@@ -13,6 +15,7 @@ Partial Public Class FrmMain
     Private alarm_LED As Integer
     Private AutoUpdate As Integer
     Private Const _OFF As String = "Off"
+    Private Const _ON As String = "On"
 
     Friend WithEvents SplitContainer3 As SplitContainer
     Friend WithEvents SplitContainer4 As SplitContainer
@@ -200,7 +203,7 @@ Partial Public Class FrmMain
         txtTotEventRecords.Text = "0"
         Read_Comm_setting()
         Show_Comm_setting()
-        If MerCs_ELR_Model Then
+        If LanreBex_ELR_Model Then
             Label382.Visible = False
             txtTotEventRecords.Visible = False
         End If
@@ -215,7 +218,7 @@ Partial Public Class FrmMain
         txtTotFaultRecords.Text = "0"
         Read_Comm_setting()
         Show_Comm_setting()
-        If MerCs_ELR_Model Then
+        If LanreBex_ELR_Model Then
             Label380.Visible = False
             txtTotFaultRecords.Visible = False
         End If

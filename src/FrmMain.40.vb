@@ -660,7 +660,7 @@ Partial Public Class FrmMain
 
     Private Sub GridEX1_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridEX1.SelectionChanged
         ' The detail view must match the relay model that the records came from.
-        If MerCs_ELR_Model = 1 Then
+        If LanreBex_ELR_Model = 1 Then
             showDetailFaultRecordMerCsELR()
         Else
             showDetailFaultRecord()
@@ -720,6 +720,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub showHelpPage()
+        Dim file As String
         ' The help file path is built from the current working directory.
         file = Environment.CurrentDirectory & "\HelpFile\HSA-MK2200.chm"
         ' The status page is chosen only if its tab is both visible and selected. The other pages
@@ -757,6 +758,135 @@ Partial Public Class FrmMain
 
 
     ''' <summary>
+    ''' Same sequence as ReadStatus_X10, with the MerCsELR model check, status layout, record
+    ''' layout and display routines.
+    ''' </summary>
+    Private Sub ReadStatus_MerCs_ELR()
+        Static throttle As Int32 = 0
+        Dim SerialMsg() As Byte
+        Dim targetOK As Boolean = False
+        Dim wrongTarget As Int32 = 0
+
+        If (OpenSerialPort() = False) Then GoTo WrongTarget
+        FailCount = 0
+
+        Show_Status1("Reading from Relay...", 0)
+
+        'Check if correct device/model
+        For i As Int32 = 0 To 5
+            Dim check_model_res As Int32 = check_model_MerCsELR()
+            If check_model_res = 1 Then
+                targetOK = True
+                Exit For
+            ElseIf check_model_res = 2 Then
+                wrongTarget = 1
+                Exit For
+            End If
+        Next i
+
+        If targetOK = False Then
+            If wrongTarget = 1 Then GoTo WrongTarget
+            GoTo ReadError
+        End If
+
+        targetOK = False
+        'Read Status
+        For i As Int32 = 0 To 5
+            SerialMsg = New Byte() {RelayAddress, 3, 0, 16, 0, 8, 0, 0}
+            If SendSerialData(SerialMsg) = 1 Then
+                targetOK = True
+                Comm_to_Status_LanreBexELR()
+                Exit For
+            End If
+        Next i
+
+        If targetOK = False Then GoTo ReadError
+
+        For j As Int32 = 0 To 15 Step 15
+            targetOK = Read_record_LanreBexELR(j)
+            If targetOK = False Then GoTo ReadError
+        Next j
+
+        RCRD_to_Display_MerCs_ELR()
+
+        If forcestop = 1 Then
+            forcestop = 0
+            Show_Status1("Read OK", 0)
+            Exit Sub
+        End If
+
+        Status_to_Display_MerCsELR()
+
+        Show_Status1("Read OK", 0)
+        throttle = 0
+        Exit Sub
+
+ReadError:
+        If forcestop = 1 Then
+            forcestop = 0
+            Show_Status1("Read OK", 0)
+            Exit Sub
+        End If
+
+        Show_Status1("Read Error", 1)
+        throttle = throttle + 1
+        If (throttle > 2) Then
+            ctrAutoUpdate_MerCsELR.Checked = False
+        End If
+        Exit Sub
+
+WrongTarget:
+        If forcestop = 1 Then
+            forcestop = 0
+            Show_Status1("Read OK", 0)
+            Exit Sub
+        End If
+        If wrongTarget = 1 Then
+            Show_Status1("Error! Wrong target relay!", 1)
+        Else
+            Show_Status1("Read Error", 1)
+        End If
+        ctrAutoUpdate_MerCsELR.Checked = False
+    End Sub
+
+    ''' <summary>
+    ''' Shows what Comm_to_Status_LanreBexELR left: the LEDs and the error bits of RlyStatus as
+    ''' Status_to_Display_X10 shows them, the relays, the leakage current, the Io and tlo setting
+    ''' codes, and the DIPSW bits as Show_RCRD_value_MerCsELR reads them.
+    ''' </summary>
+    Private Sub Status_to_Display_MerCsELR()
+        If (RlyLEDStatus And &H1UI) <> 0 Then
+            lbl_TripLED_MerCsELR.Text = "TRIP"
+            lbl_TripLED_MerCsELR.BackColor = Color.Red
+        Else
+            lbl_TripLED_MerCsELR.Text = "NORMAL"
+            lbl_TripLED_MerCsELR.BackColor = Color.Green
+        End If
+        lbl_TripLED_MerCsELR.ForeColor = Color.WhiteSmoke
+        in_out_disp(lbl_Rly1_MerCsELR, (OutputStatus And &H1UI) <> 0)
+        in_out_disp(lbl_Rly2_MerCsELR, (OutputStatus And &H2UI) <> 0)
+        in_out_disp(lblEEPROM_MerCsELR, (RlyStatus And &H1UI) <> 0)
+        in_out_disp(lblRTCError_MerCsELR, (RlyStatus And &H8UI) <> 0)
+        in_out_disp(lblZipTrip_MerCsELR, (RlyLEDStatus And &H1UI) <> 0)
+        lbl_CurrLeakage_MerCsELR.Text = LeakageCurr
+        lbl_I0_Setting_MerCs.Text = mapIo_MerCsELR(I0)
+        lbl_TL0_Setting_MerCsELR.Text = maptlo_MerCsELR(tlo)
+        lblContactMode_MerCsELR.Text = If((DIPSW_Setting And &H20) <> 0, "Fail Safe", "Non Fail Safe")
+        lblOperatingFreq_MerCsELR.Text = If((DIPSW_Setting And &H40) <> 0, "60Hz", "50Hz")
+        lblCurrDetectionMode_MerCsELR.Text = If((DIPSW_Setting And &H80) <> 0, "DFT", "RMS")
+    End Sub
+
+    ''' <summary>
+    ''' No table of the Io and tlo setting codes is known, so the setting code itself is shown.
+    ''' </summary>
+    Private Function mapIo_MerCsELR(ByVal v As UInt32) As String
+        Return v.ToString()
+    End Function
+    Private Function maptlo_MerCsELR(ByVal v As UInt32) As String
+        Return v.ToString()
+    End Function
+
+    ''' <summary>
     ''' Fills the alarm grid with one text line per used record slot, numbered from 1.
     ''' </summary>
     Private Sub RCRD_to_Display_MerCs_ELR()
@@ -785,7 +915,7 @@ Partial Public Class FrmMain
                     ' seconds field.
                     tempDate = New DateTime(RCRD_Year(i) + 2000, RCRD_Month(i), RCRD_Day(i), RCRD_Hour(i), RCRD_Minute(i), RCRD_mSecond(i))
                     line &= tempDate.ToString("dd/MM/yy HH:mm:ss") & ", " 'convert to text format
-                    line &= RECORD_CODE_MerCsELR(RCRD_code(i))
+                    line &= RECORD_CODE_LanreBexELR(RCRD_code(i))
                     line &= Show_RCRD_value_MerCsELR(i, 0)
                     dt.Rows.Add(line)
                 Catch ex As Exception

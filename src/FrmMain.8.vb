@@ -2,12 +2,6 @@ Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Several thermal and high-set thresholds in check_setting_limits_X30 that fall below 50 are
-    ''' replaced with this constant, so changing it also moves those floors.
-    ''' </summary>
-    Public Const TOTAL_FAULT_RCRD As UInt32 = 50
-
-    ''' <summary>
     ''' Forces every setting into range before use, working in this order: system, display, demand,
     ''' cold load pickup, then group 1 and group 2 protection, then inputs and outputs. A value
     ''' outside its limits is replaced by the nearest bound, with no error raised. A value already

@@ -646,7 +646,7 @@ Partial Public Class FrmMain
                 isX15 = True
             ElseIf UiTab1.TabPages("X10_Status").TabVisible Then
                 disabled_X10_buttons()
-            ElseIf UiTab1.TabPages("MerCs_ELR_Status()").TabVisible Then
+            ElseIf UiTab1.TabPages("MerCs_ELR_Status").TabVisible Then
                 disabled_MerCs_ELR_buttons()
             End If
 

@@ -3,15 +3,7 @@ Partial Module Global_Module
     ''' Raw setting codes as read from the relay. Most are two-state flags where 0 picks the first
     ''' label and any other value picks the second; the rest are bitmasks or scaled integers.
     ''' </summary>
-    Public Freq, TimeWindow, SynTime, DateFormat, TimeFormat, ChangeGrp, _
-    SettingGrp, LCDBrightness, RstScroll, Ip1Func, Ip1AuxTimer, Ip1Rst, Ip1Type, LeakageYesNo_G1_P1, InTripReset_G1_P1, Sensitivity_G1_P1, _
-    TimeDelay_G1_P1, Alarm_G1_P1, AlarmReset_G1_P1, AlarmThreshold_G1_P1, LeakageYesNo_G1_P2, InTripReset_G1_P2, _
-    Sensitivity_G1_P2, TimeDelay_G1_P2, Alarm_G1_P2, AlarmReset_G1_P2, AlarmThreshold_G1_P2, LeakageYesNo_G2_P1, _
-    InTripReset_G2_P1, Sensitivity_G2_P1, TimeDelay_G2_P1, Alarm_G2_P1, _
-    AlarmReset_G2_P1, AlarmThreshold_G2_P1, LeakageYesNo_G2_P2, _
-    InTripReset_G2_P2, Sensitivity_G2_P2, TimeDelay_G2_P2, Alarm_G2_P2, AlarmReset_G2_P2, _
-    AlarmThreshold_G2_P2, RelayFunc1, RelayTripElement1, RelayFunc2, RelayTripStatus2, _
-    RelayAlarmStatus2 As UInteger
+    Public Freq As UInteger
 
     ''' <summary>
     ''' Builds the table top to bottom, and the row order is the sheet layout. Always returns 1, so

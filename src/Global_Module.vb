@@ -337,6 +337,83 @@ Partial Module Global_Module
     Public Const LanreBex_ELR_ClockChg As Integer = 11
     Public Const LanreBex_ELR_GeneralStart As Integer = 12
 
+    'X10/X15 record codes as Show_RCRD_value_X10 names them
+    Public Const ON_OFF_RECORD_START_SEC As Integer = X10_In1AlarmStatus
+    Public Const ON_OFF_REMOTE_CONTROL_START_SEC As Integer = X10_In2AlarmStatus
+    Public Const ON_OFF_FAULT_CONTACT_START_SEC As Integer = X10_ZCT_Fault
+    Public Const ON_OFF_UNDER_FREQ_START_SEC As Integer = X10_In1ProtectionStatus
+    Public Const ON_OFF_BUCH_START_SEC As Integer = X10_In2ProtectionStatus
+    Public Const ON_OFF_CB_FAIL_SEC As Integer = X10_In1TripStatus
+    Public Const ON_OFF_SEF_TRIP_SEC As Integer = X10_In2TripStatus
+    Public Const ON_OFF_EF_TRIP_SEC As Integer = X10_PanelButtonTestTrip
+    Public Const ON_OFF_PLC_TRIP_SEC As Integer = X10_InputTestTrip
+    Public Const ON_OFF_EXT_TRIP_SEC As Integer = X10_RemoteCommandTrip
+    Public Const ON_OFF_INTR_CIRCUIT_SEC As Integer = X10_AUXTrip
+    Public Const ON_OFF_TR_TEMP_TRIP_SEC As Integer = X10_BlockingAlarm
+    Public Const ON_OFF_TRIGGER_SEC As Integer = X10_Relay1Status
+    Public Const ON_OFF_FREQ_LATCH_SEC As Integer = X10_Relay1LatchStatus
+    Public Const ON_OFF_WARN_TEMP_LATCH_SEC As Integer = X10_Relay2Status
+    Public Const ON_OFF_TR_TEMP_LATCH_SEC As Integer = X10_Relay2LatchStatus
+    Public Const ON_OFF_TRIGER As Integer = X10_IRFRelayStatus
+    Public Const ON_OFF_WARM_TEMP_LATCH As Integer = X10_Input1Status
+    Public Const ON_OFF_GROUP_CH As Integer = X10_SyncClock
+    Public Const ON_OFF_GROUP_SETTING_CH_IN1 As Integer = X10_GrpChg
+    Public Const ON_OFF_CLSC_CH As Integer = X10_FreqChg
+    Public Const UNDER_FREQUENCY_CH As Integer = X10_PanelDataChg
+    Public Const FREQUENCY_PROTECTION_TRIP_CHECK_CH As Integer = X10_RemoteDataChg
+    Public Const CEF_PROTECTION_TRIP_CHECK_CH As Integer = X10_PwdReset
+    Public Const CEF_PROTECTION_ALARM_CHECK_CH As Integer = X10_AckAlarm
+    Public Const EDM_PROTECTION_CHECK_CH As Integer = X15_EDMAlarm
+    ' no X10/X15 record code can be shown for these: values that no record code uses
+    Public Const ON_OFF_UNDER_FREQ_TRIP_SEC As Integer = 1000
+    Public Const ON_OFF_FREQ_LATCH As Integer = 1001
+    Public Const ON_OFF_CB_OPEN_CLOSE_LATCH As Integer = 1002
+    Public Const ON_OFF_TR_TEMP_TRIP_LATCH As Integer = 1003
+    Public Const ON_OFF_SETFC_ALARM1 As Integer = 1004
+    Public Const ON_OFF_SETFC_ALARM2 As Integer = 1005
+    Public Const ON_OFF_SETFC_ALARM3 As Integer = 1006
+    Public Const ON_OFF_SETFC_ALARM4 As Integer = 1007
+    Public Const ON_OFF_SETFC_ALARM5 As Integer = 1008
+    Public Const ON_OFF_SETFC_ALARM6 As Integer = 1009
+    Public Const ON_OFF_SETFC_ALARM7 As Integer = 1010
+    Public Const ON_OFF_SETFC_ALARM8 As Integer = 1011
+    Public Const ON_OFF_SETFC_ALARM9 As Integer = 1012
+    Public Const ON_OFF_SETFC_ALARM10 As Integer = 1013
+    Public Const ON_OFF_SETFC_ALARM11 As Integer = 1014
+    Public Const ON_OFF_SETFC_ALARM12 As Integer = 1015
+    Public Const ON_OFF_SETFC_ALARM13 As Integer = 1016
+    Public Const ON_OFF_SETFC_ALARM14 As Integer = 1017
+    Public Const ON_OFF_SETFC_ALARM15 As Integer = 1018
+    Public Const ON_OFF_SETFC_ALARM16 As Integer = 1019
+    'record values of Show_RCRD_value_X10
+    Public Const ACTIVE_RECORD As Integer = 1
+    Public Const DEACTIVE_RECORD As Integer = 0
+    ' no record value can be shown for these: values that no record uses
+    Public Const CB_OPEN_RECORD As Integer = 1100
+    Public Const CB_CLOSE_RECORD As Integer = 1101
+    Public Const CEF_LOCAL_CNTRL_CH As Integer = 1102
+    Public Const CEF_REMOTE_CNTRL_CH As Integer = 1103
+
+    'LanreBex ELR record codes as Show_RCRD_value_MerCsELR names them
+    Public Const ON_OFF_IO_CHANGE As Integer = LanreBex_ELR_CurrSettingChg
+    Public Const ON_OFF_TLO_CHANGE As Integer = LanreBex_ELR_TimeSettingChg
+    Public Const ON_OFF_OPTO As Integer = LanreBex_ELR_DIPSWSettingChg
+    ' no LanreBex ELR record code can be shown for these: values that no record code uses
+    Public Const ON_OFF_SERVER_LOGON As Integer = 1020
+    Public Const ON_OFF_SERVER_LOGON_REJECTED As Integer = 1021
+    Public Const ON_OFF_LOGOFF As Integer = 1022
+    Public Const ON_OFF_DISCONNECT As Integer = 1023
+    Public Const ON_OFF_PARAMETER_CHANGE As Integer = 1024
+    Public Const ON_OFF_RESET_SGNL As Integer = 1025
+    Public Const ON_OFF_SELFTEST As Integer = 1026
+
+    'results of the check_model_* functions
+    Public Enum Model_Values
+        no_reply = 0
+        OK = 1
+        wrong_model = 2
+    End Enum
+
     'mk200l ocef, mk2200h ocef,x60 ocef
     Public RECORD_CODE() As String = {"No event", "I> Start,", "tI> Trip,", "I>> Start,", "tI>> Trip,", "I>>> Start,", "tI>>> Trip,", "Io> Start", "tIo> Trip", "Io>> Start", "tIo>> Trip", "Remote Trip", "Remote Acknowledge", "Remote Reset", "Set Change,", "Remote Thermal Reset", "Maintenance Mode", "Thermal OL Alarm", "Thermal OL Trip", "TCS Alarm", "Group Change,", "tAux 1", "tAux 2", "tI> Reset", "tI>> Reset", "tI>>> Reset", "tIo> Reset", "tIo>> Reset", "Relay Latch,", "Relay Unlatch,", "Input Activate,", "Input Deactivate,", "Demand Alarm,", "General Start", "Cold Load Start"}
 

@@ -34,7 +34,7 @@ Public Class PswdOption
         End If
 
         ' Hidden only; its stored value is still saved and kept.
-        If MerCs_ELR_Model Then
+        If LanreBex_ELR_Model Then
             ctrAllowTrip.Visible = False
         End If
 

@@ -46,7 +46,7 @@ Partial Public Class FrmMain
     Private Function checkModel() As Integer
 
         If LanreBex_ELR_Model Then
-            Return check_model_LanreBexELR()
+            Return check_model_MerCsELR()
         ElseIf LanreBex_MK1000L_Model Or X10_Model Then
             Return check_model_X10()
         ElseIf MK2200L_Model Then

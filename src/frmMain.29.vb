@@ -100,11 +100,29 @@ Partial Public Class FrmMain
         End If
     End Sub
 
+    Private Sub btnWriteInputSet_MK2200L_Click(sender As Object, e As EventArgs) Handles btnWriteInputSet_MK2200L.Click
+        If Confirm_write_setting("Input") = MsgBoxResult.Ok Then
+            If OpenSerialPort() Then
+                Disble_buttons_MK2200L()
+                Input_to_Relay_MK2200L()
+                Enable_buttons_MK2200L()
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The MK2200L keeps its inputs in the same registers as the X30, so the X30 frame is sent,
+    ''' filled from the MK2200L page and after the MK2200L model check.
+    ''' </summary>
+    Private Function Input_to_Relay_MK2200L()
+        Return Input_to_Relay_X30(True)
+    End Function
+
     ''' <summary>
     ''' Writes both inputs' settings in one frame after a model check. Returns True on success and
     ''' False otherwise.
     ''' </summary>
-    Private Function Input_to_Relay_X30()
+    Private Function Input_to_Relay_X30(Optional ByVal MK2200L As Boolean = False)
         Dim i As Integer
         Dim temp_bytes() As Byte
         Dim HiByte As Byte
@@ -114,8 +132,8 @@ Partial Public Class FrmMain
 
         msg_box_on = 0
 
-        ' Input_to_Set_X30 runs first so the globals packed below hold the form's current values.
-        Input_to_Set_X30()
+        ' Input_to_Set_X30 (or _MK2200L) runs first so the globals packed below hold the form's current values.
+        If MK2200L Then Input_to_Set_MK2200L() Else Input_to_Set_X30()
         Cursor = Cursors.WaitCursor
         StopAutoUpdate()
 
@@ -124,7 +142,7 @@ Partial Public Class FrmMain
         ' once and selects the "Wrong target relay" message. Any other result retries, and six of
         ' those end in "Write Error" with nothing sent.
         For i = 0 To 5
-            ModelID = check_model_X30()
+            ModelID = If(MK2200L, check_model_1_Iraq_Dorlaria(), check_model_X30())
             If ModelID = 1 Then
                 found_match = True
                 msg_box_on = 0

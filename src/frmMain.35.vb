@@ -337,7 +337,7 @@ Exit_Thml_X20:
             End If
             tbl.Rows.Add(strLine)
         Else
-            If MerCs_ELR_Model Then
+            If LanreBex_ELR_Model Then
                 ' Stored in hundredths of an ampere: 1234 shows as 12.34A.
                 strLine = "Magnitude: " + Display_Format(RCRD_value(nm) / 100) + "A" & vbCrLf
                 tbl.Rows.Add(strLine)
@@ -389,7 +389,7 @@ Exit_Thml_X20:
         GridEX2.SetDataBinding(tbl, "")
     End Sub
     Private Sub GridEX1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GridEX1.MouseClick
-        If MerCs_ELR_Model = 1 Then
+        If LanreBex_ELR_Model = 1 Then
             showDetailFaultRecordMerCsELR()
             Exit Sub
         End If
@@ -648,7 +648,7 @@ Exit_Thml_X20:
                                 strdate = time_str.ToString("dd/MM/yy")
                                 strtime = time_str.ToString("HH:mm:ss.fff")
 
-                                strevent = RECORD_CODE_X10.Item(RCRD_code(total_record_num))
+                                strevent = RECORD_CODE_X10(RCRD_code(total_record_num))
                                 strdata = Show_RCRD_value_X10(total_record_num, 1)
 
                                 ' Looks one slot ahead: an empty next slot closes the table with a
@@ -693,7 +693,7 @@ Exit_Thml_X20:
                                 time_str = New DateTime(RCRD_Year(total_record_num) + 2000, RCRD_Month(total_record_num), RCRD_Day(total_record_num), RCRD_Hour(total_record_num), RCRD_Minute(total_record_num), sec, RCRD_mSecond(total_record_num) - (sec * 1000))
                                 lineToWrite = lineToWrite + time_str.ToString("dd/MM/yy HH:mm:ss.fff") + ", "
 
-                                lineToWrite = lineToWrite + RECORD_CODE_X10.Item(RCRD_code(total_record_num))
+                                lineToWrite = lineToWrite + RECORD_CODE_X10(RCRD_code(total_record_num))
 
                                 lineToWrite = lineToWrite + Show_RCRD_value_X10(total_record_num, 0)
 

@@ -71,7 +71,6 @@ Namespace Janus.Windows.Common
         Private ReadOnly keyOf As Func(Of T, String)
         Private ReadOnly added As Action(Of T)
         Private ReadOnly what As String
-
         Friend Sub New(keyOf As Func(Of T, String), added As Action(Of T), what As String)
             Me.keyOf = keyOf
             Me.added = added
@@ -91,13 +90,11 @@ Namespace Janus.Windows.Common
                 Throw New KeyNotFoundException("No " & what & " has the key '" & key & "'.")
             End Get
         End Property
-
         Public Sub AddRange(items As T())
             For Each x As T In items
                 Add(x)
             Next
         End Sub
-
         Protected Overrides Sub InsertItem(index As Integer, item As T)
             MyBase.InsertItem(index, item)
             added(item)

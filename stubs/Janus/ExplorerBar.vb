@@ -65,7 +65,6 @@ Namespace Janus.Windows.ExplorerBar
     Public Class ExplorerBar
         Inherits Panel
         Implements ISupportInitialize
-
         Public Event ItemClick(sender As Object, e As ItemEventArgs)
 
         ''' <summary>The groups in display order; Groups("key") finds one by its Key (see KeyedItems).</summary>
@@ -84,13 +83,11 @@ Namespace Janus.Windows.ExplorerBar
         Public Property FlatBorderColor As Color
         Public Property UseCompatibleTextRendering As Boolean
         Public Property VisualStyleManager As VisualStyleManager
-
         Public Sub New()
             AutoScroll = True
             BackColor = SystemColors.Window
             Groups = New KeyedItems(Of ExplorerBarGroup)(Function(g) g.Key, AddressOf AddGroup, "group")
         End Sub
-
         Private Sub AddGroup(group As ExplorerBarGroup)
             group.Bar = Me
             Controls.Add(group.Header)
@@ -99,16 +96,13 @@ Namespace Janus.Windows.ExplorerBar
             Next
             UpdateView()
         End Sub
-
         Friend Sub AddItem(item As ExplorerBarItem)
             Controls.Add(item.Link)
             UpdateView()
         End Sub
-
         Friend Sub RaiseItemClick(item As ExplorerBarItem)
             RaiseEvent ItemClick(Me, New ItemEventArgs(item))
         End Sub
-
         Friend Sub UpdateView()
             For Each g As ExplorerBarGroup In Groups
                 g.Header.Visible = g.Visible
@@ -118,7 +112,6 @@ Namespace Janus.Windows.ExplorerBar
             Next
             PerformLayout()
         End Sub
-
         Protected Overrides Sub OnLayout(levent As LayoutEventArgs)
             MyBase.OnLayout(levent)
             If Groups Is Nothing Then Return ' layout during the base constructor
@@ -137,10 +130,8 @@ Namespace Janus.Windows.ExplorerBar
                 y += GroupSeparation
             Next
         End Sub
-
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
-
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
@@ -156,18 +147,16 @@ Namespace Janus.Windows.ExplorerBar
         Public ReadOnly Property Items As KeyedItems(Of ExplorerBarItem)
         Public Property Key As String = ""
         Public Property Icon As Icon
-
+        Public Property Cursor As Cursor
         Public Sub New()
             Items = New KeyedItems(Of ExplorerBarItem)(Function(i) i.Key, AddressOf AddItem, "item")
             Header.Font = New Font(Header.Font, FontStyle.Bold)
             AddHandler Header.Click, Sub() Expanded = Not Expanded
         End Sub
-
         Private Sub AddItem(item As ExplorerBarItem)
             item.Owner = Me
             If Bar IsNot Nothing Then Bar.AddItem(item)
         End Sub
-
         Public Property Text As String
             Get
                 Return Header.Text
@@ -176,16 +165,6 @@ Namespace Janus.Windows.ExplorerBar
                 Header.Text = value
             End Set
         End Property
-
-        Public Property Cursor As Cursor
-            Get
-                Return Header.Cursor
-            End Get
-            Set(value As Cursor)
-                Header.Cursor = value
-            End Set
-        End Property
-
         Public Property Visible As Boolean
             Get
                 Return shown
@@ -213,23 +192,19 @@ Namespace Janus.Windows.ExplorerBar
         Friend ReadOnly Link As New Label With {.TextAlign = ContentAlignment.MiddleLeft,
             .ForeColor = Color.Navy, .Cursor = Cursors.Hand}
         Private tip As String = ""
-
         Public Property Key As String = ""
         Public Property TextAlignment As Alignment
         Public Property Shortcut As Shortcut
         Public ReadOnly Property StateStyles As New StateStyles()
         Friend Owner As ExplorerBarGroup
-
         Public ReadOnly Property Group As ExplorerBarGroup
             Get
                 Return Owner
             End Get
         End Property
-
         Public Sub New()
             AddHandler Link.Click, Sub() PerformClick()
         End Sub
-
         Public Property Text As String
             Get
                 Return Link.Text
@@ -238,7 +213,6 @@ Namespace Janus.Windows.ExplorerBar
                 Link.Text = value
             End Set
         End Property
-
         Public Property ToolTipText As String
             Get
                 Return tip

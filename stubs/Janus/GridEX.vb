@@ -77,12 +77,10 @@ Namespace Janus.Windows.GridEX
         Private ReadOnly grid As DataGridView
         Public ReadOnly Property RowIndex As Integer
         Public ReadOnly Property RowType As RowType = RowType.Record
-
         Friend Sub New(grid As DataGridView, index As Integer)
             Me.grid = grid
             RowIndex = index
         End Sub
-
         Public ReadOnly Property Selected As Boolean
             Get
                 Return grid.Rows(RowIndex).Selected
@@ -104,7 +102,6 @@ Namespace Janus.Windows.GridEX
         Friend Sub New(cell As DataGridViewCell)
             Me.cell = cell
         End Sub
-
         Public Property Value As Object
             Get
                 Return cell.Value
@@ -113,7 +110,6 @@ Namespace Janus.Windows.GridEX
                 cell.Value = value
             End Set
         End Property
-
         Public Property ToolTipText As String
             Get
                 Return cell.ToolTipText
@@ -133,7 +129,6 @@ Namespace Janus.Windows.GridEX
     Public Class GridEX
         Inherits UserControl
         Implements ISupportInitialize
-
         Private ReadOnly grid As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True,
             .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False,
             .RowHeadersVisible = False, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False,
@@ -145,16 +140,13 @@ Namespace Janus.Windows.GridEX
         Private pending As Boolean
         Private edit As InheritableBoolean = InheritableBoolean.False
         Private headers As InheritableBoolean
-
         Public Event SelectionChanged As EventHandler
         Public Event FormattingRow(sender As Object, e As RowLoadEventArgs)
-
         Public Property AlternatingColors As Boolean
         Public Property GroupByBoxVisible As Boolean
         Public Property FocusCellDisplayMode As FocusCellDisplayMode
         Public Property VisualStyle As VisualStyle
         Public ReadOnly Property RowFormatStyle As New FormatStyle()
-
         Public Sub New()
             Controls.Add(grid)
             AddHandler grid.SelectionChanged, AddressOf GridSelectionChanged
@@ -162,7 +154,6 @@ Namespace Janus.Windows.GridEX
             AddHandler grid.MouseUp, Sub(s, e) OnMouseUp(e)
             AddHandler grid.DataBindingComplete, AddressOf Loaded
         End Sub
-
         Public Property AllowEdit As InheritableBoolean
             Get
                 Return edit
@@ -172,7 +163,6 @@ Namespace Janus.Windows.GridEX
                 grid.ReadOnly = value <> InheritableBoolean.True
             End Set
         End Property
-
         Public Property ColumnHeaders As InheritableBoolean
             Get
                 Return headers
@@ -193,7 +183,6 @@ Namespace Janus.Windows.GridEX
                                               DataGridViewAutoSizeColumnsMode.AllCells)
             End Set
         End Property
-
         Public Property DesignTimeLayout As GridEXLayout
             Get
                 Return columnLayout
@@ -210,7 +199,6 @@ Namespace Janus.Windows.GridEX
                 Return grid.DataSource
             End Get
         End Property
-
         Public ReadOnly Property RecordCount As Integer
             Get
                 Return grid.Rows.Count
@@ -225,7 +213,6 @@ Namespace Janus.Windows.GridEX
                 Return New GridEXRow(grid, r.Index)
             End Get
         End Property
-
         Public Sub SetDataBinding(dataSource As Object, dataMember As String)
             binding = True
             Try
@@ -238,7 +225,6 @@ Namespace Janus.Windows.GridEX
                 lastState = RowState()
             End Try
         End Sub
-
         Private Function RowState() As Integer
             Dim r As DataGridViewRow = grid.CurrentRow
             Return If(r Is Nothing OrElse r.Index < 0, -1, r.Index * 2 - CInt(r.Selected))
@@ -256,7 +242,6 @@ Namespace Janus.Windows.GridEX
                 ReportSelection()
             End If
         End Sub
-
         Private Sub ReportSelection()
             pending = False
             If binding OrElse RowState() = lastState Then Return
@@ -269,11 +254,9 @@ Namespace Janus.Windows.GridEX
             Dim col As DataGridViewColumn = grid.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
             If grid.Rows.Count > 0 AndAlso col IsNot Nothing Then grid.CurrentCell = grid.Rows(0).Cells(col.Index)
         End Sub
-
         Public Shadows Function Focus() As Boolean
             Return grid.Focus()
         End Function
-
         Private Sub Loaded(sender As Object, e As DataGridViewBindingCompleteEventArgs)
             ApplyLayout()
             For i As Integer = 0 To grid.Rows.Count - 1
@@ -281,7 +264,8 @@ Namespace Janus.Windows.GridEX
             Next
         End Sub
 
-        ''' <summary>Shows only the layout's columns, under their captions; all columns keep table order.</summary>
+        ''' <summary>Shows only the layout's columns (all if it names none), under their captions.
+        ''' Columns are not sortable, so rows stay in table order.</summary>
         Private Sub ApplyLayout()
             Dim cols As List(Of String()) = If(columnLayout Is Nothing, New List(Of String()), columnLayout.Columns())
             For Each c As DataGridViewColumn In grid.Columns
@@ -295,10 +279,8 @@ Namespace Janus.Windows.GridEX
                 End If
             Next
         End Sub
-
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
-
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class

@@ -36,11 +36,9 @@ Namespace Janus.Windows.UI.Tab
     Public Class UITab
         Inherits Panel
         Implements ISupportInitialize
-
         Private ReadOnly strip As New FlowLayoutPanel With {.Dock = DockStyle.Top, .AutoSize = True,
             .AutoSizeMode = AutoSizeMode.GrowAndShrink, .WrapContents = True}
         Private current As UITabPage
-
         Public Event SelectedTabChanged(sender As Object, e As TabEventArgs)
 
         ''' <summary>The pages in tab order; TabPages("key") finds a page by its Key (see KeyedItems).</summary>
@@ -49,27 +47,16 @@ Namespace Janus.Windows.UI.Tab
         Public Property TabDisplay As TabDisplay
         Public ReadOnly Property TabsStateStyles As New StateStyles()
 
-        ''' <summary>Space in pixels before the first tab.</summary>
         Public Property FirstTabOffset As Integer
-            Get
-                Return strip.Padding.Left
-            End Get
-            Set(value As Integer)
-                strip.Padding = New Padding(value, 0, 0, 0)
-            End Set
-        End Property
-
         Public ReadOnly Property SelectedTab As UITabPage
             Get
                 Return current
             End Get
         End Property
-
         Public Sub New()
             TabPages = New KeyedItems(Of UITabPage)(Function(p) p.Key, AddressOf AddPage, "tab page")
             Controls.Add(strip)
         End Sub
-
         Private Sub AddPage(page As UITabPage)
             page.Owner = Me
             strip.Controls.Add(page.Header)
@@ -79,14 +66,12 @@ Namespace Janus.Windows.UI.Tab
             If current Is Nothing Then current = page
             UpdateView()
         End Sub
-
         Friend Sub SelectPage(page As UITabPage)
             If page Is current Then Return
             current = page
             UpdateView()
             RaiseEvent SelectedTabChanged(Me, New TabEventArgs(page))
         End Sub
-
         Friend Sub UpdateView()
             For Each p As UITabPage In TabPages
                 p.Header.Visible = p.TabVisible
@@ -94,10 +79,8 @@ Namespace Janus.Windows.UI.Tab
                 p.Visible = p.TabVisible AndAlso p Is current
             Next
         End Sub
-
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
-
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
@@ -105,15 +88,12 @@ Namespace Janus.Windows.UI.Tab
     ''' <summary>A page of a UITab: a container for controls, with a tab showing its Text.</summary>
     Public Class UITabPage
         Inherits Panel
-
         Friend Owner As UITab
         Friend ReadOnly Header As New RadioButton With {.Appearance = Appearance.Button,
             .AutoCheck = False, .AutoSize = True, .MinimumSize = New Size(0, 26), .Margin = New Padding(0, 2, 2, 0)}
         Private shown As Boolean = True
-
         Public Property Key As String = ""
         Public ReadOnly Property StateStyles As New StateStyles()
-
         Public Sub New()
             AddHandler Header.Click, Sub() Selected = True
         End Sub
@@ -139,12 +119,10 @@ Namespace Janus.Windows.UI.Tab
                 If value AndAlso Owner IsNot Nothing Then Owner.SelectPage(Me)
             End Set
         End Property
-
         Protected Overrides Sub OnTextChanged(e As EventArgs)
             MyBase.OnTextChanged(e)
             Header.Text = Text
         End Sub
-
         Protected Overrides Sub OnEnabledChanged(e As EventArgs)
             MyBase.OnEnabledChanged(e)
             Header.Enabled = Enabled

@@ -112,12 +112,16 @@ Public Class Relay
 
     Public Sub New(ByVal model As String, Optional ByVal options As String = "")
         Directory.CreateDirectory(Dir)
-        socat = Process.Start("socat", String.Format("pty,raw,echo=0,link={0}/app pty,raw,echo=0,link={0}/relay", Dir))
+        socat = Start("socat", String.Format("pty,raw,echo=0,link={0}/app pty,raw,echo=0,link={0}/relay", Dir))
         WaitFor(Function() File.Exists(Dir & "/app") AndAlso File.Exists(Dir & "/relay"))
-        sim = Process.Start("mono", String.Format("{0}/stubs/RelaySim/bin/Debug/net48/RelaySim.exe --port {1}/relay --model {2} --log {1}/relay.log {3}", Root, Dir, model, options))
+        sim = Start("mono", String.Format("{0}/stubs/RelaySim/bin/Debug/net48/RelaySim.exe --port {1}/relay --model {2} --log {1}/relay.log {3}", Root, Dir, model, options))
         WaitFor(Function() File.Exists(Dir & "/relay.log") AndAlso Log().Contains("# RelaySim model"))
         Shell("mount --bind $(readlink -f " & Dir & "/app) /dev/ttyS0")
     End Sub
+
+    Private Shared Function Start(ByVal program As String, ByVal arguments As String) As Process
+        Return Process.Start(New ProcessStartInfo(program, arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+    End Function
 
     ' The stand-in's frame log.
     Public Function Log() As String
@@ -150,7 +154,7 @@ Public Class Relay
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Try
-            Shell("umount /dev/ttyS0")
+            Shell("umount -l /dev/ttyS0")
         Finally
             sim.Kill()
             socat.Kill()
@@ -189,6 +193,10 @@ Public Class App
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Ui.Run(Sub() Form.Dispose())
+        ' The program's port is a global of the process: closed as the program's end would close it.
+        Ui.Run(Sub()
+                   Form.Dispose()
+                   SerialPort1.Close()
+               End Sub)
     End Sub
 End Class

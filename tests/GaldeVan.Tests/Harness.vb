@@ -24,9 +24,9 @@ Public Module Ui
     End Sub
 
     ' Runs a on the UI thread (a click that may open modal boxes) and answers, in order, each
-    ' message box or file dialog it shows: a button's text for a message box, a file path for a
-    ' file dialog. Returns the texts of the message boxes.
-    Public Function Press(ByVal a As Action, ByVal ParamArray answers() As String) As List(Of String)
+    ' message box or dialog it shows: a button's text for a message box, a file path for a file
+    ' dialog, an Action(Of Form) for any other dialog. Returns the texts of the message boxes.
+    Public Function Press(ByVal a As Action, ByVal ParamArray answers() As Object) As List(Of String)
         Start()
         Dim done As New ManualResetEvent(False)
         Dim failure As Exception = Nothing
@@ -50,15 +50,17 @@ Public Module Ui
         Return texts
     End Function
 
-    Private Function AnswerOne(ByVal answers() As String, ByVal n As Integer, ByVal texts As List(Of String)) As Boolean
+    Private Function AnswerOne(ByVal answers() As Object, ByVal n As Integer, ByVal texts As List(Of String)) As Boolean
         For Each f As Form In Application.OpenForms
             If Not f.Visible OrElse Not f.Modal Then Continue For
-            Dim answer As String = If(n < answers.Length, answers(n), Nothing)
+            Dim answer As Object = If(n < answers.Length, answers(n), Nothing)
             Dim fileBox = Find(Of ComboBox)(f).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
             If f.GetType().Name = "MessageBoxForm" Then
                 texts.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                 If answer Is Nothing Then Throw New Exception("unexpected message box: " & texts.Last())
                 Find(Of Button)(f).First(Function(b) b.Text.Replace("&", "") = answer).PerformClick()
+            ElseIf TypeOf answer Is Action(Of Form) Then
+                CType(answer, Action(Of Form))(f)
             ElseIf fileBox IsNot Nothing Then
                 If answer Is Nothing Then Throw New Exception("unexpected file dialog: " & f.Text)
                 If answer = "Cancel" Then
@@ -184,7 +186,7 @@ Public Class App
         Ui.Run(Sub() Form.explorerBarHome.Groups(group).Items(item).PerformClick())
     End Sub
 
-    Public Function Press(ByVal button As Object, ByVal ParamArray answers() As String) As List(Of String)
+    Public Function Press(ByVal button As Object, ByVal ParamArray answers() As Object) As List(Of String)
         Return Ui.Press(Sub() button.PerformClick(), answers)
     End Function
 

@@ -35,4 +35,24 @@ Public Class StartTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub CommSettingDialogStoresTheChoice()
+        Using app As New App()
+            Try
+                app.Press(app.Form.tsbCommSetting, New Action(Of Form)(Sub(f)
+                                                                         CType(f, Frm_comm_setting).ctrRelayAddress.Value = 7
+                                                                         CType(f, Frm_comm_setting).ctrParity.SelectedIndex = 0
+                                                                         CType(f, Frm_comm_setting).ctrBtnOK.PerformClick()
+                                                                     End Sub))
+                Assert.EndsWith(", None, 1, Address 7", Ui.Run(Function() app.Form.StatusLabel2.Text))
+                Read_Comm_setting()
+                Assert.Equal(7UI, RelayAddress)
+            Finally
+                RelayAddress = 1 : Parity = 1
+                WriteToRegistry(Microsoft.Win32.RegistryHive.CurrentUser, RegistryPath, "RelayAddress", 1)
+                WriteToRegistry(Microsoft.Win32.RegistryHive.CurrentUser, RegistryPath, "Parity", 1)
+            End Try
+        End Using
+    End Sub
+
 End Class

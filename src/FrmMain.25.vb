@@ -386,6 +386,11 @@ write_failed:
                 If RlyStatus And &H4000UL Then Force_read_rcrd = 1
             End If
             Force_read_rcrd = 0
+            ' Codes are zeroed first, as in ReadStatus_MK2200L: the grid and the export skip code 0,
+            ' so slots the two reads below do not refill cannot show an earlier read's records.
+            For i = 0 To 250
+                RCRD_code(i) = 0
+            Next
             ' Makes two record reads, with arguments 0 and 15. Either one failing aborts to
             ' read_failed.
             For j As Integer = 0 To 15 Step 15

@@ -41,8 +41,8 @@ Partial Public Class FrmMain
         tmp_data(2) = 2
         tmp_data(3) = 113
         tmp_data(4) = 0
-        tmp_data(5) = 4
-        tmp_data(6) = 8
+        tmp_data(5) = 2
+        tmp_data(6) = 4
         tmp_data(8) = Op1Rst
 
         ' The high byte goes in the lower index, so the frame carries Op1Link high byte first. The

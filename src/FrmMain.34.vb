@@ -444,6 +444,20 @@ Partial Public Class FrmMain
         End If
         to_Write_Window_settings("AutoUpdate")
     End Sub
+    Private Sub ctrAutoUpdateInterval_X20_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ctrAutoUpdateInterval_X20.KeyPress
+        key_pressed = 1
+    End Sub
+    ''' <summary>
+    ''' Same as the X-30 handler, with a Static previous value and Timer3 as the timer.
+    ''' </summary>
+    Private Sub ctrAutoUpdateInterval_X20_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrAutoUpdateInterval_X20.ValueChanged
+        Static old_value As Single
+        VarStep(old_value, ctrAutoUpdateInterval_X20.Value, ctrAutoUpdateInterval_X20.Increment)
+        ctrAutoUpdateInterval_X20.DecimalPlaces = DecimalPoint(ctrAutoUpdateInterval_X20.Value)
+        old_value = ctrAutoUpdateInterval_X20.Value
+        Timer3.Interval = ctrAutoUpdateInterval_X20.Value * 1000
+        to_Write_Window_settings("Interval")
+    End Sub
 
 
     Private Sub btnWriteInputSet_X20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteInputSet_X20.Click

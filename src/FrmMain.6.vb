@@ -481,6 +481,9 @@ Partial Public Class FrmMain
         ctrOp2Rst_X20.Items.Add("Auto")
         check_setting_limits_X20()
         setDefaultValue_X20()
+        ' After the defaults, so that Set_to_Configuration_X20 shows the saved "Synchronize to
+        ' Relay" choice rather than the default.
+        Read_Window_setting_X20_Config()
 
         Set_to_Configuration_X20()
         Set_to_Protection_G1_X20()

@@ -195,6 +195,7 @@ Public Class X20Tests
             app.Press(app.Form.btnDeleteAllRCRD_X20)
             Assert.Contains("# all alarm records deleted", relay.Log())
             Assert.Equal(0, Ui.Run(Function() app.Form.GridEX_AlarmRecX20.RecordCount))
+            Assert.Equal("NORMAL", Ui.Run(Function() app.Form.lbl_TripLED_X20.Text))
         End Using
     End Sub
 

@@ -719,6 +719,23 @@ Partial Public Class FrmMain
 
     End Sub
 
+    ''' <summary>
+    ''' The first visible status tab in this order decides which relay is tripped; any other tab
+    ''' trips nothing. Cancel is the default button, as for the password reset.
+    ''' </summary>
+    Private Sub tsbRemoteTrip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbRemoteTrip.Click
+        If MsgBox("Send remote trip command to relay?", 257, "Confirm Remote Trip") <> MsgBoxResult.Ok Then Exit Sub
+        If UiTab1.TabPages("MK2200L_Status").TabVisible Then
+            ControlTrip_MK2200L()
+        ElseIf UiTab1.TabPages("X30_Status").TabVisible Then
+            ControlTrip_X30()
+        ElseIf UiTab1.TabPages("X20_Status").TabVisible Then
+            ControlTrip_X20()
+        ElseIf UiTab1.TabPages("X10_Status").TabVisible Then
+            ControlTrip_X10()
+        End If
+    End Sub
+
     Private Sub showHelpPage()
         Dim file As String
         ' The help file path is built from the current working directory.
@@ -745,9 +762,11 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub tsbHelp_ButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbHelp.ButtonClick
+        showHelpPage()
     End Sub
 
     Private Sub FrmMain_HelpRequested(ByVal sender As System.Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles Me.HelpRequested
+        showHelpPage()
     End Sub
 
     Private Sub BtnUpdateStatus_MerCs_ELR_Click(sender As System.Object, e As System.EventArgs) Handles BtnUpdateStatus_MerCs_ELR.Click

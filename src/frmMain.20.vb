@@ -345,6 +345,63 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
+    ''' The counterpart of tsbSave_Click: the file is read into the module variables, then, as in
+    ''' loadDefaultSetting_X10, the limits are checked and the page is filled from them.
+    ''' </summary>
+    Private Sub tsbLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbLoad.Click
+        Dim hasil As Integer = 2
+
+        If UiTab1.TabPages.Item("MK2200L_Config").Selected Then
+            hasil = load_file()
+            If (hasil = 1) Then
+                check_setting_limits_MK2200L()
+                Set_to_Configuration_MK2200L()
+                Set_to_Protection_G1_MK2200L()
+                Set_to_Protection_G2_MK2200L()
+                Set_to_Input_MK2200L()
+                Set_to_Output_MK2200L()
+            End If
+        ElseIf UiTab1.TabPages.Item("X30_Config").Selected Then
+            hasil = load_file()
+            If (hasil = 1) Then
+                check_setting_limits_X30()
+                Set_to_Configuration_X30()
+                Set_to_Protection_G1_X30()
+                Set_to_Protection_G2_X30()
+                Set_to_Input_X30()
+                Set_to_Output_X30()
+            End If
+        ElseIf UiTab1.TabPages.Item("X20_Config").Selected Then
+            hasil = load_file()
+            If (hasil = 1) Then
+                check_setting_limits_X20()
+                Set_to_Configuration_X20()
+                Set_to_Protection_G1_X20()
+                Set_to_Protection_G2_X20()
+                Set_to_Input_X20()
+                Set_to_Output_X20()
+            End If
+        ElseIf UiTab1.TabPages.Item("X10_Config").Selected Then
+            hasil = load_file_X10()
+            If (hasil = 1) Then
+                check_setting_limits_X10()
+                Set_to_Configuration_X10()
+                Set_to_Protection_G1_X10()
+                Set_to_Protection_G2_X10()
+                Set_to_Input_X10()
+                Set_to_Output_X10()
+            End If
+        End If
+
+        ' No file chosen (2) leaves the status bar unchanged.
+        If (hasil = 1) Then
+            Show_Status1("File Loading OK", 0)
+        ElseIf (hasil = 0) Then
+            Show_Status1("File Loading Error", 1)
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Every form-to-variable copy must run before the file is written, because the writer reads
     ''' the module variables these steps fill.
     ''' </summary>

@@ -14,6 +14,7 @@
 #   RELAY_RECORDS  record file (default: stubs/RelaySim/records.txt; "" for none)
 #   RELAY_OPTS     more stand-in options, e.g. "--fault silent" or "--address 5 --lenient"
 #   RELAY_PTY_DIR  where socat's links go (default: a new temp dir)
+#   HELP_VIEWER_LOG  where the help viewer stand-in records its calls (default: /tmp/galdevan-help.log)
 set -euo pipefail
 
 model="${1:-mk2200l}"
@@ -81,7 +82,8 @@ for _ in $(seq 100); do grep -q '# RelaySim model' "$log" 2>/dev/null && break
   sleep 0.1; done
 
 # --- the program ----------------------------------------------------------------------------------
-# Spot for the help viewer variable (to be set by the lead), e.g.: export GALDEVAN_HELP_VIEWER=...
+# Help: Mono's Help.ShowHelp runs MONO_HELP_VIEWER with "FILE::/TOPIC"; the stand-in records it.
+export MONO_HELP_VIEWER="${MONO_HELP_VIEWER:-$here/helpviewer.sh}"
 export LD_PRELOAD="$shim${LD_PRELOAD:+:$LD_PRELOAD}" MONO_IOMAP=all
 cd "$root"
 set +e

@@ -26,8 +26,8 @@ Public Class ToolbarTests
         End Using
     End Sub
 
-    ' The X10 file has its own, shorter layout; a changed value fails the checksum, and a file of
-    ' the other layout is refused on the X10 page.
+    ' The X10 file has its own, shorter layout; a file of the other layout is refused on the X10
+    ' page, and a changed value fails either layout's checksum.
     <Fact>
     Public Sub SettingFileChecksumAndLayout()
         Using relay As New Relay("x10"), app As New App()
@@ -41,15 +41,19 @@ Public Class ToolbarTests
             Assert.Equal("File Loading OK", app.Status())
             Assert.Equal(before, Ui.Run(Function() delay.Value))
 
-            Dim lines = File.ReadAllLines(x10)
-            lines(2) = CStr(CInt(lines(2)) + 1)
-            File.WriteAllLines(x10, lines)
-            Assert.Equal({"File Error"}, app.Press(app.Form.tsbLoad, x10, "OK"))
-            Assert.Equal("File Loading Error", app.Status())
-
             app.Open("GrpX30", "X30_Config")
             app.Press(app.Form.tsbSave, x30)
             app.Open("GrpX10", "X10_Config")
+            Assert.Equal({"File Error"}, app.Press(app.Form.tsbLoad, x30, "OK"))
+            Assert.Equal("File Loading Error", app.Status())
+
+            For Each f In {x10, x30}
+                Dim lines = File.ReadAllLines(f)
+                lines(2) = CStr(CInt(lines(2)) + 1)
+                File.WriteAllLines(f, lines)
+            Next
+            Assert.Equal({"File Error"}, app.Press(app.Form.tsbLoad, x10, "OK"))
+            app.Open("GrpX30", "X30_Config")
             Assert.Equal({"File Error"}, app.Press(app.Form.tsbLoad, x30, "OK"))
         End Using
     End Sub
@@ -127,15 +131,21 @@ Public Class ToolbarTests
         End Using
     End Sub
 
+    ' The viewer stand-in (tests/run.sh names it in MONO_HELP_VIEWER) records the file and topic.
     <Fact>
     Public Sub HelpShowsTheTopicOfThePage()
         Using app As New App()
-            Dim log = Environment.GetEnvironmentVariable("HELP_VIEWER_LOG")
+            Dim log = Environment.GetEnvironmentVariable("HELP_VIEWER_LOG"), help = app.Form.ToolStrip1.Items("tsbHelp")
             File.Delete(log)
-            app.Open("GrpMK2200L", "MK2200L_Config")
-            Ui.Run(Sub() CType(app.Form.ToolStrip1.Items("tsbHelp"), ToolStripSplitButton).PerformButtonClick())
-            Relay.WaitFor(Function() File.Exists(log))
-            Assert.EndsWith("/HelpFile/HSA-MK2200.chm::/relayconfig.htm", File.ReadAllText(log).Trim())
+            Dim items = {"MK2200L_Config", "MK2200L_Status"}
+            For n = 1 To 2
+                app.Open("GrpMK2200L", items(n - 1))
+                Ui.Run(Sub() CType(help, ToolStripSplitButton).PerformButtonClick())
+                Relay.WaitFor(Function() File.Exists(log) AndAlso File.ReadAllLines(log).Length = n)
+            Next
+            Dim calls = File.ReadAllLines(log)
+            Assert.EndsWith("/HelpFile/HSA-MK2200.chm::/relayconfig.htm", calls(0))
+            Assert.EndsWith("/HelpFile/HSA-MK2200.chm::/statusinfo.htm", calls(1))
         End Using
     End Sub
 

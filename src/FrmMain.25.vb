@@ -128,7 +128,7 @@ next_rcrd:
         Timer1.Interval = ctrAutoUpdateInterval_MK2200L.Value * 1000
         to_Write_Window_settings("Interval")
     End Sub
-    Private Sub btnRstMaxAvg_X30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRstMaxAvg_X30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRstMaxAvg_X30.Click
         RstMaxAvg_X30()
     End Sub
     ''' <summary>

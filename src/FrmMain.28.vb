@@ -574,8 +574,8 @@ Gotostmt:
         End If
     End Sub
     ''' <summary>
-    ''' Group 2 writes only the EFLow and EFHigh blocks, at &amp;H0430 and &amp;H0440, after the
-    ''' same model check as group 1.
+    ''' Group 2 writes the blocks of group 1, from &amp;H0400 to &amp;H0440, after the same model
+    ''' check as group 1.
     ''' </summary>
     Private Function Protection_G2_to_Relay_X30()
         Dim relay_nr As Integer = 0
@@ -608,6 +608,32 @@ Gotostmt:
         Dim LOByte As Byte
 
         Show_Status1("Writing to Relay...", 0)
+
+        ' Thml, ILow, and IHigh with IxHigh, laid out as in group 1. Each block is its start
+        ' register, then its values, two bytes each, high byte first.
+        For Each block As UInteger() In New UInteger()() {New UInteger() {&H400, ThmlYesNo_G2, ThmlThreshold_G2, Thml_T_G2, Thml_k_G2, Thml_Trip_G2, Thml_Alrm_G2}, _
+            New UInteger() {&H410, ILowYesNo_G2, ILowThreshold_G2, ILowDlyType_G2, ILowDly_G2, ILowIDMTCurve_G2, ILowTms_G2}, _
+            New UInteger() {&H420, IHighYesNo_G2, IHighThreshold_G2, IHighDly_G2, 0, 0, 0, 0, 0, 0, 0, IxHighYesNo_G2, IxHighSample_G2, IxHighThreshold_G2, IxHighDly_G2}}
+            cPass = New Byte(2 * block.Length + 6) {}
+            cPass(0) = RelayAddress
+            cPass(1) = 16
+            Split_Int(block(0), cPass(2), cPass(3))
+            cPass(5) = block.Length - 1
+            cPass(6) = 2 * (block.Length - 1)
+            For k = 1 To block.Length - 1
+                Split_Int(block(k), cPass(5 + 2 * k), cPass(6 + 2 * k))
+            Next
+            iResult = False
+            For i = 0 To 10
+                If (SendSerialData(cPass) = 1) Then
+                    iResult = True
+                    Exit For
+                End If
+            Next
+            If Not iResult Then
+                GoTo Gotostmt
+            End If
+        Next
 
         'Group 2 - EF Low
 

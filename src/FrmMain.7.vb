@@ -323,6 +323,8 @@ L0:
         ' would be out of range.
         check_setting_limits_X30()
         setDefaultValue_X30()
+        ' After the defaults, so the saved "Synchronize to Relay" choice is the one shown.
+        Read_Window_setting_X30_Config()
 
         Set_to_Configuration_X30()
         Set_to_Protection_G1_X30()
@@ -660,6 +662,62 @@ L0:
     Private Sub Set_to_Protection_G2_X30()
         ' Zero selects No and any nonzero value selects Yes. Both radio buttons are set every
         ' time, so neither keeps a stale state.
+        If ILowYesNo_G2 = 0 Then
+            ctrILowNo_G2_X30.Checked() = True
+            ctrILowYes_G2_X30.Checked() = False
+        Else
+            ctrILowNo_G2_X30.Checked() = False
+            ctrILowYes_G2_X30.Checked() = True
+        End If
+        key_pressed = 1
+        ctrILowThreshold_G2_X30.Value = ILowThreshold_G2 / 100
+        ctrILowDlyType_G2_X30.SelectedIndex = ILowDlyType_G2
+        ctrILowIDMTCurve_G2_X30.SelectedIndex = ILowIDMTCurve_G2
+        key_pressed = 1
+        ctrILowTms_G2_X30.Value = ILowTms_G2 / 100
+        key_pressed = 1
+        ctrILowDly_G2_X30.Value = ILowDly_G2 / 100
+
+        If IHighYesNo_G2 = 0 Then
+            ctrIHighNo_G2_X30.Checked() = True
+            ctrIHighYes_G2_X30.Checked() = False
+        Else
+            ctrIHighNo_G2_X30.Checked() = False
+            ctrIHighYes_G2_X30.Checked() = True
+        End If
+        key_pressed = 1
+        ctrIHighThreshold_G2_X30.Value = IHighThreshold_G2 / 100
+        key_pressed = 1
+        ctrIHighDly_G2_X30.Value = IHighDly_G2 / 100
+
+        If IxHighYesNo_G2 = 0 Then
+            ctrIxHighNo_G2_X30.Checked() = True
+            ctrIxHighYes_G2_X30.Checked() = False
+        Else
+            ctrIxHighNo_G2_X30.Checked() = False
+            ctrIxHighYes_G2_X30.Checked() = True
+        End If
+        ctrIxHighSample_G2_X30.SelectedIndex = IxHighSample_G2
+        key_pressed = 1
+        ctrIxHighThreshold_G2_X30.Value = IxHighThreshold_G2 / 100
+        key_pressed = 1
+        ctrIxHighDly_G2_X30.Value = IxHighDly_G2 / 100
+
+        If ThmlYesNo_G2 = 0 Then
+            ctrThmlNo_G2_X30.Checked() = True
+            ctrThmlYes_G2_X30.Checked() = False
+        Else
+            ctrThmlNo_G2_X30.Checked() = False
+            ctrThmlYes_G2_X30.Checked() = True
+        End If
+        key_pressed = 1
+        ctrThmlThreshold_G2_X30.Value = ThmlThreshold_G2 / 100
+        ctrThml_T_G2_X30.Value = Thml_T_G2
+        key_pressed = 1
+        ctrThml_k_G2_X30.Value = Thml_k_G2 / 100
+        ctrThml_Trip_G2_X30.Value = Thml_Trip_G2
+        ctrThml_Alrm_G2_X30.Value = Thml_Alrm_G2
+
         If EFLowYesNo_G2 = 0 Then
             ctrEFLowNo_G2_X30.Checked() = True
             ctrEFLowYes_G2_X30.Checked() = False

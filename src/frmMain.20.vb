@@ -423,8 +423,35 @@ Partial Public Class FrmMain
         ' The delay is stored in hundredths, so 1.25 in the control becomes 125. The same rounding
         ' and overflow rules apply as for the level above.
         CLPUDelay = System.Convert.ToUInt32(ctrCLPUDelay_X30.Value * 100)
-        ' Only bits 8 and 16 of CLPUElement are changed here. All other bits keep whatever the
-        ' variable already held.
+        If ctrDmdNo_X30.Checked = True Then
+            DmdYesNo = 0
+        Else
+            DmdYesNo = 1
+        End If
+        IdmdThreshold = ctrIdmdThreshold_X30.Value * 100
+        tIdmdDly = ctrtIdmdDly_X30.Value * 100
+        ' Bits 1 to 32 of CLPUElement follow the six element boxes. All other bits keep whatever
+        ' the variable already held.
+        If ctrCLPU_ILow_X30.Checked = True Then
+            CLPUElement = CLPUElement Or 1
+        Else
+            CLPUElement = CLPUElement And Not 1
+        End If
+        If ctrCLPU_IHigh_X30.Checked = True Then
+            CLPUElement = CLPUElement Or 2
+        Else
+            CLPUElement = CLPUElement And Not 2
+        End If
+        If ctrCLPU_IxHigh_X30.Checked = True Then
+            CLPUElement = CLPUElement Or 4
+        Else
+            CLPUElement = CLPUElement And Not 4
+        End If
+        If ctrCLPU_Thermal_X30.Checked = True Then
+            CLPUElement = CLPUElement Or 32
+        Else
+            CLPUElement = CLPUElement And Not 32
+        End If
         If ctrCLPU_IEFLow_X30.Checked = True Then
             CLPUElement = CLPUElement Or 8
         Else
@@ -498,8 +525,42 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub Protection_G2_to_Set_X30()
-        ' Group 2 holds only the earth-fault stages and uses the same hundredths scaling as group
-        ' 1.
+        ' Group 2 holds the same stages as group 1, with the same hundredths scaling.
+        If ctrILowNo_G2_X30.Checked = True Then
+            ILowYesNo_G2 = 0
+        Else
+            ILowYesNo_G2 = 1
+        End If
+        ILowThreshold_G2 = ctrILowThreshold_G2_X30.Value * 100
+        ILowDlyType_G2 = ctrILowDlyType_G2_X30.SelectedIndex
+        ILowIDMTCurve_G2 = ctrILowIDMTCurve_G2_X30.SelectedIndex
+        ILowTms_G2 = ctrILowTms_G2_X30.Value * 100
+        ILowDly_G2 = ctrILowDly_G2_X30.Value * 100
+        If ctrIHighNo_G2_X30.Checked = True Then
+            IHighYesNo_G2 = 0
+        Else
+            IHighYesNo_G2 = 1
+        End If
+        IHighThreshold_G2 = ctrIHighThreshold_G2_X30.Value * 100
+        IHighDly_G2 = ctrIHighDly_G2_X30.Value * 100
+        If ctrIxHighNo_G2_X30.Checked = True Then
+            IxHighYesNo_G2 = 0
+        Else
+            IxHighYesNo_G2 = 1
+        End If
+        IxHighSample_G2 = ctrIxHighSample_G2_X30.SelectedIndex
+        IxHighThreshold_G2 = ctrIxHighThreshold_G2_X30.Value * 100
+        IxHighDly_G2 = ctrIxHighDly_G2_X30.Value * 100
+        If ctrThmlNo_G2_X30.Checked = True Then
+            ThmlYesNo_G2 = 0
+        Else
+            ThmlYesNo_G2 = 1
+        End If
+        ThmlThreshold_G2 = ctrThmlThreshold_G2_X30.Value * 100
+        Thml_T_G2 = ctrThml_T_G2_X30.Value
+        Thml_k_G2 = ctrThml_k_G2_X30.Value * 100
+        Thml_Trip_G2 = ctrThml_Trip_G2_X30.Value
+        Thml_Alrm_G2 = ctrThml_Alrm_G2_X30.Value
         If ctrEFLowNo_G2_X30.Checked = True Then
             EFLowYesNo_G2 = 0
         Else

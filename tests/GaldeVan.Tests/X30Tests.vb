@@ -1,5 +1,5 @@
-' The X30 pages against the relay stand-in (model x30): the writes of the Configuration page, the
-' clock, and the Status Information page with its alarm records.
+' The X30 pages against the relay stand-in (model x30): each write of the Configuration page, the
+' clock and its saved choice, and the Status Information page with its alarm records.
 Imports System.IO
 
 Public Class X30Tests
@@ -180,6 +180,7 @@ Public Class X30Tests
             Assert.Equal("Read OK", app.Status())
             Assert.Contains("RX 01 03 00 10 00 1F", relay.Log())
             Assert.Equal("", Ui.Run(Function() f.lbl_TripLED_X30.Text)) ' alarm records: not NORMAL
+            Relay.WaitFor(Function() Ui.Run(Function() f.lbl_AlrmLED_X30.Text) = "ALARM/START", 3) ' Timer6
             Assert.Equal("Off", Ui.Run(Function() f.lbl_Rly1_X30.Text))
             Assert.Equal("Off", Ui.Run(Function() f.lbl_Input1_X30.Text))
             Assert.Equal("1", Ui.Run(Function() f.lbl_ActiveGrp_X30.Text))

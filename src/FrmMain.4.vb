@@ -39,7 +39,7 @@ Partial Public Class FrmMain
 
     ''' <summary>
     ''' Every click starts from the same blank state. All tab pages and toolbar items are hidden,
-    ''' auto update is cleared and all three timers are stopped. Only then is the page for the
+    ''' auto update is cleared and Timer1-3 and TimerX10 are stopped. Only then is the page for the
     ''' clicked key shown, so nothing from the previous page stays visible or running.
     ''' </summary>
     Private Sub explorerBarHome_ItemClick(ByVal sender As System.Object, ByVal e As Janus.Windows.ExplorerBar.ItemEventArgs) Handles explorerBarHome.ItemClick
@@ -72,6 +72,7 @@ Partial Public Class FrmMain
         Timer1.Enabled = False
         Timer2.Enabled = False
         Timer3.Enabled = False
+        TimerX10.Enabled = False
         ' The item keys must match the tab page keys in UiTab1 exactly, because the same string is
         ' used both to compare and to look up the page. A key with no matching branch leaves every
         ' page hidden.

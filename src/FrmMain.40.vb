@@ -87,15 +87,14 @@ Partial Public Class FrmMain
         Dim count As Integer = 0
         Dim i As Integer
         Dim res As Boolean
-        ' Write access is checked before the port is opened here, which is the reverse of the
-        ' order used by the write buttons.
-        If gotWriteAccess() = False Then
-            Show_Status1("Write Error", 1)
-            Return
-        End If
+        ' The port is opened first, then write access is checked, as the write buttons do.
         If OpenSerialPort() = False Then
             Show_Status1("Write Error", 1)
             Exit Sub
+        End If
+        If gotWriteAccess() = False Then
+            Show_Status1("Write Error", 1)
+            Return
         End If
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor

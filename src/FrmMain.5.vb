@@ -364,6 +364,25 @@ Partial Public Class FrmMain
         If ObjRegKey IsNot Nothing Then ObjRegKey.Close()
     End Sub
 
+    ''' <summary>
+    ''' Restores the saved X10 clock-sync option into SynTime, which Set_to_Configuration_X10 shows.
+    ''' A missing value keeps the default that setDefaultValue_X10 set.
+    ''' </summary>
+    Private Sub Read_Window_setting_X10_Config()
+        Dim ObjRegKey As Microsoft.Win32.RegistryKey
+        Dim m_Keys As String = "SOFTWARE\Dorlaria\X-Series\"
+
+        Try
+            ObjRegKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(m_Keys, False)
+        Catch ex As Exception
+        End Try
+
+        If ObjRegKey IsNot Nothing Then 'Value exists
+            SynTime = CUInt(ObjRegKey.GetValue("SynTime_X10", SynTime))
+            ObjRegKey.Close()
+        End If
+    End Sub
+
 #End Region
 
 End Class

@@ -291,6 +291,7 @@ Partial Public Class FrmMain
         ' controls.
         check_setting_limits_X10()
         setDefaultValue_X10()
+        Read_Window_setting_X10_Config()
         Set_to_Configuration_X10()
         Set_to_Protection_G1_X10()
         Set_to_Protection_G2_X10()

@@ -16,9 +16,9 @@ Public Class X10Tests
             Assert.Equal(30D, Ui.Run(Function() f.ctrLCDOnTime_X10.Value))
             Assert.Equal("24-hour", Ui.Run(Function() f.ctrTimeFormat_X10.Text))
             Assert.Equal("0.03", Ui.Run(Function() f.cboSensitivity_G1_P1_X10.Text))
-            Assert.Equal(0.1D, Ui.Run(Function() f.nudTimeDelay_G1_P1_X10.Value))
+            Assert.Equal("0.1", Ui.Run(Function() f.nudTimeDelay_G1_P1_X10.Text))
             Assert.Equal("0.30", Ui.Run(Function() f.cboSensitivity_G2_P2_X10.Text))
-            Assert.Equal(0.5D, Ui.Run(Function() f.nudTimeDelay_G2_P2_X10.Value))
+            Assert.Equal("0.5", Ui.Run(Function() f.nudTimeDelay_G2_P2_X10.Text))
             Assert.True(Ui.Run(Function() f.ctrLeakageYes_G2_P2_X10.Checked))
             Assert.Equal("60", Ui.Run(Function() f.cboThreshold_G2_P2_X10.Text))
             Assert.Equal("Active High", Ui.Run(Function() f.ctrIp1Func_X10.Text))
@@ -54,6 +54,7 @@ Public Class X10Tests
         End Using
     End Sub
 
+    ' Each page's write button; the page opened afresh (defaults) and read back shows the values.
     <Fact>
     Public Sub WriteGroupsInputAndOutput()
         Using relay As New Relay("x10"), app As New App()
@@ -64,6 +65,7 @@ Public Class X10Tests
                      f.nudTimeDelay_G1_P1_X10.Value = 0.3D
                      f.cboThreshold_G2_P2_X10.SelectedItem = "75"
                      f.ctrIp1Type_X10.SelectedIndex = 6
+                     f.ctrIp1TimerDelay_X10.Value = 1.5D
                      f.ctrOp2ZCTFault_X10.Checked = True
                  End Sub)
             For Each p In {f.UiTabPage27, f.UiTabPage28, f.UiTabPage29, f.UiTabPage30}
@@ -71,11 +73,15 @@ Public Class X10Tests
                 app.Press(Ui.Find(Of Button)(p).First(Function(b) b.Text.StartsWith("Write")), "OK")
                 Assert.Equal("Write OK", app.Status())
             Next
-            Dim log = relay.Log()
-            Assert.Contains("RX 01 10 03 00 00 07 0E 00 01 00 00 00 64 01 2C", log)
-            Assert.Contains("RX 01 10 04 08 00 07 0E 00 00 00 00 00 1E 00 00 00 00 00 00 00 4B", log)
-            Assert.Contains("RX 01 10 02 40 00 04 08 01 06", log)
-            Assert.Contains("RX 01 10 02 75 00 03 06 00 00 00 01", log)
+            Assert.Contains("RX 01 10 03 00 00 07 0E 00 01 00 00 00 64 01 2C", relay.Log())
+            Assert.Contains("RX 01 10 02 40 00 04 08 01 06 00 00 00 96", relay.Log())
+            app.Open("GrpX10", "X10_Config")
+            app.Press(f.btnReadFrmRelay)
+            Assert.Equal("0.10", Ui.Run(Function() f.cboSensitivity_G1_P1_X10.Text))
+            Assert.Equal("0.3", Ui.Run(Function() f.nudTimeDelay_G1_P1_X10.Text))
+            Assert.Equal("75", Ui.Run(Function() f.cboThreshold_G2_P2_X10.Text))
+            Assert.Equal(1.5D, Ui.Run(Function() f.ctrIp1TimerDelay_X10.Value))
+            Assert.True(Ui.Run(Function() f.ctrOp2ZCTFault_X10.Checked))
         End Using
     End Sub
 
@@ -172,6 +178,57 @@ Public Class X10Tests
             Assert.Equal("Clear All Command Sent", app.Status())
             Assert.Contains("all alarm records deleted", relay.Log())
             Assert.Equal(0, Ui.Run(Function() f.GridEX_AlarmRecX10.RecordCount))
+        End Using
+    End Sub
+
+    ' gotWriteAccess: status bit 10 set refuses every write, and nothing is written.
+    <Fact>
+    Public Sub WriteLockedRelayRefusesEveryWrite()
+        Using relay As New Relay("x10", "--fault write-locked"), app As New App()
+            app.Open("GrpX10", "X10_Config")
+            Dim f = app.Form
+            For Each p In {f.UiTabPage26, f.UiTabPage27, f.UiTabPage28, f.UiTabPage29, f.UiTabPage30}
+                Edit(Sub() p.Selected = True)
+                app.Press(Ui.Find(Of Button)(p).First(Function(b) b.Text.StartsWith("Write")), "OK")
+                Assert.Equal("Write Error", app.Status())
+            Next
+            app.Press(f.btnWriteAllSet, "OK")
+            Assert.Equal("Write Error", app.Status())
+            Edit(Sub() f.UiTabPage26.Selected = True)
+            app.Press(f.btnSynAllRelay_X10)
+            Assert.Equal("Write Error", app.Status())
+            Assert.DoesNotMatch("RX 0[01] 10 ", relay.Log())
+            Assert.Contains("RX 01 03 00 10 00 01", relay.Log())
+        End Using
+    End Sub
+
+    ' A relay of another model: reads and writes stop at the model check.
+    <Fact>
+    Public Sub WrongModelIsRefused()
+        Using relay As New Relay("x10", "--fault wrong-model"), app As New App()
+            app.Open("GrpX10", "X10_Config")
+            Dim f = app.Form
+            app.Press(f.btnReadFrmRelay)
+            Assert.Equal("Error! Wrong target relay!", app.Status())
+            app.Press(f.btnWriteConfSet_X10, "OK")
+            Assert.Equal("Error! Wrong target relay!", app.Status())
+            app.Open("GrpX10", "X10_Status")
+            app.Press(f.BtnUpdateStatus_X10)
+            Assert.Equal("Error! Wrong target relay!", app.Status())
+            Assert.DoesNotContain("RX 01 10", relay.Log())
+        End Using
+    End Sub
+
+    ' A relay that never answers: the status read and the writes report errors.
+    <Fact>
+    Public Sub SilentRelayGivesReadAndWriteErrors()
+        Using relay As New Relay("x10", "--fault silent"), app As New App()
+            app.Open("GrpX10", "X10_Status")
+            app.Press(app.Form.BtnUpdateStatus_X10)
+            Assert.Equal("Read Error", app.Status())
+            app.Open("GrpX10", "X10_Config")
+            app.Press(app.Form.btnWriteConfSet_X10, "OK")
+            Assert.Equal("Write Error", app.Status())
         End Using
     End Sub
 

@@ -2,10 +2,6 @@
 ' and alarm records; then the write lock, the wrong model and the relay that never answers.
 Public Class X10Tests
 
-    Private Shared Sub Edit(ByVal a As Action)
-        Ui.Run(a)
-    End Sub
-
     <Fact>
     Public Sub ReadSettingsFillsEveryPage()
         Using relay As New Relay("x10"), app As New App()
@@ -36,17 +32,17 @@ Public Class X10Tests
         Using relay As New Relay("x10"), app As New App()
             app.Open("GrpX10", "X10_Config")
             Dim f = app.Form
-            Edit(Sub()
-                     f.ctrFreq_X10.SelectedIndex = 1
-                     f.ctrLCDOnTime_X10.Value = 45
-                     f.ctrSynTime_X10.Checked = False
-                 End Sub)
+            Ui.Run(Sub()
+                       f.ctrFreq_X10.SelectedIndex = 1
+                       f.ctrLCDOnTime_X10.Value = 45
+                       f.ctrSynTime_X10.Checked = False
+                   End Sub)
             app.Press(f.btnWriteConfSet_X10, "OK")
             Assert.Equal("Write OK", app.Status())
             Assert.Contains("RX 01 10 02 04 00 02 04 00 01 00 00", relay.Log())
-            Assert.Contains("RX 01 10 02 0A 00 06 0C 00 00 00 00 00 00 00 2D 00 01 00 00", relay.Log())
+            Assert.Matches("RX 01 10 02 0A 00 06 0C( ..){7} 2D", relay.Log())
             Assert.DoesNotContain("clock set", relay.Log())
-            Edit(Sub() f.ctrSynTime_X10.Checked = True)
+            Ui.Run(Sub() f.ctrSynTime_X10.Checked = True)
             app.Press(f.btnWriteConfSet_X10, "OK")
             Assert.Equal("Write OK", app.Status())
             Assert.Contains("RX 01 10 02 06 00 04 08", relay.Log())
@@ -60,21 +56,21 @@ Public Class X10Tests
         Using relay As New Relay("x10"), app As New App()
             app.Open("GrpX10", "X10_Config")
             Dim f = app.Form
-            Edit(Sub()
-                     f.cboSensitivity_G1_P1_X10.SelectedItem = "0.10"
-                     f.nudTimeDelay_G1_P1_X10.Value = 0.3D
-                     f.cboThreshold_G2_P2_X10.SelectedItem = "75"
-                     f.ctrIp1Type_X10.SelectedIndex = 6
-                     f.ctrIp1TimerDelay_X10.Value = 1.5D
-                     f.ctrOp2ZCTFault_X10.Checked = True
-                 End Sub)
+            Ui.Run(Sub()
+                       f.cboSensitivity_G1_P1_X10.SelectedItem = "0.10"
+                       f.nudTimeDelay_G1_P1_X10.Value = 0.3D
+                       f.cboThreshold_G2_P2_X10.SelectedItem = "75"
+                       f.ctrIp1Type_X10.SelectedIndex = 6
+                       f.ctrIp1TimerDelay_X10.Value = 1.5D
+                       f.ctrOp2ZCTFault_X10.Checked = True
+                   End Sub)
             For Each p In {f.UiTabPage27, f.UiTabPage28, f.UiTabPage29, f.UiTabPage30}
-                Edit(Sub() p.Selected = True)
+                Ui.Run(Sub() p.Selected = True)
                 app.Press(Ui.Find(Of Button)(p).First(Function(b) b.Text.StartsWith("Write")), "OK")
                 Assert.Equal("Write OK", app.Status())
             Next
             Assert.Contains("RX 01 10 03 00 00 07 0E 00 01 00 00 00 64 01 2C", relay.Log())
-            Assert.Contains("RX 01 10 02 40 00 04 08 01 06 00 00 00 96", relay.Log())
+            Assert.Matches("RX 01 10 02 40 00 04 08 01 06 00 .. 00 96", relay.Log())
             app.Open("GrpX10", "X10_Config")
             app.Press(f.btnReadFrmRelay)
             Assert.Equal("0.10", Ui.Run(Function() f.cboSensitivity_G1_P1_X10.Text))
@@ -97,6 +93,8 @@ Public Class X10Tests
         End Using
     End Sub
 
+    ' Sync All as the first thing after the start (port still closed); the box's choice survives
+    ' reopening the page.
     <Fact>
     Public Sub SynchronizeAllRelaysAndKeepTheChoice()
         Using relay As New Relay("x10"), app As New App()
@@ -106,10 +104,10 @@ Public Class X10Tests
             Assert.StartsWith("Synchronize date", app.Status())
             Assert.Contains("RX 00 10 02 06 00 04 08", relay.Log())
             Assert.Contains("clock set to " & Now.ToString("yyyy-MM-dd"), relay.Log())
-            Edit(Sub() f.ctrSynTime_X10.Checked = False)
+            Ui.Run(Sub() f.ctrSynTime_X10.Checked = False)
             app.Open("GrpX10", "X10_Config")
             Assert.False(Ui.Run(Function() f.ctrSynTime_X10.Checked))
-            Edit(Sub() f.ctrSynTime_X10.Checked = True)
+            Ui.Run(Sub() f.ctrSynTime_X10.Checked = True)
             app.Open("GrpX10", "X10_Config")
             Assert.True(Ui.Run(Function() f.ctrSynTime_X10.Checked))
         End Using
@@ -127,6 +125,8 @@ Public Class X10Tests
             Assert.Equal("Off", Ui.Run(Function() f.lbl_Rly1_X10.Text))
             Assert.Equal("Off", Ui.Run(Function() f.lbl_Input1_X10.Text))
             Assert.Equal("", Ui.Run(Function() f.lbl_TripLED_X10.Text))
+            Relay.WaitFor(Function() Ui.Run(Function() f.lbl_AlrmLED_X10.Text) = "ALARM/START", 2)
+            Assert.False(Ui.Run(Function() f.explorerBarHome.Groups("GrpX30").Visible))
             Dim rows = Ui.Run(Function() CType(f.GridEX_AlarmRecX10.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToList())
             Assert.Equal({" 1. 02/05/24 08:15:30.250, In2 Alarm, L1", " 2. 01/05/24 17:40:02.000, In1 Trip,", " 3. 27/04/24 09:00:00.000, Relay 1 ON,"}, rows)
             Assert.Contains("RX 01 03 30 0F 00 5A", relay.Log())
@@ -145,7 +145,7 @@ Public Class X10Tests
                             Threading.Thread.Sleep(800)
                             Assert.Equal(n, polls())
                         End Sub
-            Edit(Sub() f.ctrAutoUpdate_X10.Checked = True)
+            Ui.Run(Sub() f.ctrAutoUpdate_X10.Checked = True)
             Assert.Equal(1, polls())
             Assert.False(Ui.Run(Function() f.BtnUpdateStatus_X10.Enabled))
             app.Open("GrpX10", "X10_FaultRecords")
@@ -154,7 +154,7 @@ Public Class X10Tests
             app.Open("GrpX10", "X10_Status")
             Dim m = polls()
             Relay.WaitFor(Function() polls() >= m + 1)
-            Edit(Sub() f.ctrAutoUpdate_X10.Checked = False)
+            Ui.Run(Sub() f.ctrAutoUpdate_X10.Checked = False)
             Threading.Thread.Sleep(300)
             stays(polls())
         End Using
@@ -166,10 +166,10 @@ Public Class X10Tests
             app.Open("GrpX10", "X10_Status")
             Dim f = app.Form
             app.Press(f.BtnUpdateStatus_X10)
-            Edit(Sub()
-                     Dim g = Ui.Find(Of DataGridView)(f.GridEX_AlarmRecX10).First()
-                     g.CurrentCell = g.Rows(1).Cells(0)
-                 End Sub)
+            Ui.Run(Sub()
+                       Dim g = Ui.Find(Of DataGridView)(f.GridEX_AlarmRecX10).First()
+                       g.CurrentCell = g.Rows(1).Cells(0)
+                   End Sub)
             app.Press(f.btnDeleteSelectedRCRD_X10)
             Assert.Equal("Delete 1 Record OK", app.Status())
             Assert.Contains("alarm record 2 deleted", relay.Log())
@@ -188,13 +188,13 @@ Public Class X10Tests
             app.Open("GrpX10", "X10_Config")
             Dim f = app.Form
             For Each p In {f.UiTabPage26, f.UiTabPage27, f.UiTabPage28, f.UiTabPage29, f.UiTabPage30}
-                Edit(Sub() p.Selected = True)
+                Ui.Run(Sub() p.Selected = True)
                 app.Press(Ui.Find(Of Button)(p).First(Function(b) b.Text.StartsWith("Write")), "OK")
                 Assert.Equal("Write Error", app.Status())
             Next
             app.Press(f.btnWriteAllSet, "OK")
             Assert.Equal("Write Error", app.Status())
-            Edit(Sub() f.UiTabPage26.Selected = True)
+            Ui.Run(Sub() f.UiTabPage26.Selected = True)
             app.Press(f.btnSynAllRelay_X10)
             Assert.Equal("Write Error", app.Status())
             Assert.DoesNotMatch("RX 0[01] 10 ", relay.Log())

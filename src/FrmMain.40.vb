@@ -343,6 +343,12 @@ Partial Public Class FrmMain
         to_Write_Window_settings("AutoUpdate")
     End Sub
 
+    Private Sub ctrAutoUpdateInterval_X10_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrAutoUpdateInterval_X10.ValueChanged
+        ' Seconds to milliseconds, as in ctrAutoUpdate_X10_CheckedChanged; the interval is saved.
+        TimerX10.Interval = ctrAutoUpdateInterval_X10.Value * 1000
+        to_Write_Window_settings("Interval")
+    End Sub
+
 
     Private Sub tsbExportToExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbExportToExcel.Click
 

@@ -133,8 +133,8 @@ Public Class X10Tests
         End Using
     End Sub
 
-    ' Auto Update polls while the status page is shown, stops on a records page and comes back with
-    ' the status page (the choice is kept in the registry); clearing the box stops it.
+    ' Auto Update polls while the status page is shown, at the interval set (kept in the registry),
+    ' stops on a records page and comes back with the status page; clearing the box stops it.
     <Fact>
     Public Sub AutoUpdatePollsOnlyOnTheStatusPage()
         Using relay As New Relay("x10"), app As New App()
@@ -148,6 +148,8 @@ Public Class X10Tests
             Ui.Run(Sub() f.ctrAutoUpdate_X10.Checked = True)
             Assert.Equal(1, polls())
             Assert.False(Ui.Run(Function() f.BtnUpdateStatus_X10.Enabled))
+            Ui.Run(Sub() f.ctrAutoUpdateInterval_X10.Value = 0.6D)
+            Assert.Equal(600, Ui.Run(Function() f.TimerX10.Interval))
             app.Open("GrpX10", "X10_FaultRecords")
             Threading.Thread.Sleep(300)
             stays(polls())
@@ -157,6 +159,9 @@ Public Class X10Tests
             Ui.Run(Sub() f.ctrAutoUpdate_X10.Checked = False)
             Threading.Thread.Sleep(300)
             stays(polls())
+            Dim key = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\Dorlaria\X-Series")
+            Assert.Equal(0.6F, CSng(key.GetValue("AutoUpdateInterval_X10")))
+            Ui.Run(Sub() f.ctrAutoUpdateInterval_X10.Value = 0.5D)
         End Using
     End Sub
 

@@ -11,6 +11,7 @@ Public Class X10Tests
             Dim f = app.Form
             Assert.Equal(30D, Ui.Run(Function() f.ctrLCDOnTime_X10.Value))
             Assert.Equal("24-hour", Ui.Run(Function() f.ctrTimeFormat_X10.Text))
+            Assert.Equal(Now.ToString("dd/MM/yyyy"), Ui.Run(Function() f.ctrReadDate_X10.Text))
             Assert.Equal("0.03", Ui.Run(Function() f.cboSensitivity_G1_P1_X10.Text))
             Assert.Equal("0.1", Ui.Run(Function() f.nudTimeDelay_G1_P1_X10.Text))
             Assert.Equal("0.30", Ui.Run(Function() f.cboSensitivity_G2_P2_X10.Text))

@@ -87,15 +87,14 @@ Partial Public Class FrmMain
         Dim count As Integer = 0
         Dim i As Integer
         Dim res As Boolean
-        ' Write access is checked before the port is opened here, which is the reverse of the
-        ' order used by the write buttons.
-        If gotWriteAccess() = False Then
-            Show_Status1("Write Error", 1)
-            Return
-        End If
+        ' The port is opened first, then write access is checked, as the write buttons do.
         If OpenSerialPort() = False Then
             Show_Status1("Write Error", 1)
             Exit Sub
+        End If
+        If gotWriteAccess() = False Then
+            Show_Status1("Write Error", 1)
+            Return
         End If
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -342,6 +341,12 @@ Partial Public Class FrmMain
         End If
         ' The new state is saved as a window setting.
         to_Write_Window_settings("AutoUpdate")
+    End Sub
+
+    Private Sub ctrAutoUpdateInterval_X10_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrAutoUpdateInterval_X10.ValueChanged
+        ' Seconds to milliseconds, as in ctrAutoUpdate_X10_CheckedChanged; the interval is saved.
+        TimerX10.Interval = ctrAutoUpdateInterval_X10.Value * 1000
+        to_Write_Window_settings("Interval")
     End Sub
 
 

@@ -470,6 +470,69 @@ WrongTarget:
         End If
     End Sub
 
+    Private Sub BtnUpdateStatus_X15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUpdateStatus_X15.Click
+        If ReEntry Then Exit Sub
+        ReadStatus_X15()
+    End Sub
+
+    ''' <summary>
+    ''' Remote EDM change from the X15 status page. The button is enabled as remote trip is
+    ''' (enabledStatusSetting) and the write goes through gotWriteAccess as the X15 writes do.
+    ''' The relay's EDM setting (0x0217) is read, and after the user confirms the other value is
+    ''' written as Configuration_to_Relay_X15 writes EDM; then the status is re-read.
+    ''' </summary>
+    Private Sub tsbRemoteEDM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbRemoteEDM.Click
+        Dim tx_data() As Byte
+        Dim i As Integer
+        Dim res As Integer = 0
+
+        If ReEntry Then Exit Sub
+        If OpenSerialPort() = False OrElse gotWriteAccess() = False Then GoTo WriteError
+
+        'Check if correct device/model
+        For i = 0 To 5
+            res = check_model_X15()
+            If res <> 0 Then Exit For
+        Next i
+        If res <> 1 Then GoTo WriteError
+
+        res = 0
+        For i = 0 To 5
+            tx_data = {RelayAddress, 3, 2, 23, 0, 1, 0, 0}
+            If SendSerialData(tx_data) = 1 Then
+                res = 1
+                EDM = rx_data(4)
+                Exit For
+            End If
+        Next i
+        If res = 0 Then GoTo WriteError
+
+        If MsgBox("Turn EDM " & If(EDM = 0, "on", "off") & "?", 257, "Confirm Remote EDM") <> MsgBoxResult.Ok Then Exit Sub
+        EDM = If(EDM = 0, 1, 0)
+
+        res = 0
+        For i = 0 To 10
+            ' One register at 2*256+23 = 535, EDM in its low byte.
+            tx_data = {RelayAddress, 16, 2, 23, 0, 1, 2, 0, EDM, 0, 0}
+            If SendSerialData(tx_data) = 1 Then
+                res = 1
+                Exit For
+            End If
+        Next i
+        If res = 0 Then GoTo WriteError
+
+        ReadStatus_X15()
+        Show_Status1("Remote EDM " & If(EDM = 0, "Off", "On") & " OK", 0)
+        Exit Sub
+
+WriteError:
+        If res = 2 Then
+            Show_Status1("Error! Wrong target relay!", 1)
+        Else
+            Show_Status1("Write Error", 1)
+        End If
+    End Sub
+
     Private Sub BtnUpdateStatus_X10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUpdateStatus_X10.Click
         ' This click is ignored while another serial operation is running.
         If ReEntry Then Exit Sub
@@ -485,6 +548,20 @@ WrongTarget:
                     Disble_buttons_X10()
                     Input_to_Relay_X10()
                     Enable_buttons_X10()
+                Else
+                    Show_Status1("Write Error", 1)
+                End If
+            End If
+        End If
+    End Sub
+
+    Private Sub btnWriteInputSet_X15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteInputSet_X15.Click
+        If (Confirm_write_setting("Input") = MsgBoxResult.Ok) Then
+            If (OpenSerialPort()) Then
+                If gotWriteAccess() Then
+                    Disble_buttons_X15()
+                    Input_to_Relay_X15()
+                    Enable_buttons_X15()
                 Else
                     Show_Status1("Write Error", 1)
                 End If
@@ -664,6 +741,11 @@ WriteError:
         ClearSelectedRq = 0
     End Sub
 
+    Private Sub btnDeleteSelectedRCRD_X15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteSelectedRCRD_X15.Click
+        ClearSelected_X15()
+        enabledAlarmButton_X15()
+    End Sub
+
     Private Sub ClearSelected_X15()
         Dim SerialMsg(7) As Byte
 
@@ -838,6 +920,10 @@ WriteError:
 
         bypass_auto_update = 0
         DeleteAllRcrdRq = 0
+    End Sub
+
+    Private Sub btnDeleteAllRCRD_X15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteAllRCRD_X15.Click
+        DeleteAllRCRD_X15()
     End Sub
 
     Private Sub DeleteAllRCRD_X15()

@@ -68,6 +68,62 @@ Partial Public Class FrmMain
         End If
     End Sub
 
+    Private Sub btnWriteConfSet_X15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteConfSet_X15.Click
+        If (Confirm_write_setting("Configuration") = MsgBoxResult.Ok) Then
+            If (OpenSerialPort()) Then
+                If gotWriteAccess() Then
+                    Disble_buttons_X15()
+                    Configuration_to_Relay_X15()
+                    Enable_buttons_X15()
+                Else
+                    Show_Status1("Write Error", 1)
+                End If
+            End If
+        End If
+    End Sub
+
+    Private Sub btnWriteProGrp1Set_X15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteProGrp1Set_X15.Click
+        If (Confirm_write_setting("Protection Group 1") = MsgBoxResult.Ok) Then
+            If (OpenSerialPort()) Then
+                If gotWriteAccess() Then
+                    Disble_buttons_X15()
+                    Protection_G1_to_Relay_X15()
+                    Enable_buttons_X15()
+                Else
+                    Show_Status1("Write Error", 1)
+                End If
+            End If
+        End If
+    End Sub
+
+    Private Sub btnWriteProGrp2Set_X15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteProGrp2Set_X15.Click
+        If (Confirm_write_setting("Protection Group 2") = MsgBoxResult.Ok) Then
+            If (OpenSerialPort()) Then
+                If gotWriteAccess() Then
+                    Disble_buttons_X15()
+                    Protection_G2_to_Relay_X15()
+                    Enable_buttons_X15()
+                Else
+                    Show_Status1("Write Error", 1)
+                End If
+            End If
+        End If
+    End Sub
+
+    Private Sub btnWriteOutputSet_X15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteOutputSet_X15.Click
+        If (Confirm_write_setting("Output") = MsgBoxResult.Ok) Then
+            If (OpenSerialPort()) Then
+                If gotWriteAccess() Then
+                    Disble_buttons_X15()
+                    Output_to_Relay_X15()
+                    Enable_buttons_X15()
+                Else
+                    Show_Status1("Write Error", 1)
+                End If
+            End If
+        End If
+    End Sub
+
     Private Sub ctrSynTime_X10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrSynTime_X10.CheckedChanged
         If (ctrSynTime_X10.Checked) Then
             SynTime = 1
@@ -157,6 +213,13 @@ Partial Public Class FrmMain
 
     End Sub
 
+    ''' <summary>
+    ''' The X15 sends the same broadcast, after the same write-access check, as the X10.
+    ''' </summary>
+    Private Sub btnSynAllRelay_X15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSynAllRelay_X15.Click
+        btnSynAllRelay_X10_Click(sender, e)
+    End Sub
+
 
     Private Sub ctrDateFormat_X10_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrDateFormat_X10.SelectedIndexChanged
         DateFormat = ctrDateFormat_X10.SelectedIndex
@@ -166,6 +229,24 @@ Partial Public Class FrmMain
     Private Sub ctrTimeFormat_X10_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrTimeFormat_X10.SelectedIndexChanged
         TimeFormat = ctrTimeFormat_X10.SelectedIndex
         show_date_time(ctrReadDate_X10, ctrReadTime_X10)
+    End Sub
+
+    Private Sub ctrDateFormat_X15_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrDateFormat_X15.SelectedIndexChanged
+        DateFormat = ctrDateFormat_X15.SelectedIndex
+        show_date_time(ctrReadDate_X15, ctrReadTime_X15)
+    End Sub
+
+    Private Sub ctrTimeFormat_X15_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrTimeFormat_X15.SelectedIndexChanged
+        TimeFormat = ctrTimeFormat_X15.SelectedIndex
+        show_date_time(ctrReadDate_X15, ctrReadTime_X15)
+    End Sub
+
+    ''' <summary>
+    ''' This handles both EDM buttons. The monitor rate applies only while EDM is enabled.
+    ''' </summary>
+    Private Sub ctrEDM_Enable_X15_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEDM_Enable_X15.CheckedChanged, ctrEDM_Disable_X15.CheckedChanged
+        ctrMonitorRate_X15.Enabled = ctrEDM_Enable_X15.Checked
+        Label275.Enabled = ctrEDM_Enable_X15.Checked
     End Sub
 
     ''' <summary>
@@ -341,6 +422,37 @@ Partial Public Class FrmMain
             AutoUpdate = 0
         End If
         ' The new state is saved as a window setting.
+        to_Write_Window_settings("AutoUpdate")
+    End Sub
+
+    Private Sub TimerX15_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerX15.Tick
+        If ClearSelectedRq Then
+            ClearSelected_X15()
+        End If
+
+        If DeleteAllRcrdRq Then
+            DeleteAllRCRD_X15()
+        End If
+
+        If bypass_auto_update = 0 Then
+            If ReEntry Then Exit Sub
+            ReadStatus_X15()
+        End If
+
+    End Sub
+
+    Private Sub ctrAutoUpdate_X15_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrAutoUpdate_X15.CheckedChanged
+        If (ctrAutoUpdate_X15.Checked) Then
+            TimerX15.Interval = ctrAutoUpdateInterval_X15.Value * 1000
+            TimerX15.Enabled = True
+            BtnUpdateStatus_X15.Enabled = False
+            ReadStatus_X15()
+            AutoUpdate = 1
+        Else
+            TimerX15.Enabled = False
+            BtnUpdateStatus_X15.Enabled = True
+            AutoUpdate = 0
+        End If
         to_Write_Window_settings("AutoUpdate")
     End Sub
 

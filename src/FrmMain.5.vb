@@ -283,15 +283,15 @@ Partial Public Class FrmMain
             AutoUpdate = CInt(ObjRegKey.GetValue("AutoUpdate_X15", 0))
             If AutoUpdate <> 0 Then
                 ctrAutoUpdate_X15.Checked = True
-                TimerX10.Enabled = True
+                TimerX15.Enabled = True
                 AutoUpdate = 1
             Else
                 ctrAutoUpdate_X15.Checked = False
-                TimerX10.Enabled = False
+                TimerX15.Enabled = False
                 AutoUpdate = 0
             End If
         End If
-        AutoUpdateInterval = CSng(ObjRegKey.GetValue("AutoUpdateInterval_X10", 0))
+        AutoUpdateInterval = CSng(ObjRegKey.GetValue("AutoUpdateInterval_X15", 0))
         ' Setting NumericUpDown.Value outside Minimum..Maximum throws, so an out-of-range value
         ' leaves the control as it was.
         If AutoUpdateInterval < CSng(ctrAutoUpdateInterval_X15.Minimum) Or AutoUpdateInterval > CSng(ctrAutoUpdateInterval_X15.Maximum) Then

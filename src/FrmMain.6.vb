@@ -704,7 +704,7 @@ errorExit:
             frame = {RelayAddress, 3, 2, 4, 0, 21, 0, 0}
             If SendSerialData(frame) = 1 Then
                 retRead = True
-                Comm_to_Set_Configuration_X15(ctrReadDate_X10, ctrReadTime_X10)
+                Comm_to_Set_Configuration_X15(ctrReadDate_X15, ctrReadTime_X15)
                 ' check value range of items
                 check_setting_limits_X15()
                 Exit For

@@ -214,10 +214,11 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' The X15 sends the same broadcast, after the same write-access check, as the X10.
+    ''' The X15 sends the same broadcast, after the same write-access check, as the X10. The port
+    ''' is opened first, as the write buttons do, so that the check can reach the relay.
     ''' </summary>
     Private Sub btnSynAllRelay_X15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSynAllRelay_X15.Click
-        btnSynAllRelay_X10_Click(sender, e)
+        If OpenSerialPort() Then btnSynAllRelay_X10_Click(sender, e)
     End Sub
 
 
@@ -961,12 +962,60 @@ WrongTarget:
         ctrAutoUpdate_MerCsELR.Checked = False
     End Sub
 
+    Private Sub Timer7_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer7.Tick
+        If ClearSelectedRq Then
+            ClearSelected_MerCsELR()
+        End If
+
+        If DeleteAllRcrdRq Then
+            DeleteAllRCRD_MerCsELR()
+        End If
+
+        If bypass_auto_update = 0 Then
+            If ReEntry Then Exit Sub
+            ReadStatus_MerCs_ELR()
+        End If
+
+    End Sub
+
+    Private Sub ctrAutoUpdate_MerCsELR_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrAutoUpdate_MerCsELR.CheckedChanged
+        If (ctrAutoUpdate_MerCsELR.Checked) Then
+            Timer7.Interval = ctrAutoUpdateInterval_MerCsELR.Value * 1000
+            Timer7.Enabled = True
+            BtnUpdateStatus_MerCs_ELR.Enabled = False
+            ReadStatus_MerCs_ELR()
+            AutoUpdate = 1
+        Else
+            Timer7.Enabled = False
+            BtnUpdateStatus_MerCs_ELR.Enabled = True
+            AutoUpdate = 0
+        End If
+        to_Write_Window_settings("AutoUpdate")
+    End Sub
+
     ''' <summary>
-    ''' Shows what Comm_to_Status_LanreBexELR left: the LEDs and the error bits of RlyStatus as
-    ''' Status_to_Display_X10 shows them, the relays, the leakage current, the Io and tlo setting
-    ''' codes, and the DIPSW bits as Show_RCRD_value_MerCsELR reads them.
+    ''' The ELR sends the same broadcast as the X15 (btnSynAllRelay_X15_Click).
+    ''' </summary>
+    Private Sub btnSynAllRelay_MerCsELR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSynAllRelay_MerCsELR.Click
+        If OpenSerialPort() Then btnSynAllRelay_X10_Click(sender, e)
+    End Sub
+
+    Private Sub btnDeleteSelectedRCRD_MerCsELR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteSelectedRCRD_MerCsELR.Click
+        ClearSelected_MerCsELR()
+    End Sub
+
+    Private Sub btnDeleteAllRCRD_MerCsELR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteAllRCRD_MerCsELR.Click
+        DeleteAllRCRD_MerCsELR()
+    End Sub
+
+    ''' <summary>
+    ''' Shows what Comm_to_Status_LanreBexELR left: the trip LED (hidden until the first read) and
+    ''' the error bits of RlyStatus as Status_to_Display_X10 shows them, the relays, the leakage
+    ''' current, the Io and tlo setting codes, and the DIPSW bits as Show_RCRD_value_MerCsELR reads
+    ''' them. No status word tells a ZCT trip, so lblZipTrip_MerCsELR is left as it is.
     ''' </summary>
     Private Sub Status_to_Display_MerCsELR()
+        lbl_TripLED_MerCsELR.Visible = True
         If (RlyLEDStatus And &H1UI) <> 0 Then
             lbl_TripLED_MerCsELR.Text = "TRIP"
             lbl_TripLED_MerCsELR.BackColor = Color.Red
@@ -979,8 +1028,7 @@ WrongTarget:
         in_out_disp(lbl_Rly2_MerCsELR, (OutputStatus And &H2UI) <> 0)
         in_out_disp(lblEEPROM_MerCsELR, (RlyStatus And &H1UI) <> 0)
         in_out_disp(lblRTCError_MerCsELR, (RlyStatus And &H8UI) <> 0)
-        in_out_disp(lblZipTrip_MerCsELR, (RlyLEDStatus And &H1UI) <> 0)
-        lbl_CurrLeakage_MerCsELR.Text = LeakageCurr
+        lbl_CurrLeakage_MerCsELR.Text = Display_Format_MerCsELR(LeakageCurr)
         lbl_I0_Setting_MerCs.Text = mapIo_MerCsELR(I0)
         lbl_TL0_Setting_MerCsELR.Text = maptlo_MerCsELR(tlo)
         lblContactMode_MerCsELR.Text = If((DIPSW_Setting And &H20) <> 0, "Fail Safe", "Non Fail Safe")

@@ -619,8 +619,9 @@ Partial Public Class FrmMain
         tsbRemoteTrip.Visible = True
         tsbRemoteTrip.Enabled = True
 
-        tsbRemoteEDM.Visible = True
-        tsbRemoteEDM.Enabled = True
+        ' Remote EDM is for the X15 status page only.
+        tsbRemoteEDM.Visible = UiTab1.TabPages("X15_Status").TabVisible
+        tsbRemoteEDM.Enabled = UiTab1.TabPages("X15_Status").TabVisible
 
         tsbLoad.Visible = False
         tsbLoad.Enabled = False
@@ -641,8 +642,7 @@ Partial Public Class FrmMain
                 disabled_X20_buttons()
             ElseIf UiTab1.TabPages("X15_Status").TabVisible Then
                 disabled_X15_buttons()
-                ' isX15 limits the remote EDM change to the X15 tab. For other tabs tsbRemoteEDM
-                ' stays enabled from above.
+                ' isX15 limits the remote EDM change to the X15 tab, the only one showing it.
                 isX15 = True
             ElseIf UiTab1.TabPages("X10_Status").TabVisible Then
                 disabled_X10_buttons()

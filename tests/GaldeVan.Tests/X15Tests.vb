@@ -105,15 +105,15 @@ Public Class X15Tests
     End Sub
 
     <Fact>
-    Public Sub WriteAllAndSyncClock()
+    Public Sub SyncClockAndWriteAll()
         Using relay As New Relay("x15"), app As New App("X15")
             app.Open("GrpX15", "X15_Config")
-            app.Press(app.Form.btnWriteAllSet, "OK")
-            Assert.Equal("Write OK", app.Status())
-            Assert.Contains("RX 01 10 02 75", relay.Log())
             app.Press(app.Form.btnSynAllRelay_X15)
             Assert.Equal("Synchronize date && time command sent", app.Status())
             Assert.Contains("RX 00 10 02 06 00 04 08", relay.Log())
+            app.Press(app.Form.btnWriteAllSet, "OK")
+            Assert.Equal("Write OK", app.Status())
+            Assert.Contains("RX 01 10 02 75", relay.Log())
         End Using
     End Sub
 

@@ -1,8 +1,15 @@
 ' The earth-leakage relay variant (argument LanreBex_ELR, stand-in elr): its status page (update,
 ' auto update, clock sync, alarm-record deletes, export), then a wrong and a silent relay.
 Public Class ElrTests
+    Implements IDisposable
 
     Private Shared ReadOnly Records As String = "--records " & Relay.Root & "/stubs/RelaySim/records.txt"
+    Private ReadOnly name As String = MyName
+
+    ' The ELR start renames the program (MyName, a global): the name is put back for the next test.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        MyName = name
+    End Sub
 
     Private Shared Function Open(ByVal app As App) As App
         app.Open("GrpMerCsELR", "MerCs_ELR_Status")

@@ -68,6 +68,62 @@ Partial Public Class FrmMain
         End If
     End Sub
 
+    Private Sub btnWriteConfSet_X15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteConfSet_X15.Click
+        If (Confirm_write_setting("Configuration") = MsgBoxResult.Ok) Then
+            If (OpenSerialPort()) Then
+                If gotWriteAccess() Then
+                    Disble_buttons_X15()
+                    Configuration_to_Relay_X15()
+                    Enable_buttons_X15()
+                Else
+                    Show_Status1("Write Error", 1)
+                End If
+            End If
+        End If
+    End Sub
+
+    Private Sub btnWriteProGrp1Set_X15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteProGrp1Set_X15.Click
+        If (Confirm_write_setting("Protection Group 1") = MsgBoxResult.Ok) Then
+            If (OpenSerialPort()) Then
+                If gotWriteAccess() Then
+                    Disble_buttons_X15()
+                    Protection_G1_to_Relay_X15()
+                    Enable_buttons_X15()
+                Else
+                    Show_Status1("Write Error", 1)
+                End If
+            End If
+        End If
+    End Sub
+
+    Private Sub btnWriteProGrp2Set_X15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteProGrp2Set_X15.Click
+        If (Confirm_write_setting("Protection Group 2") = MsgBoxResult.Ok) Then
+            If (OpenSerialPort()) Then
+                If gotWriteAccess() Then
+                    Disble_buttons_X15()
+                    Protection_G2_to_Relay_X15()
+                    Enable_buttons_X15()
+                Else
+                    Show_Status1("Write Error", 1)
+                End If
+            End If
+        End If
+    End Sub
+
+    Private Sub btnWriteOutputSet_X15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteOutputSet_X15.Click
+        If (Confirm_write_setting("Output") = MsgBoxResult.Ok) Then
+            If (OpenSerialPort()) Then
+                If gotWriteAccess() Then
+                    Disble_buttons_X15()
+                    Output_to_Relay_X15()
+                    Enable_buttons_X15()
+                Else
+                    Show_Status1("Write Error", 1)
+                End If
+            End If
+        End If
+    End Sub
+
     Private Sub ctrSynTime_X10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrSynTime_X10.CheckedChanged
         If (ctrSynTime_X10.Checked) Then
             SynTime = 1
@@ -156,6 +212,14 @@ Partial Public Class FrmMain
 
     End Sub
 
+    ''' <summary>
+    ''' The X15 sends the same broadcast, after the same write-access check, as the X10. The port
+    ''' is opened first, as the write buttons do, so that the check can reach the relay.
+    ''' </summary>
+    Private Sub btnSynAllRelay_X15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSynAllRelay_X15.Click
+        If OpenSerialPort() Then btnSynAllRelay_X10_Click(sender, e)
+    End Sub
+
 
     Private Sub ctrDateFormat_X10_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrDateFormat_X10.SelectedIndexChanged
         DateFormat = ctrDateFormat_X10.SelectedIndex
@@ -165,6 +229,24 @@ Partial Public Class FrmMain
     Private Sub ctrTimeFormat_X10_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrTimeFormat_X10.SelectedIndexChanged
         TimeFormat = ctrTimeFormat_X10.SelectedIndex
         show_date_time(ctrReadDate_X10, ctrReadTime_X10)
+    End Sub
+
+    Private Sub ctrDateFormat_X15_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrDateFormat_X15.SelectedIndexChanged
+        DateFormat = ctrDateFormat_X15.SelectedIndex
+        show_date_time(ctrReadDate_X15, ctrReadTime_X15)
+    End Sub
+
+    Private Sub ctrTimeFormat_X15_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrTimeFormat_X15.SelectedIndexChanged
+        TimeFormat = ctrTimeFormat_X15.SelectedIndex
+        show_date_time(ctrReadDate_X15, ctrReadTime_X15)
+    End Sub
+
+    ''' <summary>
+    ''' This handles both EDM buttons. The monitor rate applies only while EDM is enabled.
+    ''' </summary>
+    Private Sub ctrEDM_Enable_X15_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrEDM_Enable_X15.CheckedChanged, ctrEDM_Disable_X15.CheckedChanged
+        ctrMonitorRate_X15.Enabled = ctrEDM_Enable_X15.Checked
+        Label275.Enabled = ctrEDM_Enable_X15.Checked
     End Sub
 
     ''' <summary>
@@ -347,6 +429,37 @@ Partial Public Class FrmMain
         ' Seconds to milliseconds, as in ctrAutoUpdate_X10_CheckedChanged; the interval is saved.
         TimerX10.Interval = ctrAutoUpdateInterval_X10.Value * 1000
         to_Write_Window_settings("Interval")
+    End Sub
+
+    Private Sub TimerX15_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerX15.Tick
+        If ClearSelectedRq Then
+            ClearSelected_X15()
+        End If
+
+        If DeleteAllRcrdRq Then
+            DeleteAllRCRD_X15()
+        End If
+
+        If bypass_auto_update = 0 Then
+            If ReEntry Then Exit Sub
+            ReadStatus_X15()
+        End If
+
+    End Sub
+
+    Private Sub ctrAutoUpdate_X15_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrAutoUpdate_X15.CheckedChanged
+        If (ctrAutoUpdate_X15.Checked) Then
+            TimerX15.Interval = ctrAutoUpdateInterval_X15.Value * 1000
+            TimerX15.Enabled = True
+            BtnUpdateStatus_X15.Enabled = False
+            ReadStatus_X15()
+            AutoUpdate = 1
+        Else
+            TimerX15.Enabled = False
+            BtnUpdateStatus_X15.Enabled = True
+            AutoUpdate = 0
+        End If
+        to_Write_Window_settings("AutoUpdate")
     End Sub
 
 
@@ -873,12 +986,60 @@ WrongTarget:
         ctrAutoUpdate_MerCsELR.Checked = False
     End Sub
 
+    Private Sub Timer7_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer7.Tick
+        If ClearSelectedRq Then
+            ClearSelected_MerCsELR()
+        End If
+
+        If DeleteAllRcrdRq Then
+            DeleteAllRCRD_MerCsELR()
+        End If
+
+        If bypass_auto_update = 0 Then
+            If ReEntry Then Exit Sub
+            ReadStatus_MerCs_ELR()
+        End If
+
+    End Sub
+
+    Private Sub ctrAutoUpdate_MerCsELR_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrAutoUpdate_MerCsELR.CheckedChanged
+        If (ctrAutoUpdate_MerCsELR.Checked) Then
+            Timer7.Interval = ctrAutoUpdateInterval_MerCsELR.Value * 1000
+            Timer7.Enabled = True
+            BtnUpdateStatus_MerCs_ELR.Enabled = False
+            ReadStatus_MerCs_ELR()
+            AutoUpdate = 1
+        Else
+            Timer7.Enabled = False
+            BtnUpdateStatus_MerCs_ELR.Enabled = True
+            AutoUpdate = 0
+        End If
+        to_Write_Window_settings("AutoUpdate")
+    End Sub
+
     ''' <summary>
-    ''' Shows what Comm_to_Status_LanreBexELR left: the LEDs and the error bits of RlyStatus as
-    ''' Status_to_Display_X10 shows them, the relays, the leakage current, the Io and tlo setting
-    ''' codes, and the DIPSW bits as Show_RCRD_value_MerCsELR reads them.
+    ''' The ELR sends the same broadcast as the X15 (btnSynAllRelay_X15_Click).
+    ''' </summary>
+    Private Sub btnSynAllRelay_MerCsELR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSynAllRelay_MerCsELR.Click
+        If OpenSerialPort() Then btnSynAllRelay_X10_Click(sender, e)
+    End Sub
+
+    Private Sub btnDeleteSelectedRCRD_MerCsELR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteSelectedRCRD_MerCsELR.Click
+        ClearSelected_MerCsELR()
+    End Sub
+
+    Private Sub btnDeleteAllRCRD_MerCsELR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteAllRCRD_MerCsELR.Click
+        DeleteAllRCRD_MerCsELR()
+    End Sub
+
+    ''' <summary>
+    ''' Shows what Comm_to_Status_LanreBexELR left: the trip LED (hidden until the first read) and
+    ''' the error bits of RlyStatus as Status_to_Display_X10 shows them, the relays, the leakage
+    ''' current, the Io and tlo setting codes, and the DIPSW bits as Show_RCRD_value_MerCsELR reads
+    ''' them. No status word tells a ZCT trip, so lblZipTrip_MerCsELR is left as it is.
     ''' </summary>
     Private Sub Status_to_Display_MerCsELR()
+        lbl_TripLED_MerCsELR.Visible = True
         If (RlyLEDStatus And &H1UI) <> 0 Then
             lbl_TripLED_MerCsELR.Text = "TRIP"
             lbl_TripLED_MerCsELR.BackColor = Color.Red
@@ -891,8 +1052,7 @@ WrongTarget:
         in_out_disp(lbl_Rly2_MerCsELR, (OutputStatus And &H2UI) <> 0)
         in_out_disp(lblEEPROM_MerCsELR, (RlyStatus And &H1UI) <> 0)
         in_out_disp(lblRTCError_MerCsELR, (RlyStatus And &H8UI) <> 0)
-        in_out_disp(lblZipTrip_MerCsELR, (RlyLEDStatus And &H1UI) <> 0)
-        lbl_CurrLeakage_MerCsELR.Text = LeakageCurr
+        lbl_CurrLeakage_MerCsELR.Text = Display_Format_MerCsELR(LeakageCurr)
         lbl_I0_Setting_MerCs.Text = mapIo_MerCsELR(I0)
         lbl_TL0_Setting_MerCsELR.Text = maptlo_MerCsELR(tlo)
         lblContactMode_MerCsELR.Text = If((DIPSW_Setting And &H20) <> 0, "Fail Safe", "Non Fail Safe")

@@ -12,7 +12,7 @@ Public Class FrmPswdChangeUser
         Enabled_disabled_OK()
     End Sub
 
-    Private Sub TextBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtConfirmNewPwd.TextChanged
         Enabled_disabled_OK()
     End Sub
     Private Sub Enabled_disabled_OK()

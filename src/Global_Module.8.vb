@@ -316,7 +316,7 @@ Partial Module Global_Module
 
         If temp_reg IsNot Nothing Then
             Try
-                getdata = DirectCast(temp_reg.GetValue("shell", False), Byte())
+                getdata = DirectCast(temp_reg.GetValue("Shell", False), Byte())
                 For f = 0 To getdata.Length - 1
                     result = result & CStr(Chr(getdata(f)))
                 Next

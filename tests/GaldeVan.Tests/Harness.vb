@@ -200,3 +200,53 @@ Public Class App
                End Sub)
     End Sub
 End Class
+
+' Modal forms other than message boxes and file dialogs (a login or password dialog).
+Public Module UiDialogs
+    ' Set up before the click that shows it: acts on the next visible modal form of type T, on the
+    ' UI thread, without waiting for the act (it may open further dialogs). Ui.Press answers the
+    ' message boxes meanwhile.
+    Public Sub Dialog(Of T As Form)(ByVal act As Action(Of T))
+        Dim waiter As New Thread(Sub()
+                                     Dim f As T = Nothing
+                                     Try
+                                         Relay.WaitFor(Function()
+                                                           f = Ui.Run(Function() Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso x.Modal))
+                                                           Return f IsNot Nothing
+                                                       End Function)
+                                     Catch ex As TimeoutException
+                                         Exit Sub
+                                     End Try
+                                     Ui.Run(Sub() f.BeginInvoke(New Action(Sub() act(f))))
+                                 End Sub)
+        waiter.IsBackground = True
+        waiter.Start()
+    End Sub
+
+    ' A key pressed in a control, as its KeyDown handlers see it.
+    Public Sub Key(ByVal c As Control, ByVal k As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New KeyEventArgs(k)})
+    End Sub
+End Module
+
+' FrmMain started as Program starts it with a master password stored: keys password into the login
+' dialog (PswdEnter) and presses Enter, answering the boxes that follow (their texts in Texts).
+Partial Public Class App
+    Public Texts As List(Of String)
+    Public Prompted As Boolean
+
+    Public Sub New(ByVal modelArg As String, ByVal password As String, ByVal ParamArray answers() As String)
+        Form = Ui.Run(Function()
+                          X10_Model = 0 : X15_Model = 0 : MK1000L_Model = 0
+                          LanreBex_MK1000L_Model = 0 : LanreBex_ELR_Model = 0 : MK2200L_Model = 0
+                          Program.SetModel(modelArg)
+                          Return New FrmMain()
+                      End Function)
+        Dialog(Of PswdEnter)(Sub(d)
+                                 Prompted = True
+                                 d.TextBox1.Text = password
+                                 Key(d.TextBox1, Keys.Enter)
+                             End Sub)
+        Texts = Ui.Press(Sub() Form.Show(), answers)
+    End Sub
+End Class

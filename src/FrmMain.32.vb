@@ -406,7 +406,7 @@ Err:
                     ' 60 or more, the DateTime constructor throws, and the Catch drops the record.
                     second = CInt((RCRD_mSecond(i) - 499.5) / 1000)
                     f_dat = New DateTime(RCRD_Year(i) + 2000, RCRD_Month(i), RCRD_Day(i), RCRD_Hour(i), RCRD_Minute(i), second, RCRD_mSecond(i) - (second * 1000))
-                    temp1 = temp1 & f_dat.ToString("dd/MM/yy HH:mm:ss.fff") + ", "
+                    temp1 = temp1 & f_dat.ToString("dd/MM/yy HH:mm:ss.fff") + ", " + Get_RcdCode(i)
 
                     Table.Rows.Add(temp1)
 

@@ -201,8 +201,8 @@ Partial Public Class FrmMain
                                 Dim t3 As String = " " & Get_Group(x)
                                 Dim t4 As String = " " & Get_Freq(x) & "Hz"
                                 Dim t5 As String = " " & Get_Curr(x)
-                                Dim t6 As String = CStr(RCRD_Sensitivity(x)) & "A"
-                                Dim t7 As String = CStr(RCRD_TripCurr(x)) & "A"
+                                Dim t6 As String = CStr(RCRD_Sensitivity(x)) & "mA"
+                                Dim t7 As String = CStr(RCRD_TripCurr(x)) & "mA"
 
                                 ' This is the same end-of-list rule as the event table, keyed on
                                 ' the day. At x = 250 it reads index 251.
@@ -244,8 +244,8 @@ Partial Public Class FrmMain
                                 a = a & " " & Get_Group(x)
                                 a = a & " " & Get_Freq(x) & "Hz"
                                 a = a & " " & Get_Curr(x)
-                                a = a & CStr(RCRD_Sensitivity(x)) & "A"
-                                a = a & CStr(RCRD_TripCurr(x)) & "A"
+                                a = a & ", " & CStr(RCRD_Sensitivity(x)) & "mA"
+                                a = a & ", " & CStr(RCRD_TripCurr(x)) & "mA"
                                 sw.WriteLine(a)
                             Catch ex As Exception
 

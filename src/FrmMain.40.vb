@@ -640,7 +640,7 @@ Partial Public Class FrmMain
     ''' </summary>
     ''' <param name="sender"></param>
     ''' <param name="e">Event Arguments. In e.Row you can access Row object and define custom cell value,</param>
-    Private Sub GridEX1_FormattingRow(sender As System.Object, e As Janus.Windows.GridEX.RowLoadEventArgs)
+    Private Sub GridEX1_FormattingRow(sender As System.Object, e As Janus.Windows.GridEX.RowLoadEventArgs) Handles GridEX1.FormattingRow
         If (e.Row.RowType = RowType.Record) Then
             ' The full record text is copied to the tooltip so long lines can be read without
             ' widening the column.

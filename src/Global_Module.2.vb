@@ -256,7 +256,7 @@ Partial Module Global_Module
 
         ' If the Excel.Application CurVer key exists, the export goes straight to Excel. Otherwise
         ' the user is offered a file export instead.
-        testKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey("\Excel.Application\CurVer", False)
+        testKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey("Excel.Application\CurVer", False)
         If testKey Is Nothing Then
             If MessageBox.Show("No Microsoft Excel installed on your computer. Do you want to save it to a file?", _
                     "Write registry", _

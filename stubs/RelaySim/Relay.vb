@@ -12,6 +12,7 @@
 '     fault, ocef models    type group source threshold value il1 il2 il3 i0   (value, currents: A x100)
 '     fault, x10/x15        rcdcode group freq curr sensitivity_mA timedelay_ms tripcurrent_mA
 '     fault, elr            value_mA
+'   KIND[@MODELS] -    an empty slot (all zero), e.g. "event -"
 '   The first line of a kind is record 1 (slot 0). Records made at run time (remote trip) become record 1.
 Public Class Relay
     Private Class Rec
@@ -276,7 +277,7 @@ Public Class Relay
         Dim w As New List(Of Integer)
         Dim i = idx
         While w.Count < qty
-            w.AddRange(If(i < list.Count, Encode(hi, list(i)), New Integer(size - 1) {}))
+            w.AddRange(If(i < list.Count AndAlso list(i) IsNot Nothing, Encode(hi, list(i)), New Integer(size - 1) {}))
             i += 1
         End While
         Return w.Take(qty).ToArray()
@@ -308,15 +309,20 @@ Public Class Relay
                 Dim kind = p(0).ToLowerInvariant(), models = ""
                 If kind.Contains("@") Then models = kind.Substring(kind.IndexOf("@"c) + 1) : kind = kind.Substring(0, kind.IndexOf("@"c))
                 If models <> "" AndAlso Not models.Split(","c).Any(Function(m) m = Model OrElse (m = "ocef" AndAlso Family = "ocef")) Then Continue For
+                Dim list = If(kind = "alarm", Alarms, If(kind = "event", Events, If(kind = "fault", FaultRecs, Nothing)))
+                If list Is Nothing Then Throw New FormatException("unknown kind " & kind)
+                Dim cap = If(kind = "alarm", 30, If(kind = "event", 250, 50))
+                If p(1) = "-" Then
+                    If list.Count < cap Then list.Add(Nothing)
+                    Continue For
+                End If
                 Dim t = DateTime.ParseExact(p(1) & " " & p(2), {"yyyy-MM-dd HH:mm:ss", "yyyy-MM-dd HH:mm:ss.fff"},
                                             CultureInfo.InvariantCulture, DateTimeStyles.None)
                 Dim f(8) As Integer
                 For i = 3 To Math.Min(p.Length - 1, 11)
                     f(i - 3) = If(p(i).StartsWith("0x"), Convert.ToInt32(p(i).Substring(2), 16), Integer.Parse(p(i)))
                 Next
-                Dim list = If(kind = "alarm", Alarms, If(kind = "event", Events, If(kind = "fault", FaultRecs, Nothing)))
-                If list Is Nothing Then Throw New FormatException("unknown kind " & kind)
-                If list.Count < If(kind = "alarm", 30, If(kind = "event", 250, 50)) Then list.Add(New Rec With {.T = t, .F = f})
+                If list.Count < cap Then list.Add(New Rec With {.T = t, .F = f})
             Catch ex As Exception When Not TypeOf ex Is IOException
                 Throw New FormatException(String.Format("{0}:{1}: {2}", path, n, ex.Message))
             End Try

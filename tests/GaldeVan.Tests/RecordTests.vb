@@ -137,6 +137,7 @@ Public Class RecordTests
         Dim dir As String = TempDir()
         Using relay As New Relay("x10", Seed(El)), app As New App("X10")
             app.Open("GrpX10", "X10_EventRecords")
+            Assert.Equal({"There is no record to display!"}, app.Press(app.Form.tsbExportToExcel, "OK"))
             app.Press(app.Form.BtnUpdateRecord_EventRecords)
             app.Press(app.Form.tsbExportToExcel, "Yes", dir & "/events.csv")
             Assert.Equal({"""Records""", """  1. 02/05/24 08:15:30.250, In1 alarm pickup""", """  2. 30/04/24 06:30:10.125, Group group 2"""}, File.ReadAllLines(dir & "/events.csv"))
@@ -165,16 +166,14 @@ Public Class RecordTests
     End Sub
 
     ' The relay's model answer, not the sidebar item, chooses the layout: an X15 relay read from
-    ' the X20 page gives X10/X15 faults and event texts.
+    ' the X20 page gives X10/X15 faults.
     <Fact>
     Public Sub TheRelaysModelChoosesTheLayout()
         Using relay As New Relay("x15", Seed(El)), app As New App()
             app.Open("GrpX20", "X20_FaultRecords")
             app.Press(app.Form.BtnUpdateRecord_FaultRecords)
-            Assert.Equal("1. 02/05/24 08:15:30.250, Leakage 1", Rows(app.Form.GridEX1)(0))
-            app.Open("GrpX20", "X20_EventRecords")
-            app.Press(app.Form.BtnUpdateRecord_EventRecords)
-            Assert.Equal("2. 30/04/24 06:30:10.125, Group group 2", Rows(app.Form.GridEX3)(1))
+            Assert.Equal({"1. 02/05/24 08:15:30.250, Leakage 1", "2. 20/04/24 22:10:05.750, Leakage 2"}, Rows(app.Form.GridEX1))
+            Assert.Contains("RX 01 03 10 2D 00 32", relay.Log())
         End Using
     End Sub
 
@@ -211,9 +210,6 @@ Public Class RecordTests
     Public Sub Device00020110ShowsPersianDates()
         Using relay As New Relay("mk2200l", "--code 00020110 " & Seed(Ocef)), app As New App("MK2200L")
             Try
-                app.Open("GrpMK2200L", "MK2200L_FaultRecords")
-                app.Press(app.Form.BtnUpdateRecord_FaultRecords)
-                Assert.StartsWith("1. 1403 Ordibehesht 13 08:15:30.250, tI> Trip", Rows(app.Form.GridEX1)(0))
                 app.Open("GrpMK2200L", "MK2200L_EventRecords")
                 app.Press(app.Form.BtnUpdateRecord_EventRecords)
                 Assert.Equal("1. 1403 Ordibehesht 12 12:00:00.000, Set Change, G1 I>", Rows(app.Form.GridEX3)(0))

@@ -246,6 +246,8 @@ Exit_Thml_X20:
         Dim sec As Integer
         Dim timeVal1 As DateTime
 
+        ' A click that arrives while the model query below is on the line leaves the row to it.
+        If ReEntry <> 0 Then Exit Sub
         Dim tbl As New DataTable
 
         tbl.Clear()

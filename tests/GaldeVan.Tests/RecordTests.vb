@@ -1,6 +1,7 @@
 ' The Fault Records and Event Records pages of each model against the relay stand-in seeded with
 ' records: Update Now, the fault detail, export to RTF/TXT and to Excel, and the rules they rest on.
 Imports System.IO
+Imports System.Reflection
 
 Public Class RecordTests
 
@@ -27,10 +28,13 @@ Public Class RecordTests
         Return Ui.Run(Function() CType(grid.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0)).Trim()).ToArray())
     End Function
 
-    ' Clicks row n of a grid, as the user does.
+    ' Clicks row n of a grid, as the user does: the press selects the row, and the click that
+    ' follows is handled as soon as the program lets messages run.
     Private Shared Sub ClickRow(ByVal grid As Control, ByVal n As Integer)
         Ui.Run(Sub()
                    Dim g As DataGridView = CType(grid.Controls(0), DataGridView)
+                   Dim click As MethodInfo = GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance)
+                   g.BeginInvoke(New Action(Sub() click.Invoke(g, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})))
                    g.CurrentCell = g.Rows(n).Cells(0)
                End Sub)
     End Sub

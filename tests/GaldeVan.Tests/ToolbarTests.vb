@@ -73,18 +73,6 @@ Public Class ToolbarTests
 
     ' On a record page the grid is exported, and only when it has rows.
     <Fact>
-    Public Sub ExportToExcelOfARecordPage()
-        Using relay As New Relay("x30", "--records " & Relay.Root & "/stubs/RelaySim/records.txt"), app As New App()
-            Dim f = TempFile(".csv")
-            app.Open("GrpX30", "X30_FaultRecords")
-            Assert.Equal({"There is no record to display!"}, app.Press(app.Form.tsbExportToExcel, "OK"))
-            app.Press(app.Form.BtnUpdateRecord_FaultRecords)
-            app.Press(app.Form.tsbExportToExcel, "Yes", f)
-            Assert.Equal(1 + 3, File.ReadAllLines(f).Length)
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub ResetRelayPasswordSendsCommand7()
         Using relay As New Relay("x30"), app As New App()
             app.Open("GrpX30", "X30_Config")

@@ -34,6 +34,7 @@ Partial Public Class FrmMain
     Private ef_low_thres_adj_X20_G1, ef_low_tms_adj_X20_G1, ef_low_dly_adj_X20_G1, ef_high_thres_adj_X20_G1, ef_high_dly_adj_X20_G1, ef_low_thres_adj_X20_G2 As Single
     Private last_val_ctrIp2AuxTimer_X30, last_val_ctrIp2TCSDly_X30, last_val_ctrOp2CBFP_Dly_X30, last_val_ctrOp3CBFP_Dly_X30 As Single
     Private last_val_ctrOp4CBFP_Dly_X30, last_val_ctrECTPri_X20, last_val_ctrCLPUDelay_X20 As Single
+    Private pre_ThmlThreshold_G2, pre_Thml_Alrm_G2, pre_Ip1AuxTimer, pre_Ip1TCSDly, pre_Ip2AuxTimer, pre_Ip2TCSDly As Single
 
 #End Region
 

@@ -363,7 +363,12 @@ show_err:
     End Sub
 
     Private Sub ctrSynTime_MK2200L_CheckedChanged(sender As Object, e As EventArgs) Handles ctrSynTime_MK2200L.CheckedChanged
-
+        If ctrSynTime_MK2200L.Checked = True Then
+            SynTime = 1
+        Else
+            SynTime = 0
+        End If
+        Write_Window_settings()
     End Sub
     ''' <summary>
     ''' Only the four listed tabs write anything. The MK2200L tab's choice is stored under the _X60

@@ -430,6 +430,44 @@ Write_error:
     End Function
 
     '=================================  Grp 2
+    Private Sub ctrThmlYes_G2_MK2200L_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrThmlYes_G2_MK2200L.CheckedChanged
+        ' As group 1: the thermal inputs and their labels follow the checkbox, and keep their values.
+        lblTheta6_1Grp2.Enabled = ctrThmlYes_G2_MK2200L.Checked
+        lblThreshold6Grp2.Enabled = ctrThmlYes_G2_MK2200L.Checked
+        ctrThmlThreshold_G2_MK2200L.Enabled = ctrThmlYes_G2_MK2200L.Checked
+        lbl_xln6Grp2.Enabled = ctrThmlYes_G2_MK2200L.Checked
+        lbl_T6Grp2.Enabled = ctrThmlYes_G2_MK2200L.Checked
+        lblTheta6_2Grp2.Enabled = ctrThmlYes_G2_MK2200L.Checked
+        ctrThml_T_G2_MK2200L.Enabled = ctrThmlYes_G2_MK2200L.Checked
+        lblMin6Grp2.Enabled = ctrThmlYes_G2_MK2200L.Checked
+        lbl_k6Grp2.Enabled = ctrThmlYes_G2_MK2200L.Checked
+        ctrThml_k_G2_MK2200L.Enabled = ctrThmlYes_G2_MK2200L.Checked
+        lblTheta6_3Grp2_MK2200L.Enabled = ctrThmlYes_G2_MK2200L.Checked
+        lblTrip6Grp2.Enabled = ctrThmlYes_G2_MK2200L.Checked
+        ctrThml_Trip_G2_MK2200L.Enabled = ctrThmlYes_G2_MK2200L.Checked
+        lblPercentage6_1Grp2_MK2200L.Enabled = ctrThmlYes_G2_MK2200L.Checked
+        lblTheta6_4Grp2_MK2200L.Enabled = ctrThmlYes_G2_MK2200L.Checked
+        lblAlarm6Grp2.Enabled = ctrThmlYes_G2_MK2200L.Checked
+        ctrThml_Alrm_G2_MK2200L.Enabled = ctrThmlYes_G2_MK2200L.Checked
+        lblPersentage6_2Grp2_MK2200L.Enabled = ctrThmlYes_G2_MK2200L.Checked
+    End Sub
+
+    Private Sub ctrThmlThreshold_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrThmlThreshold_G2_MK2200L.ValueChanged
+        VarStep(pre_ThmlThreshold_G2, ctrThmlThreshold_G2_MK2200L.Value, ctrThmlThreshold_G2_MK2200L.Increment)
+        ctrThmlThreshold_G2_MK2200L.DecimalPlaces = DecimalPoint(ctrThmlThreshold_G2_MK2200L.Value)
+        pre_ThmlThreshold_G2 = ctrThmlThreshold_G2_MK2200L.Value
+    End Sub
+
+    Private Sub ctrThmlThreshold_G2_MK2200L_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ctrThmlThreshold_G2_MK2200L.KeyPress
+        key_pressed = 1
+    End Sub
+
+    Private Sub ctrThml_Alrm_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrThml_Alrm_G2_MK2200L.ValueChanged
+        VarStep(pre_Thml_Alrm_G2, ctrThml_Alrm_G2_MK2200L.Value, ctrThml_Alrm_G2_MK2200L.Increment)
+        ctrThml_Alrm_G2_MK2200L.DecimalPlaces = DecimalPoint(ctrThml_Alrm_G2_MK2200L.Value)
+        pre_Thml_Alrm_G2 = ctrThml_Alrm_G2_MK2200L.Value
+    End Sub
+
     Private Sub ctrILowThreshold_G2_MK2200L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrILowThreshold_G2_MK2200L.ValueChanged
         ' Same order as the group 1 handlers: VarStep, then decimal places, then the stored
         ' previous value.

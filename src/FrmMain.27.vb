@@ -10,6 +10,77 @@ Imports System.Math
 Partial Public Class FrmMain
 
 #Region "PROCESS FUNCTION"
+    ' Relay 2 lays out as relay 3 (below), control for control.
+    Private Sub ctrOp2Func_MK2200L_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrOp2Func_MK2200L.SelectedIndexChanged
+        Select Case ctrOp2Func_MK2200L.SelectedIndex
+            Case 0
+                ctrOp2_Invisible_all_MK2200L()
+                GrpBoxRelay2_MK2200L.Height = lblFunRly2_MK2200L.Location.Y + 40
+            Case 1
+                Call ctrOp2_Invisible_all_MK2200L()
+                ctrOp2Aux1_MK2200L.Text = "Aux 1 (Alarm)"
+                ctrOp2Aux2_MK2200L.Text = "Aux 2 (Alarm)"
+                ctrOp2Thml_MK2200L.Text = "Thermal OL (Alarm)"
+                Call ctrOp2_Visible_some_MK2200L()
+                ctrOp2TCS_MK2200L.Visible = True
+                ctrOp2TCS_MK2200L.Location = New System.Drawing.Point(20, 271)
+                ctrOp2Dmd_MK2200L.Visible = True
+                ctrOp2Dmd_MK2200L.Location = New System.Drawing.Point(20, 290)
+                GrpBoxRelay2_MK2200L.Height = ctrOp2Dmd_MK2200L.Location.Y + 40
+            Case 2
+                Call ctrOp2_Invisible_all_MK2200L()
+                ctrOp2Aux1_MK2200L.Text = "Aux 1"
+                ctrOp2Aux2_MK2200L.Text = "Aux 2"
+                ctrOp2Thml_MK2200L.Text = "Thermal OL"
+                Call ctrOp2_Visible_some_MK2200L()
+                ctrOp2Control_MK2200L.Visible = True
+                GrpBoxRelay2_MK2200L.Height = ctrOp2Control_MK2200L.Location.Y + 40
+            Case 3
+                Call ctrOp2_Invisible_all_MK2200L()
+                lblResetRly2_MK2200L.Visible = True
+                lblDelayRly2_MK2200L.Location = New System.Drawing.Point(16, 119)
+                ctrOp2Rst_MK2200L.Visible = True
+                lblDelayRly2_MK2200L.Visible = True
+                ctrOp2CBFP_Dly_MK2200L.Visible = True
+                ctrOp2CBFP_Dly_MK2200L.Location = New System.Drawing.Point(90, 119)
+                lblSecRly2_MK2200L.Visible = True
+                ctrOp2CBFP_InclAux_MK2200L.Visible = True
+                ctrOp2CBFP_InclAux_MK2200L.Location = New System.Drawing.Point(16, 150)
+                GrpBoxRelay2_MK2200L.Height = ctrOp2CBFP_InclAux_MK2200L.Location.Y + 40
+        End Select
+    End Sub
+    Private Sub ctrOp2_Invisible_all_MK2200L()
+        lblResetRly2_MK2200L.Visible = False
+        ctrOp2Rst_MK2200L.Visible = False
+        ctrOp2ILow_MK2200L.Visible = False
+        ctrOp2IHigh_MK2200L.Visible = False
+        ctrOp2IxHigh_MK2200L.Visible = False
+        ctrOp2EFLow_MK2200L.Visible = False
+        ctrOp2EFHigh_MK2200L.Visible = False
+        ctrOp2Thml_MK2200L.Visible = False
+        ctrOp2Aux1_MK2200L.Visible = False
+        ctrOp2Aux2_MK2200L.Visible = False
+        ctrOp2Control_MK2200L.Visible = False
+        ctrOp2TCS_MK2200L.Visible = False
+        ctrOp2Dmd_MK2200L.Visible = False
+        lblDelayRly2_MK2200L.Visible = False
+        ctrOp2CBFP_Dly_MK2200L.Visible = False
+        lblSecRly2_MK2200L.Visible = False
+        ctrOp2CBFP_InclAux_MK2200L.Visible = False
+    End Sub
+    Private Sub ctrOp2_Visible_some_MK2200L()
+        lblResetRly2_MK2200L.Visible = True
+        ctrOp2Rst_MK2200L.Visible = True
+        ctrOp2ILow_MK2200L.Visible = True
+        ctrOp2IHigh_MK2200L.Visible = True
+        ctrOp2IxHigh_MK2200L.Visible = True
+        ctrOp2EFLow_MK2200L.Visible = True
+        ctrOp2EFHigh_MK2200L.Visible = True
+        ctrOp2Thml_MK2200L.Visible = True
+        ctrOp2Aux1_MK2200L.Visible = True
+        ctrOp2Aux2_MK2200L.Visible = True
+    End Sub
+
     Private Sub ctrOp3Func_MK2200L_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrOp3Func_MK2200L.SelectedIndexChanged
         ' Every case first hides all option controls, so nothing from the previous function stays
         ' visible. It then shows its own set and sets the group box height to the last shown

@@ -419,6 +419,7 @@ Partial Public Class FrmMain
     End Sub
     Private Sub loadParameters_X20()
         Read_Window_setting_X20_Status()
+        Read_Window_setting_X20_Config()
         ToolTip1.SetToolTip(ctrSynTime_X20, "Check this to write PC date and time to the relay")
         StatusLabel1.Text = "Ready"
         ' clear all old items

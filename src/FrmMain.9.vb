@@ -398,12 +398,13 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' Fills the MK2200L choice lists, restores the auto-update preferences, shows the defaults,
-    ''' then applies the access level.
+    ''' Fills the MK2200L choice lists, restores the auto-update and clock-sync preferences, shows
+    ''' the defaults, then applies the access level.
     ''' </summary>
     Private Sub loadParameters_MK2200L()
         '& MK2200L
         Read_Window_setting_MK2200L_Status()
+        Read_Window_setting_MK2200L_Config()
         ToolTip1.SetToolTip(ctrSynTime_MK2200L, "Check this to write PC date and time to the relay")
 
         StatusLabel1.Text = "Ready"
@@ -559,7 +560,7 @@ Partial Public Class FrmMain
     ''' </summary>
     Private Sub Read_Window_setting_MK2200L_Status()
         Dim myKey As RegistryKey = Nothing
-        Dim strSoftKey As String = "SOFTWARE\Mikro\X-Series\"
+        Dim strSoftKey As String = "SOFTWARE\Dorlaria\X-Series\"
         Dim flag_default As Boolean
 
         ' A failed open shows a message and leaves myKey as Nothing. A key that does not exist

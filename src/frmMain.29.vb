@@ -118,6 +118,134 @@ Partial Public Class FrmMain
         Return Input_to_Relay_X30(True)
     End Function
 
+    Private Sub ctrIp1Func_MK2200L_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ctrIp1Func_MK2200L.SelectedIndexChanged
+        ' As the X30 handler: each case hides every optional field, then shows its own from Y 120,
+        ' and the box ends 40 below the lowest one.
+        ctrIp1_Invisible_all_MK2200L()
+        Select Case ctrIp1Func_MK2200L.SelectedIndex
+            Case 0, 6, 7, 8
+                GrpBoxInput1.Height = lblTypeInp1.Location.Y + 40
+            Case 1, 2 'Aux 1, Aux 2
+                lblAuxTimer1Inp.Visible = True
+                ctrIp1AuxTimer_MK2200L.Visible = True
+                lbl_sec1_1Inpt1.Visible = True
+                GrpBoxInput1.Height = lbl_sec1_1Inpt1.Location.Y + 40
+            Case 3 'Reset
+                ctrIp1RstTrip_MK2200L.Visible = True
+                ctrIp1RstTrip_MK2200L.Location = New Point(30, 120)
+                ctrIp1RstThml_MK2200L.Visible = True
+                ctrIp1RstThml_MK2200L.Location = New Point(30, 139)
+                GrpBoxInput1.Height = ctrIp1RstThml_MK2200L.Location.Y + 40
+            Case 4 'Blocking
+                Dim y As Integer = 120
+                For Each c As CheckBox In New CheckBox() {ctrIp1BlkILow_MK2200L, ctrIp1BlkIHigh_MK2200L, ctrIp1BlkIxHigh_MK2200L, ctrIp1BlkEFLow_MK2200L, ctrIp1BlkEFHigh_MK2200L, ctrIp1BlkThml_MK2200L}
+                    c.Visible = True
+                    c.Location = New Point(30, y)
+                    y += 19
+                Next
+                GrpBoxInput1.Height = ctrIp1BlkThml_MK2200L.Location.Y + 40
+            Case 5 'TCS
+                lblTCSDelay1Inp.Visible = True
+                lblTCSDelay1Inp.Location = New Point(27, 120)
+                ctrIp1TCSDly_MK2200L.Visible = True
+                ctrIp1TCSDly_MK2200L.Location = New Point(111, 117)
+                lbl_sec1_2Inp1.Visible = True
+                lbl_sec1_2Inp1.Location = New Point(193, 120)
+                GrpBoxInput1.Height = lbl_sec1_2Inp1.Location.Y + 40
+        End Select
+    End Sub
+
+    Private Sub ctrIp1_Invisible_all_MK2200L()
+        For Each c As Control In New Control() {lblAuxTimer1Inp, ctrIp1AuxTimer_MK2200L, lbl_sec1_1Inpt1, lblTCSDelay1Inp, ctrIp1TCSDly_MK2200L, lbl_sec1_2Inp1, ctrIp1RstTrip_MK2200L, ctrIp1RstThml_MK2200L, _
+                ctrIp1BlkILow_MK2200L, ctrIp1BlkIHigh_MK2200L, ctrIp1BlkIxHigh_MK2200L, ctrIp1BlkEFLow_MK2200L, ctrIp1BlkEFHigh_MK2200L, ctrIp1BlkThml_MK2200L}
+            c.Visible = False
+        Next
+    End Sub
+
+    Private Sub ctrIp1AuxTimer_MK2200L_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ctrIp1AuxTimer_MK2200L.KeyPress
+        key_pressed = 1
+    End Sub
+
+    Private Sub ctrIp1AuxTimer_MK2200L_ValueChanged(sender As Object, e As EventArgs) Handles ctrIp1AuxTimer_MK2200L.ValueChanged
+        VarStep(pre_Ip1AuxTimer, ctrIp1AuxTimer_MK2200L.Value, ctrIp1AuxTimer_MK2200L.Increment)
+        ctrIp1AuxTimer_MK2200L.DecimalPlaces = DecimalPoint(ctrIp1AuxTimer_MK2200L.Value)
+        pre_Ip1AuxTimer = ctrIp1AuxTimer_MK2200L.Value
+    End Sub
+
+    Private Sub ctrIp1TCSDly_MK2200L_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ctrIp1TCSDly_MK2200L.KeyPress
+        key_pressed = 1
+    End Sub
+
+    Private Sub ctrIp1TCSDly_MK2200L_ValueChanged(sender As Object, e As EventArgs) Handles ctrIp1TCSDly_MK2200L.ValueChanged
+        VarStep(pre_Ip1TCSDly, ctrIp1TCSDly_MK2200L.Value, ctrIp1TCSDly_MK2200L.Increment)
+        ctrIp1TCSDly_MK2200L.DecimalPlaces = DecimalPoint(ctrIp1TCSDly_MK2200L.Value)
+        pre_Ip1TCSDly = ctrIp1TCSDly_MK2200L.Value
+    End Sub
+
+    Private Sub ctrIp2Func_MK2200L_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ctrIp2Func_MK2200L.SelectedIndexChanged
+        ' As the X30 handler: each case hides every optional field, then shows its own from Y 120,
+        ' and the box ends 40 below the lowest one.
+        ctrIp2_Invisible_all_MK2200L()
+        Select Case ctrIp2Func_MK2200L.SelectedIndex
+            Case 0, 6, 7, 8
+                GrpBoxInput2.Height = lblTypeInp2.Location.Y + 40
+            Case 1, 2 'Aux 1, Aux 2
+                lblAuxTimer2Inp_MK2200L.Visible = True
+                ctrIp2AuxTimer_MK2200L.Visible = True
+                lbl_sec1_1Inpt2_MK2200L.Visible = True
+                GrpBoxInput2.Height = lbl_sec1_1Inpt2_MK2200L.Location.Y + 40
+            Case 3 'Reset
+                ctrIp2RstTrip_MK2200L.Visible = True
+                ctrIp2RstTrip_MK2200L.Location = New Point(30, 120)
+                ctrIp2RstThml_MK2200L.Visible = True
+                ctrIp2RstThml_MK2200L.Location = New Point(30, 139)
+                GrpBoxInput2.Height = ctrIp2RstThml_MK2200L.Location.Y + 40
+            Case 4 'Blocking
+                Dim y As Integer = 120
+                For Each c As CheckBox In New CheckBox() {ctrIp2BlkILow_MK2200L, ctrIp2BlkIHigh_MK2200L, ctrIp2BlkIxHigh_MK2200L, ctrIp2BlkEFLow_MK2200L, ctrIp2BlkEFHigh_MK2200L, ctrIp2BlkThml_MK2200L}
+                    c.Visible = True
+                    c.Location = New Point(30, y)
+                    y += 19
+                Next
+                GrpBoxInput2.Height = ctrIp2BlkThml_MK2200L.Location.Y + 40
+            Case 5 'TCS
+                lblTCSDelay2Inp_MK2200L.Visible = True
+                lblTCSDelay2Inp_MK2200L.Location = New Point(27, 120)
+                ctrIp2TCSDly_MK2200L.Visible = True
+                ctrIp2TCSDly_MK2200L.Location = New Point(111, 117)
+                lbl_sec1_2Inpt2_MK2200L.Visible = True
+                lbl_sec1_2Inpt2_MK2200L.Location = New Point(193, 120)
+                GrpBoxInput2.Height = lbl_sec1_2Inpt2_MK2200L.Location.Y + 40
+        End Select
+    End Sub
+
+    Private Sub ctrIp2_Invisible_all_MK2200L()
+        For Each c As Control In New Control() {lblAuxTimer2Inp_MK2200L, ctrIp2AuxTimer_MK2200L, lbl_sec1_1Inpt2_MK2200L, lblTCSDelay2Inp_MK2200L, ctrIp2TCSDly_MK2200L, lbl_sec1_2Inpt2_MK2200L, ctrIp2RstTrip_MK2200L, ctrIp2RstThml_MK2200L, _
+                ctrIp2BlkILow_MK2200L, ctrIp2BlkIHigh_MK2200L, ctrIp2BlkIxHigh_MK2200L, ctrIp2BlkEFLow_MK2200L, ctrIp2BlkEFHigh_MK2200L, ctrIp2BlkThml_MK2200L}
+            c.Visible = False
+        Next
+    End Sub
+
+    Private Sub ctrIp2AuxTimer_MK2200L_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ctrIp2AuxTimer_MK2200L.KeyPress
+        key_pressed = 1
+    End Sub
+
+    Private Sub ctrIp2AuxTimer_MK2200L_ValueChanged(sender As Object, e As EventArgs) Handles ctrIp2AuxTimer_MK2200L.ValueChanged
+        VarStep(pre_Ip2AuxTimer, ctrIp2AuxTimer_MK2200L.Value, ctrIp2AuxTimer_MK2200L.Increment)
+        ctrIp2AuxTimer_MK2200L.DecimalPlaces = DecimalPoint(ctrIp2AuxTimer_MK2200L.Value)
+        pre_Ip2AuxTimer = ctrIp2AuxTimer_MK2200L.Value
+    End Sub
+
+    Private Sub ctrIp2TCSDly_MK2200L_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ctrIp2TCSDly_MK2200L.KeyPress
+        key_pressed = 1
+    End Sub
+
+    Private Sub ctrIp2TCSDly_MK2200L_ValueChanged(sender As Object, e As EventArgs) Handles ctrIp2TCSDly_MK2200L.ValueChanged
+        VarStep(pre_Ip2TCSDly, ctrIp2TCSDly_MK2200L.Value, ctrIp2TCSDly_MK2200L.Increment)
+        ctrIp2TCSDly_MK2200L.DecimalPlaces = DecimalPoint(ctrIp2TCSDly_MK2200L.Value)
+        pre_Ip2TCSDly = ctrIp2TCSDly_MK2200L.Value
+    End Sub
+
     ''' <summary>
     ''' Writes both inputs' settings in one frame after a model check. Returns True on success and
     ''' False otherwise.

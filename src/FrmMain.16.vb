@@ -61,7 +61,9 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub to_Write_Window_settings(ByVal caller As Object)
-        Write_Window_settings_AutoUpdate(caller)
+        ' Nothing is saved while the designer sets the first values (the form is not created yet),
+        ' which would overwrite the stored interval at every start.
+        If Created Then Write_Window_settings_AutoUpdate(caller)
     End Sub
 
 #Region "Rst Max_avg '25'"

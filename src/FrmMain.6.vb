@@ -419,7 +419,6 @@ Partial Public Class FrmMain
     End Sub
     Private Sub loadParameters_X20()
         Read_Window_setting_X20_Status()
-        Read_Window_setting_X20_Config()
         ToolTip1.SetToolTip(ctrSynTime_X20, "Check this to write PC date and time to the relay")
         StatusLabel1.Text = "Ready"
         ' clear all old items
@@ -482,6 +481,7 @@ Partial Public Class FrmMain
         ctrOp2Rst_X20.Items.Add("Auto")
         check_setting_limits_X20()
         setDefaultValue_X20()
+        Read_Window_setting_X20_Config()
 
         Set_to_Configuration_X20()
         Set_to_Protection_G1_X20()

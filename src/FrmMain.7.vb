@@ -204,7 +204,6 @@ L0:
     Private Sub loadParameters_X30()
 
         Read_Window_setting_X30_Status()
-        Read_Window_setting_X30_Config()
         ToolTip1.SetToolTip(Me.ctrSynTime_MK2200L, "Check this to write PC date and time to the relay")
         StatusLabel1.Text = "Ready"
         ' The order of items in each list is the stored code, because the Set_to_ routines assign
@@ -324,6 +323,7 @@ L0:
         ' would be out of range.
         check_setting_limits_X30()
         setDefaultValue_X30()
+        Read_Window_setting_X30_Config()
 
         Set_to_Configuration_X30()
         Set_to_Protection_G1_X30()

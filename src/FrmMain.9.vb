@@ -404,7 +404,6 @@ Partial Public Class FrmMain
     Private Sub loadParameters_MK2200L()
         '& MK2200L
         Read_Window_setting_MK2200L_Status()
-        Read_Window_setting_MK2200L_Config()
         ToolTip1.SetToolTip(ctrSynTime_MK2200L, "Check this to write PC date and time to the relay")
 
         StatusLabel1.Text = "Ready"
@@ -535,6 +534,8 @@ Partial Public Class FrmMain
         ' These run after every list is filled, so any entry they select already exists.
         check_setting_limits_MK2200L()
         setDefaultValue_MK2200L()
+        ' The saved clock-sync choice replaces the default before it is shown.
+        Read_Window_setting_MK2200L_Config()
         Set_to_Configuration_MK2200L()
         Set_to_Protection_G1_MK2200L()
         Set_to_Protection_G2_MK2200L()

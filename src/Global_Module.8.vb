@@ -265,8 +265,10 @@ Partial Module Global_Module
 
     End Function
     Private Sub Timer1_Elapsed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Elapsed
-        Timer1_Run = 0
+        ' Stopped before the flag is cleared: the waiting send goes on at once and sets the timer
+        ' again, which must not meet this Stop half done (under Mono it then throws).
         Timer1.Stop()
+        Timer1_Run = 0
     End Sub
     Public Sub CRC_16(ByRef concatstring() As Byte, ByVal total As Integer, ByRef crcHigh As Byte, ByRef crcLow As Byte)
         Dim crc As UInt16

@@ -398,8 +398,8 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' Fills the MK2200L choice lists, restores the auto-update preferences, shows the defaults,
-    ''' then applies the access level.
+    ''' Fills the MK2200L choice lists, restores the auto-update and clock-sync preferences, shows
+    ''' the defaults, then applies the access level.
     ''' </summary>
     Private Sub loadParameters_MK2200L()
         '& MK2200L
@@ -534,6 +534,8 @@ Partial Public Class FrmMain
         ' These run after every list is filled, so any entry they select already exists.
         check_setting_limits_MK2200L()
         setDefaultValue_MK2200L()
+        ' The saved clock-sync choice replaces the default before it is shown.
+        Read_Window_setting_MK2200L_Config()
         Set_to_Configuration_MK2200L()
         Set_to_Protection_G1_MK2200L()
         Set_to_Protection_G2_MK2200L()
@@ -559,7 +561,7 @@ Partial Public Class FrmMain
     ''' </summary>
     Private Sub Read_Window_setting_MK2200L_Status()
         Dim myKey As RegistryKey = Nothing
-        Dim strSoftKey As String = "SOFTWARE\Mikro\X-Series\"
+        Dim strSoftKey As String = "SOFTWARE\Dorlaria\X-Series\"
         Dim flag_default As Boolean
 
         ' A failed open shows a message and leaves myKey as Nothing. A key that does not exist

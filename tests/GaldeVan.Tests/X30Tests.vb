@@ -111,11 +111,11 @@ Public Class X30Tests
     Public Sub WriteOutputSendsTheShownValues()
         Using relay As New Relay("x30"), app As New App()
             Dim f = ReadConfig(app)
+            Ui.Run(Sub() f.UiTabPage18.Selected = True) ' its tab, as the user clicks it
             Ui.Run(Sub()
                        f.ctrOp1Control_X30.Checked = False
                        f.ctrOp2Rst_X30.SelectedIndex = 0
                    End Sub)
-            Ui.Run(Sub() f.UiTabPage18.Selected = True) ' its tab, as the user clicks it
             app.Press(f.btnWriteOutputSet_X30, "OK")
             Assert.Equal("Write OK", app.Status())
             Assert.Contains("RX 01 10 02 6F 00 04 08 00 00 00 00 00 01 03 FF", relay.Log())

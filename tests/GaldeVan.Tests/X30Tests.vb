@@ -118,7 +118,8 @@ Public Class X30Tests
                    End Sub)
             app.Press(f.btnWriteOutputSet_X30, "OK")
             Assert.Equal("Write OK", app.Status())
-            Assert.Contains("RX 01 10 02 6F 00 04 08 00 00 00 00 00 01 03 FF", relay.Log())
+            ' IRF (0x26F) is not on the X30 page: it goes out as the last page read left it.
+            Assert.Matches("RX 01 10 02 6F 00 04 08 00 0[01] 00 00 00 01 03 FF", relay.Log())
             Assert.Contains("RX 01 10 02 75 00 05 0A 00 01 00 00 07 FF", relay.Log())
         End Using
     End Sub

@@ -228,6 +228,9 @@ show_err:
     Private Sub ControlTrip_X10()
         ControlTrip(EL_RLY_X10, ctrAutoUpdate_X10)
     End Sub
+    Private Sub ControlTrip_X15()
+        ControlTrip(EL_RLY_X15_code, ctrAutoUpdate_X15)
+    End Sub
     Private Sub ControlTrip(ByVal model As String, ByVal autoUpdateBox As CheckBox)
         Dim retrys, checkmodel_success As Int32
         Dim cmd_buff() As Byte
@@ -251,6 +254,7 @@ show_err:
                 Case OCEF_RLY_MK2200L : err_code = check_model_1_Iraq_Dorlaria()
                 Case OCEF_RLY_X30 : err_code = check_model_X30()
                 Case EF_RLY_X20 : err_code = check_model_X20()
+                Case EL_RLY_X15_code : err_code = check_model_X15()
                 Case Else : err_code = check_model_X10()
             End Select
             If err_code = 1 Then
@@ -279,6 +283,7 @@ show_err:
             Case OCEF_RLY_MK2200L : ReadStatus_MK2200L()
             Case OCEF_RLY_X30 : ReadStatus_X30()
             Case EF_RLY_X20 : ReadStatus_X20()
+            Case EL_RLY_X15_code : ReadStatus_X15()
             Case Else : ReadStatus_X10()
         End Select
         Show_Status1("Remote Trip OK")

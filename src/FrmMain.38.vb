@@ -247,7 +247,7 @@ Partial Public Class FrmMain
                         tempDate = New Date(RCRD_Year(i) + 2000, RCRD_Month(i), RCRD_Day(i), RCRD_Hour(i), RCRD_Minute(i), sc_code, RCRD_mSecond(i) - (sc_code * 1000))
                         date_str = tempDate.ToString("dd/MM/yy")
                         time_str = tempDate.ToString("HH:mm:ss.fff")
-                        code_str = RECORD_CODE(RCRD_code(i))
+                        code_str = ALARM_RECORD_CODE_X10(RCRD_code(i))
                         value_str = ""
                         ' cek khusus untuk event di atas
                         If RCRD_code(i) = 21 Or RCRD_code(i) = 22 Then
@@ -307,7 +307,7 @@ Partial Public Class FrmMain
                         sc_code = (RCRD_mSecond(i) - 499.5) / 1000
                         tempDate = New Date(RCRD_Year(i) + 2000, RCRD_Month(i), RCRD_Day(i), RCRD_Hour(i), RCRD_Minute(i), sc_code, RCRD_mSecond(i) - (sc_code * 1000))
                         date_str = date_str & tempDate.ToString("dd/MM/yy HH:mm:ss.fff") & ", "
-                        date_str = date_str & RECORD_CODE(RCRD_code(i))
+                        date_str = date_str & ALARM_RECORD_CODE_X10(RCRD_code(i))
                         ' cek khusus untuk event di atas
                         If RCRD_code(i) = 21 Or RCRD_code(i) = 22 Then
                            If (RCRD_value(i) And &H8000) <> 0 Then

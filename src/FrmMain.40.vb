@@ -440,6 +440,10 @@ Partial Public Class FrmMain
             DeleteAllRCRD_X15()
         End If
 
+        If ControlTripRq Then
+            ControlTrip_X15()
+        End If
+
         If bypass_auto_update = 0 Then
             If ReEntry Then Exit Sub
             ReadStatus_X15()
@@ -851,6 +855,8 @@ Partial Public Class FrmMain
             ControlTrip_X20()
         ElseIf UiTab1.TabPages("X10_Status").TabVisible Then
             ControlTrip_X10()
+        ElseIf UiTab1.TabPages("X15_Status").TabVisible Then
+            ControlTrip_X15()
         End If
     End Sub
 

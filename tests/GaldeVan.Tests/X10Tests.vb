@@ -134,6 +134,28 @@ Public Class X10Tests
         End Using
     End Sub
 
+    ' Export Alarm Records (toolbar) names each record as the status page lists it.
+    <Fact>
+    Public Sub ExportAlarmRecordsNamesThemAsThePage()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(dir)
+        Using relay As New Relay("x10", "--records " & Relay.Root & "/stubs/RelaySim/records.txt"), app As New App("X10")
+            app.Open("GrpX10", "X10_Status")
+            Dim f = app.Form
+            app.Press(f.BtnUpdateStatus_X10)
+            Dim rows = Ui.Run(Function() CType(f.GridEX_AlarmRecX10.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)).Trim()).ToList())
+            app.Press(f.tsbExportRecords, dir & "/alarms.txt")
+            Assert.Equal("Export OK", app.Status())
+            Dim txt = IO.File.ReadAllText(dir & "/alarms.txt")
+            For Each row In rows
+                Assert.Contains(row, txt)
+            Next
+            app.Press(f.tsbExportRecords, dir & "/alarms.rtf")
+            Assert.Contains("\cell 08:15:30.250\cell In2 Alarm, L1\cell", IO.File.ReadAllText(dir & "/alarms.rtf"))
+        End Using
+        IO.Directory.Delete(dir, True)
+    End Sub
+
     ' Auto Update polls while the status page is shown, at the interval set (kept in the registry),
     ' stops on a records page and comes back with the status page; clearing the box stops it.
     <Fact>

@@ -65,6 +65,17 @@ Public Class X15Tests
     End Sub
 
     <Fact>
+    Public Sub RemoteTripTripsTheRelayAndShowsIt()
+        Using relay As New Relay("x15"), app As New App("X15")
+            app.Open("GrpX15", "X15_Status")
+            Assert.Equal({"Send remote trip command to relay?"}, app.Press(app.Form.tsbRemoteTrip, "OK"))
+            Assert.Equal("Remote Trip OK", app.Status())
+            Assert.Contains("RX 01 06 01 00 01 00", relay.Log())
+            Assert.Equal("TRIP", Ui.Run(Function() app.Form.lbl_TripLED_X15.Text))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ReadSettingsShowsTheRelayClockOnTheX15Page()
         Using relay As New Relay("x15"), app As New App("X15")
             app.Open("GrpX15", "X15_Config")

@@ -60,6 +60,7 @@ Partial Public Class FrmMain
     Else
       sIconPath = System.Environment.CurrentDirectory & "\icons\GaldeVan.ico"
     End If
+    If System.IO.File.Exists(sIconPath) Then Me.Icon = New System.Drawing.Icon(sIconPath)
     '****************************************************************************
     '*******************END GENERAL*******************************
 

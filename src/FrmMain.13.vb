@@ -183,10 +183,10 @@ Partial Public Class FrmMain
         If (ReadAddress2Success = False) Then
             GoTo Close
         End If
-        '====read 0x0330 to 0x0342 Protection G1
+        '====read 0x0300 to 0x0342 Protection G1
         Dim ReadAddress3Success As Boolean = False
         For i As Integer = 0 To 5
-            str = New Byte() {RelayAddress, 3, 3, &H30, 0, 19, 0, 0}
+            str = New Byte() {RelayAddress, 3, 3, &H0, 0, &H43, 0, 0}
             If (SendSerialData(str) = 1) Then
                 ReadAddress3Success = True
                 Comm_to_Set_ProtectionG1_X30()
@@ -197,10 +197,10 @@ Partial Public Class FrmMain
         If (ReadAddress3Success = False) Then
             GoTo Close
         End If
-        '====read 0x0430 to 0x0442 Protection G2
+        '====read 0x0400 to 0x0442 Protection G2
         Dim ReadAddress4Success As Boolean = False
         For i As Integer = 0 To 5
-            str = New Byte() {RelayAddress, 3, 4, &H30, 0, 19, 0, 0}
+            str = New Byte() {RelayAddress, 3, 4, &H0, 0, &H43, 0, 0}
             If (SendSerialData(str) = 1) Then
                 ReadAddress4Success = True
                 Comm_to_Set_ProtectionG2_X30()
@@ -449,8 +449,7 @@ close:
         '====read 0x0300 to 0x0342 Protection G1
         Dim ReadAddress4Success As Boolean = False
         For i As Integer = 0 To 5
-            ' &H43 is 67 registers, so 0x0300 to 0x0342; this block starts at 0x0300, where the
-            ' X30 read starts at 0x0330.
+            ' &H43 is 67 registers, so 0x0300 to 0x0342; the X30 read uses the same block.
             str = New Byte() {RelayAddress, 3, 3, &H0, 0, &H43, 0, 0}
             If (SendSerialData(str) = 1) Then
                 ReadAddress4Success = True

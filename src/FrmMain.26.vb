@@ -630,17 +630,17 @@ Write_error:
         End If
 
         If ctrEFLowYes_G2_MK2200L.Checked = True Then
-            lbl_tl2Grp2.Enabled = True
+            lblThreshold4Grp2.Enabled = True
             ctrEFLowThreshold_G2_MK2200L.Enabled = True
-            lbl_xln2Grp2.Enabled = True
-            lbl_sec2Grp2.Enabled = True
+            lbl_xln4Grp2.Enabled = True
+            lblDelayType4Grp2.Enabled = True
             ctrEFLowDlyType_G2_MK2200L.Enabled = True
             ShowHideEFLow_G2_MK2200L()
         Else
-            lbl_tl2Grp2.Enabled = False
+            lblThreshold4Grp2.Enabled = False
             ctrEFLowThreshold_G2_MK2200L.Enabled = False
-            lbl_xln2Grp2.Enabled = False
-            lbl_sec2Grp2.Enabled = False
+            lbl_xln4Grp2.Enabled = False
+            lblDelayType4Grp2.Enabled = False
 
             ctrEFLowDlyType_G2_MK2200L.Enabled = False
 

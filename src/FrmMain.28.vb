@@ -784,6 +784,10 @@ Gotostmt:
         lbl_Sec1_2Inp1_X30.Visible = False
         ctrIp1BlkEFLow_X30.Visible = False
         ctrIp1BlkEFHigh_X30.Visible = False
+        ctrIp1BlkILow_X30.Visible = False
+        ctrIp1BlkIHigh_X30.Visible = False
+        ctrIp1BlkIxHigh_X30.Visible = False
+        ctrIp1BlkThml_X30.Visible = False
     End Sub
 
 

@@ -171,21 +171,22 @@ Partial Public Class FrmMain
             value_packet(6) = 8
 
             '' Separate to year, month, day, hour, minute, second and millisecond from system date and time
-            If Now.Year < 2000 Then
+            Dim sync_time As DateTime = Now
+            If sync_time.Year < 2000 Then
                 ' A clock before 2000 would make the year negative, which a Byte cannot hold; the
                 ' assignment would raise an overflow. A fixed 10 is sent instead.
                 value_packet(8) = 10
             Else
                 ' Year as an offset from 2000, e.g. 2024 gives 24.
-                value_packet(8) = (Now.Year - 2000)
+                value_packet(8) = (sync_time.Year - 2000)
             End If
-            value_packet(9) = Now.Month
-            value_packet(10) = Now.Day
-            value_packet(11) = Now.Hour
-            value_packet(12) = Now.Minute
+            value_packet(9) = sync_time.Month
+            value_packet(10) = sync_time.Day
+            value_packet(11) = sync_time.Hour
+            value_packet(12) = sync_time.Minute
             ' Seconds and milliseconds go as one count from 0 to 59999, which fits 16 bits. For
             ' example, 12.345 s gives 12345. The high byte goes into 13 and the low byte into 14.
-            Split_Int(((Now.Second * 1000) + Now.Millisecond), highnibble, lownibble) '' to split into 2 byte (for absolute 16 bytes system)
+            Split_Int(((sync_time.Second * 1000) + sync_time.Millisecond), highnibble, lownibble) '' to split into 2 byte (for absolute 16 bytes system)
             value_packet(13) = highnibble
             value_packet(14) = lownibble
             value_packet(15) = 0 '' CRC Lo, 0 as initialization. To be overwritten in Modbus checksum calculation subroutine
@@ -383,16 +384,17 @@ out_error:
             value_packet(6) = 8
 
             '' Separate to year, month, day, hour, minute, second and millisecond from system date and time
-            If Now.Year < 2000 Then
+            Dim sync_time As DateTime = Now
+            If sync_time.Year < 2000 Then
                 value_packet(8) = 10
             Else
-                value_packet(8) = (Now.Year - 2000)
+                value_packet(8) = (sync_time.Year - 2000)
             End If
-            value_packet(9) = Now.Month
-            value_packet(10) = Now.Day
-            value_packet(11) = Now.Hour
-            value_packet(12) = Now.Minute
-            Split_Int(((Now.Second * 1000) + Now.Millisecond), highnibble, lownibble) '' to split into 2 byte (for absolute 16 bytes system)
+            value_packet(9) = sync_time.Month
+            value_packet(10) = sync_time.Day
+            value_packet(11) = sync_time.Hour
+            value_packet(12) = sync_time.Minute
+            Split_Int(((sync_time.Second * 1000) + sync_time.Millisecond), highnibble, lownibble) '' to split into 2 byte (for absolute 16 bytes system)
             value_packet(13) = highnibble
             value_packet(14) = lownibble
             value_packet(15) = 0 '' CRC Lo, 0 as initialization. To be overwritten in Modbus checksum calculation subroutine

@@ -74,7 +74,7 @@ Partial Public Class FrmMain
 END_CAhR:
         Next
         Me.GridEX3.SetDataBinding(dt, "")
-        Me.txtTotEventRecords.Text = CStr(j + 1)
+        Me.txtTotEventRecords.Text = CStr(j)
         Me.btnDeleteSelectedRCRD_EventRecords.Enabled = False
 
         Me.ClearSelectedToolStripMenuItem.Visible = False
@@ -430,9 +430,9 @@ END_CAhR:
             End If
         ElseIf RCRD_code(x) = EDM_PROTECTION_CHECK_CH Then ''  EDM Check
             If RCRD_value(x) = ACTIVE_RECORD Then
-                txt_value = "EDM alarm reset" + txt_value
-            ElseIf RCRD_value(x) = DEACTIVE_RECORD Then
                 txt_value = "EDM alarm pickup" + txt_value
+            ElseIf RCRD_value(x) = DEACTIVE_RECORD Then
+                txt_value = "EDM alarm reset" + txt_value
             End If
         End If
 

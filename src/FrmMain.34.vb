@@ -923,13 +923,13 @@ Partial Public Class FrmMain
 
         If TimeFormat = 1 Then
             TForm = "HH:mm:ss"
-            ' Subtracting 49 before rounding to a whole number gives the tenths digit. For
-            ' example, 849 ms gives 800 / 100 = 8.0, shown as ".8".
-            SubSec = "." + ((Now.Millisecond - 49) / 100).ToString("0")
+            ' Integer division by 100 gives the tenths digit. For example, 849 ms gives
+            ' 849 \ 100 = 8, shown as ".8".
+            SubSec = "." + (Now.Millisecond \ 100).ToString("0")
         Else
             TForm = "hh:mm:ss"
             ' In 12-hour mode the AM/PM designator follows the tenths digit, not the seconds.
-            SubSec = "." + ((Now.Millisecond - 49) / 100).ToString("0") + " " + dt.ToString("tt")
+            SubSec = "." + (Now.Millisecond \ 100).ToString("0") + " " + dt.ToString("tt")
         End If
 
         ' Only the selected tab's clock is updated, and the first match exits.

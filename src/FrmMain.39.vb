@@ -577,7 +577,7 @@ WriteError:
         Dim SerialMsg(7) As Byte
 
         If ReEntry Then
-            If ctrAutoUpdate_X20.Checked Then
+            If ctrAutoUpdate_X10.Checked Then
                 ResetMaxAvgRq = 1
             End If
             Exit Sub

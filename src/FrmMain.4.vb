@@ -335,14 +335,14 @@ Partial Public Class FrmMain
                     lbl_TripLED_X10.ForeColor = Color.Black
                 End If
                 ' &HC covers bits 2 and 3. alarm_LED becomes 1 when only bit 2 is set and 2 when
-                ' only bit 3 is set. When both are clear, it is 0 and the alarm label is blanked.
+                ' bit 3 is set. When both are clear, it is 0 and the alarm label is blanked.
                 If (RlyLEDStatus And &HCUI) = 0 Then
                     alarm_LED = 0
                     lbl_AlrmLED_X10.Text = ""
                     lbl_AlrmLED_X10.BackColor = Color.FromArgb(227, 238, 249)
                 ElseIf (RlyLEDStatus And &HCUI) = &H4UI Then
                     alarm_LED = 1
-                ElseIf (RlyLEDStatus And &HCUI) = &H8UI Then
+                Else
                     alarm_LED = 2
                 End If
             End If

@@ -279,6 +279,7 @@ Partial Class FrmMain
         '
         'ctrtIdmdDly_MK2200L
         '
+        Me.ctrtIdmdDly_MK2200L.DecimalPlaces = 2
         Me.ctrtIdmdDly_MK2200L.Increment = New Decimal(New Integer() {1, 0, 0, 131072})
         Me.ctrtIdmdDly_MK2200L.Location = New System.Drawing.Point(136, 88)
         Me.ctrtIdmdDly_MK2200L.Margin = New System.Windows.Forms.Padding(4)

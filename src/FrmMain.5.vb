@@ -112,13 +112,13 @@ Partial Public Class FrmMain
         SettingConflict_X15.Text = _OFF : SettingConflict_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
         ECM_Alarm_X15.Text = _OFF : ECM_Alarm_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
 
-        lblZCT_Fault.Text = _OFF : lblZCT_Fault.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
-        lblLeakage1Trip.Text = _OFF : lblLeakage1Trip.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
-        lblLeakage2Trip.Text = _OFF : lblLeakage2Trip.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
-        lblPanelTestTrip.Text = _OFF : lblPanelTestTrip.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
-        lblInputTestTrip.Text = _OFF : lblInputTestTrip.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
-        lblRemoteTestTrip.Text = _OFF : lblRemoteTestTrip.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
-        lblAux1Trip.Text = _OFF : lblAux1Trip.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
+        lblZCT_Fault_X15.Text = _OFF : lblZCT_Fault_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
+        lblLeakage1Trip_X15.Text = _OFF : lblLeakage1Trip_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
+        lblLeakage2Trip_X15.Text = _OFF : lblLeakage2Trip_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
+        lblPanelTestTrip_X15.Text = _OFF : lblPanelTestTrip_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
+        lblInputTestTrip_X15.Text = _OFF : lblInputTestTrip_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
+        lblRemoteTestTrip_X15.Text = _OFF : lblRemoteTestTrip_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
+        lblAux1Trip_X15.Text = _OFF : lblAux1Trip_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
 
         ' AlarmStatus bits 0 to 4 each drive one indicator; higher bits are ignored.
         If (AlarmStatus And &H1UI) <> &H0 Then in_out_disp(lblLeakage1Alarm_X15, True) Else in_out_disp(lblLeakage1Alarm_X15, False)

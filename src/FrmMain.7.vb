@@ -204,7 +204,7 @@ L0:
     Private Sub loadParameters_X30()
 
         Read_Window_setting_X30_Status()
-        ToolTip1.SetToolTip(Me.ctrSynTime_MK2200L, "Check this to write PC date and time to the relay")
+        ToolTip1.SetToolTip(Me.ctrSynTime_X30, "Check this to write PC date and time to the relay")
         StatusLabel1.Text = "Ready"
         ' The order of items in each list is the stored code, because the Set_to_ routines assign
         ' SelectedIndex straight from the setting. For example, Freq = 0 shows "50" and Freq = 1

@@ -134,7 +134,7 @@ Partial Public Class FrmMain
         If ILowThreshold_G1 < 10.0 Then ILowThreshold_G1 = 10
         If ILowThreshold_G1 > 2500 Then ILowThreshold_G1 = 2500
         If ILowDlyType_G1 > 1 Then ILowDlyType_G1 = 1
-        If ILowIDMTCurve_G1 > 5 Then ILowIDMTCurve_G1 = 4
+        If ILowIDMTCurve_G1 > 4 Then ILowIDMTCurve_G1 = 4
         If ILowTms_G1 < 1.0 Then ILowTms_G1 = 1
         If ILowTms_G1 > 100.0 Then ILowTms_G1 = 100
         If ILowDly_G1 < 0 Then ILowDly_G1 = 0
@@ -175,7 +175,7 @@ Partial Public Class FrmMain
         If ILowThreshold_G2 < 10.0 Then ILowThreshold_G2 = 10
         If ILowThreshold_G2 > 2500 Then ILowThreshold_G2 = 2500
         If ILowDlyType_G2 > 1 Then ILowDlyType_G2 = 1
-        If ILowIDMTCurve_G2 > 5 Then ILowIDMTCurve_G2 = 4
+        If ILowIDMTCurve_G2 > 4 Then ILowIDMTCurve_G2 = 4
         If ILowTms_G2 < 1.0 Then ILowTms_G2 = 1
         If ILowTms_G2 > 100.0 Then ILowTms_G2 = 100
         If ILowDly_G2 < 0 Then ILowDly_G2 = 0

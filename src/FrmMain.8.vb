@@ -137,7 +137,7 @@ Partial Public Class FrmMain
             ILowDlyType_G1 = 1
         End If
 
-        If ILowIDMTCurve_G1 > 5 Then
+        If ILowIDMTCurve_G1 > 4 Then
             ILowIDMTCurve_G1 = 4
         End If
 
@@ -301,7 +301,7 @@ Partial Public Class FrmMain
             ILowDlyType_G2 = 1
         End If
 
-        If ILowIDMTCurve_G2 > 5 Then
+        If ILowIDMTCurve_G2 > 4 Then
             ILowIDMTCurve_G2 = 4
         End If
 

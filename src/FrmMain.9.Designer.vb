@@ -580,6 +580,7 @@ Partial Class FrmMain
         Me.lbl_xln_X30.Size = New System.Drawing.Size(30, 17)
         Me.lbl_xln_X30.TabIndex = 10
         Me.lbl_xln_X30.Text = "x In"
+        Me.ctrtIdmdDly_X30.DecimalPlaces = 2
         Me.ctrtIdmdDly_X30.Increment = New Decimal(New Integer() {1, 0, 0, 131072})
         Me.ctrtIdmdDly_X30.Location = New System.Drawing.Point(136, 88)
         Me.ctrtIdmdDly_X30.Margin = New System.Windows.Forms.Padding(4)

@@ -305,9 +305,10 @@ Partial Module Global_Module
         saveFileDialog1.ShowDialog()
 
         If saveFileDialog1.FileName <> "" Then
+            Dim objWriter As System.IO.StreamWriter = Nothing
             Try
                 ' Append is False, so an existing file is overwritten.
-                Dim objWriter As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(saveFileDialog1.FileName, False)
+                objWriter = My.Computer.FileSystem.OpenTextFileWriter(saveFileDialog1.FileName, False)
                 ' The two header lines come first, then one value per line in this fixed order.
                 ' Any change to the order or count of lines changes the file layout.
                 objWriter.WriteLine("X-Series V1.0 Setting File")
@@ -380,6 +381,12 @@ Partial Module Global_Module
                 save_file_X10 = 1
             Catch Exp As Exception
                 'General exception
+                If objWriter IsNot Nothing Then
+                    Try
+                        objWriter.Close()
+                    Catch
+                    End Try
+                End If
                 MsgBox("File cannot be saved!" + Chr(13) + Exp.Message, MsgBoxStyle.Exclamation)
                 ' The user has already been told about the failure, so callers only need the 0
                 ' code.

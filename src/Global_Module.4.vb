@@ -220,6 +220,7 @@ Partial Module Global_Module
 
             'Protection Group 2
             '---------------------------------------------------------------------------------------------
+            .Rows.Add("Protection Group 2", String.Empty)
             'EF
             If EFLowYesNo_G2 = 0 Then
                 .Rows.Add("Earth Fault Io>", "No")
@@ -431,7 +432,7 @@ Partial Module Global_Module
                 If (Op2Link And 64) <> 0 Then
                     .Rows.Add("Aux 1", "Yes")
                 Else
-                    .Rows.Add("Aux 1 (Alarm)", "No")
+                    .Rows.Add("Aux 1", "No")
                 End If
 
                 If (Op2Link And 256) <> 0 Then

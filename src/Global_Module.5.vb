@@ -282,7 +282,7 @@ Partial Module Global_Module
                 ElseIf ILowIDMTCurve_G2 = 4 Then
                     dt.Rows.Add("I> IDMT Curve", "Normal Inverse 1.3/10")
                 End If
-                dt.Rows.Add("ktI>", ILowTms_G2.ToString)
+                dt.Rows.Add("ktI>", (ILowTms_G2 / 100).ToString(TwoDecimal))
             End If
         End If
 
@@ -308,8 +308,8 @@ Partial Module Global_Module
             Else
                 dt.Rows.Add("I>> Sample", "Yes")
             End If
-            dt.Rows.Add("I>> Threshold", (IxHighThreshold_G2 / 100).ToString(OneDecimal) & " x ln")
-            dt.Rows.Add("tI>>", (IxHighDly_G2 / 100).ToString(OneDecimal) & " sec")
+            dt.Rows.Add("I>> Threshold", (IxHighThreshold_G2 / 100).ToString(TwoDecimal) & " x ln")
+            dt.Rows.Add("tI>>", (IxHighDly_G2 / 100).ToString(TwoDecimal) & " sec")
         End If
         If EFLowYesNo_G2 = 0 Then
             dt.Rows.Add("Earth Fault Io>", "No")

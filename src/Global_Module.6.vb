@@ -369,8 +369,8 @@ Partial Module Global_Module
             Else
                 tabel.Rows.Add("I>> Sample", "Yes")
             End If
-            tabel.Rows.Add("I>> Threshold", (IxHighThreshold_G2 / 100).ToString(OneDecimal) & " x ln")
-            tabel.Rows.Add("tI>>", (IxHighDly_G2 / 100).ToString(OneDecimal) & " sec")
+            tabel.Rows.Add("I>> Threshold", (IxHighThreshold_G2 / 100).ToString(TwoDecimal) & " x ln")
+            tabel.Rows.Add("tI>>", (IxHighDly_G2 / 100).ToString(TwoDecimal) & " sec")
         End If
 
         If EFLowYesNo_G2 = 0 Then

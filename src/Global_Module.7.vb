@@ -174,12 +174,15 @@ Partial Module Global_Module
             ' The older model's file has 53 values after two header lines, then the checksum, so
             ' buffer1 needs at least 53 entries. This pass and the sum below run outside the Try,
             ' so a conversion error here reaches the caller instead of showing "Cannot read file".
-            For i = 0 To 52
-                buffer1(i) = CUInt(file.ReadLine())
-            Next
-            Dim cksum1 As UInt32 = CUInt(file.ReadLine())
-
-            file.Close()
+            Dim cksum1 As UInt32
+            Try
+                For i = 0 To 52
+                    buffer1(i) = CUInt(file.ReadLine())
+                Next
+                cksum1 = CUInt(file.ReadLine())
+            Finally
+                file.Close()
+            End Try
 
             ' calculate checksum
             Dim cksum2 As UInt32 = 0
@@ -307,9 +310,9 @@ Partial Module Global_Module
         f.ShowDialog()
 
         If f.FileName <> "" Then
+            Dim file As StreamReader = Nothing
             Try
                 Dim i As Integer
-                Dim file As StreamReader
 
                 file = My.Computer.FileSystem.OpenTextFileReader(f.FileName)
 
@@ -482,7 +485,7 @@ Partial Module Global_Module
                 MsgBox("Cannot read file", MsgBoxStyle.Exclamation)
                 Return 0
             Finally
-
+                If file IsNot Nothing Then file.Close()
             End Try
         End If
 
@@ -497,7 +500,7 @@ Partial Module Global_Module
     ''' the write happened.
     ''' </summary>
     Public Function WriteToRegistry(ByVal ParentKeyHive As Microsoft.Win32.RegistryHive, ByVal SubKeyName As String, ByVal ValueName As String, ByVal Value As Object) As Boolean
-        Dim key As RegistryKey, ParentKey As RegistryKey = Nothing
+        Dim key As RegistryKey = Nothing, ParentKey As RegistryKey = Nothing
 
         Try
             'Choose which Registry Hive to write to.
@@ -532,6 +535,8 @@ Partial Module Global_Module
 
         Catch ex As Exception
             Return False
+        Finally
+            If key IsNot Nothing Then key.Close()
         End Try
     End Function
 

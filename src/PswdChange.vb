@@ -55,6 +55,20 @@ Public Class PswdChange
 
     End Sub
 
+    Private Function is_ansi_password(pswd As String) As Boolean
+
+        For Each ch As Char In pswd
+
+            Dim code As Integer = Asc(ch)
+
+            If code < 0 OrElse code > 255 OrElse Chr(code) <> ch Then Return False
+
+        Next
+
+        Return True
+
+    End Function
+
     Private Sub ctrBtnOK_Click(sender As System.Object, e As System.EventArgs) Handles ctrBtnOK.Click
 
         If (TextBox1.Enabled And Current_Pswd = TextBox1.Text) Or (TextBox1.Enabled = False) Then
@@ -63,7 +77,16 @@ Public Class PswdChange
 
                 If TextBox2.Text <> Current_Pswd Then
 
-                    If TextBox2.TextLength < 129 Then
+                    If Not is_ansi_password(TextBox2.Text) Then
+
+                        MsgBox("New password contains characters that cannot be saved, please re-enter", MsgBoxStyle.Exclamation)
+
+                        TextBox2.Clear()
+                        TextBox3.Clear()
+
+                        TextBox2.Focus()
+
+                    ElseIf TextBox2.TextLength < 129 Then
                         'Save new password
 
                         Current_Pswd = TextBox2.Text

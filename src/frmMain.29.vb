@@ -426,6 +426,7 @@ Partial Public Class FrmMain
         ctrOp2EFLow_X30.Visible = True
         ctrOp2EFHigh_X30.Visible = True
         ctrOp2Aux1_X30.Visible = True
+        ctrOp2Thml_X30.Visible = True
     End Sub
     ''' <summary>
     ''' Must list every optional Output 2 field, for the same reason as the Input 2 list.
@@ -439,6 +440,7 @@ Partial Public Class FrmMain
         ctrOp2EFLow_X30.Visible = False
         ctrOp2EFHigh_X30.Visible = False
         ctrOp2Aux1_X30.Visible = False
+        ctrOp2Thml_X30.Visible = False
         ctrOp2Aux2_X30.Visible = False
         ctrOp2Control_X30.Visible = False
         ctrOp2TCS_X30.Visible = False

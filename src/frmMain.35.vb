@@ -352,8 +352,8 @@ Exit_Thml_X20:
                 If RCRD_Threshold(nm) < 5 Then
                     If RCRD_Threshold(nm) <> 3 And RCRD_Threshold(nm) <> 4 Then
                         strLine = strLine & ", Source:" & Get_source(nm)
-                        tbl.Rows.Add(strLine)
                     End If
+                    tbl.Rows.Add(strLine)
 
 
                     strLine = "Magnitude: " + Display_Format(RCRD_value(nm) / 100) + "A" & vbCrLf

@@ -201,9 +201,9 @@ cannot_write:
             tx_data(2) = 1
             tx_data(3) = 0
             tx_data(4) = 10 'Delete selected alarm record(s)
-            ' Grid rows count from 0 and the relay numbers records from 1, so row 0 sends 1. Byte
+            ' The record number shown at the start of the row, which counts slots from 1. Byte
             ' assignment throws OverflowException above 255.
-            tx_data(5) = GridEX_AlarmRecMK2200L.CurrentRow.RowIndex + 1
+            tx_data(5) = CInt(Split(CStr(GridEX_AlarmRecMK2200L.CurrentRow.Cells(0).Value).Trim(), ".")(0))
             tx_data(6) = 0
             tx_data(7) = 0
             ZIX = SendSerialData(tx_data)
@@ -291,7 +291,7 @@ cannot_write:
             tx_data(2) = 1
             tx_data(3) = 0
             tx_data(4) = 10 'Delete selected alarm record(s)
-            tx_data(5) = GridEX_AlarmRecMerCsELR.CurrentRow.RowIndex + 1
+            tx_data(5) = CInt(Split(CStr(GridEX_AlarmRecMerCsELR.CurrentRow.Cells(0).Value).Trim(), ".")(0))
             tx_data(6) = 0
             tx_data(7) = 0
             ZIX = SendSerialData(tx_data)

@@ -418,8 +418,7 @@ StatusErr1:
                     lbl_TripLED_MK2200L.ForeColor = System.Drawing.Color.Black
                 End If
 
-                ' Bits 2 and 3 encode the alarm state. A value of 12 (both bits set) matches no
-                ' branch and leaves alarm_LED and the alarm label unchanged.
+                ' Bits 2 and 3 encode the alarm state: 4 alone gives 1, and 8 or 12 gives 2.
                 If (RlyLEDStatus And 12UL) = &H0 Then
                     alarm_LED = 0
                     lbl_AlrmLED_MK2200L.Text = ""
@@ -428,7 +427,7 @@ StatusErr1:
                 ElseIf (RlyLEDStatus And 12UL) = &H4 Then
                     alarm_LED = 1
 
-                ElseIf (RlyLEDStatus And 12UL) = &H8 Then
+                Else
                     alarm_LED = 2
 
                 End If

@@ -74,14 +74,13 @@ Partial Public Class FrmMain
                     lbl_TripLED_X15.ForeColor = Color.Black
                 End If
 
-                ' Bits 2 and 3 choose the alarm lamp state: &H4 gives 1 and &H8 gives 2. With both
-                ' bits set no branch matches and alarm_LED keeps its earlier value.
+                ' Bits 2 and 3 choose the alarm lamp state: &H4 alone gives 1 and &H8 gives 2.
                 If (RlyLEDStatus And &HCUI) = &H0 Then
                     alarm_LED = 0
                     lbl_AlrmLED_X15.Text = "" : lbl_AlrmLED_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
                 ElseIf (RlyLEDStatus And &HCUI) = &H4UI Then
                     alarm_LED = 1
-                ElseIf (RlyLEDStatus And &HCUI) = &H8UI Then
+                Else
                     alarm_LED = 2
                 End If
             End If
@@ -191,7 +190,7 @@ Partial Public Class FrmMain
                     lbl_AlrmLED_X20.Text = "" : lbl_AlrmLED_X20.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
                 ElseIf (RlyLEDStatus And &HCUI) = &H4UI Then
                     alarm_LED = 1
-                ElseIf (RlyLEDStatus And &HCUI) = &H8UI Then
+                Else
                     alarm_LED = 2
                 End If
             End If

@@ -101,7 +101,7 @@ Partial Public Class FrmMain
                     lbl_AlrmLED_X30.BackColor = Color.FromArgb(227, 238, 249)
                 ElseIf (RlyLEDStatus And &HC) = &H4 Then
                     alarm_LED = 1
-                ElseIf (RlyLEDStatus And &HC) = &H8 Then
+                Else
                     alarm_LED = 2
                 End If
             End If

@@ -485,22 +485,23 @@ show_err:
             cmd_buff(5) = 4
             'synchronize date and time
             cmd_buff(6) = 8
-            If Now.Year < 2000 Then
+            Dim sync_time As DateTime = Now
+            If sync_time.Year < 2000 Then
                 cmd_buff(8) = &HA
             Else
                 ' The year is sent as a one-byte offset from 2000, so 2024 gives 24. Years before
                 ' 2000 send the fixed byte &HA instead, because a negative offset cannot be held
                 ' in a Byte.
-                cmd_buff(8) = Now.Year - 2000
+                cmd_buff(8) = sync_time.Year - 2000
             End If
 
-            cmd_buff(9) = Now.Month
-            cmd_buff(10) = Now.Day
-            cmd_buff(11) = Now.Hour
-            cmd_buff(12) = Now.Minute
+            cmd_buff(9) = sync_time.Month
+            cmd_buff(10) = sync_time.Day
+            cmd_buff(11) = sync_time.Hour
+            cmd_buff(12) = sync_time.Minute
             ' Seconds and milliseconds go as one millisecond count split into two bytes. For
             ' example, 37 s 250 ms gives 37250; the largest value, 59999, still fits in 16 bits.
-            Split_Int(Now.Second * 1000 + Now.Millisecond, syncHi, syncLo)
+            Split_Int(sync_time.Second * 1000 + sync_time.Millisecond, syncHi, syncLo)
             cmd_buff(13) = syncHi
             cmd_buff(14) = syncLo
             cmd_buff(15) = 0

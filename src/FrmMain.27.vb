@@ -569,18 +569,19 @@ ertw:
             myByteArray(6) = 8
             ' The year is sent in one byte as years since 2000. A clock set before 2000 would make
             ' that negative, which a Byte cannot hold, so 10 is sent instead.
-            If Now.Year < 2000 Then
+            Dim sync_time As DateTime = Now
+            If sync_time.Year < 2000 Then
                 myByteArray(8) = 10
             Else
-                myByteArray(8) = Now.Year - 2000
+                myByteArray(8) = sync_time.Year - 2000
             End If
-            myByteArray(9) = Now.Month
-            myByteArray(10) = Now.Day
-            myByteArray(11) = Now.Hour
-            myByteArray(12) = Now.Minute
+            myByteArray(9) = sync_time.Month
+            myByteArray(10) = sync_time.Day
+            myByteArray(11) = sync_time.Hour
+            myByteArray(12) = sync_time.Minute
             ' Seconds and milliseconds share one 16-bit register. For example, 42 s 250 ms gives
             ' 42*1000+250 = 42250, and the top value of 59999 still fits in 16 bits.
-            Split_Int(CUInt(Now.Second * 1000 + Now.Millisecond), tempByte1, tempByte2)
+            Split_Int(CUInt(sync_time.Second * 1000 + sync_time.Millisecond), tempByte1, tempByte2)
             myByteArray(13) = tempByte1
             myByteArray(14) = tempByte2
             myByteArray(15) = 0
@@ -847,16 +848,17 @@ ertw:
             myByteArray(4) = 0
             myByteArray(5) = 4
             myByteArray(6) = 8
-            If Now.Year < 2000 Then
+            Dim sync_time As DateTime = Now
+            If sync_time.Year < 2000 Then
                 myByteArray(8) = 10
             Else
-                myByteArray(8) = Now.Year - 2000
+                myByteArray(8) = sync_time.Year - 2000
             End If
-            myByteArray(9) = Now.Month
-            myByteArray(10) = Now.Day
-            myByteArray(11) = Now.Hour
-            myByteArray(12) = Now.Minute
-            Split_Int(CUInt(Now.Second * 1000 + Now.Millisecond), tempbyte1, tempbyte2)
+            myByteArray(9) = sync_time.Month
+            myByteArray(10) = sync_time.Day
+            myByteArray(11) = sync_time.Hour
+            myByteArray(12) = sync_time.Minute
+            Split_Int(CUInt(sync_time.Second * 1000 + sync_time.Millisecond), tempbyte1, tempbyte2)
             myByteArray(13) = tempbyte1
             myByteArray(14) = tempbyte2
             myByteArray(15) = 0

@@ -169,20 +169,21 @@ Partial Public Class FrmMain
             tx_data(6) = &H8
             ' The year goes out as an offset from 2000, for example 2024 gives 24. Any year before
             ' 2000 is sent as 10. The offset must fit in a Byte, or the assignment throws.
-            If Now.Year < 2000 Then
+            Dim sync_time As DateTime = Now
+            If sync_time.Year < 2000 Then
                 tx_data(8) = 10
             Else
-                tx_data(8) = Now.Year - 2000
+                tx_data(8) = sync_time.Year - 2000
             End If
-            tx_data(9) = Now.Month
-            tx_data(10) = Now.Day
-            tx_data(11) = Now.Hour
+            tx_data(9) = sync_time.Month
+            tx_data(10) = sync_time.Day
+            tx_data(11) = sync_time.Hour
 
-            tx_data(12) = Now.Minute
+            tx_data(12) = sync_time.Minute
             ' Seconds and milliseconds are combined into one value from 0 to 59999, which fits in
             ' 16 bits. For example, 42 s 517 ms gives 42517, which Split_Int breaks into x1 and
             ' x2.
-            Split_Int(Now.Second * 1000 + Now.Millisecond, x1, x2)
+            Split_Int(sync_time.Second * 1000 + sync_time.Millisecond, x1, x2)
             tx_data(13) = x1
             tx_data(14) = x2
             tx_data(15) = 0

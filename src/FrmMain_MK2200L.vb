@@ -261,18 +261,19 @@ Partial Public Class FrmMain
 
             ' The year is sent as a one-byte offset from 2000. A PC clock set before 2000 sends 10
             ' instead, and a year past 2255 would overflow the Byte conversion.
-            If Now.Year < 2000 Then
+            Dim sync_time As DateTime = Now
+            If sync_time.Year < 2000 Then
                 ConfBuffer(8) = 10
             Else
-                ConfBuffer(8) = CType((Now.Year - 2000), Byte) 'year
+                ConfBuffer(8) = CType((sync_time.Year - 2000), Byte) 'year
             End If
-            ConfBuffer(9) = CType((Now.Month), Byte) 'month
-            ConfBuffer(10) = CType((Now.Day), Byte) 'day
-            ConfBuffer(11) = CType((Now.Hour), Byte) 'hour
-            ConfBuffer(12) = CType((Now.Minute), Byte) 'minute
+            ConfBuffer(9) = CType((sync_time.Month), Byte) 'month
+            ConfBuffer(10) = CType((sync_time.Day), Byte) 'day
+            ConfBuffer(11) = CType((sync_time.Hour), Byte) 'hour
+            ConfBuffer(12) = CType((sync_time.Minute), Byte) 'minute
             ' Seconds and milliseconds share one 16-bit register. For example, 59 s 999 ms gives
             ' 59*1000+999 = 59999, which stays below 65535.
-            Split_Int(CUInt((Now.Second * 1000 + Now.Millisecond)), tempbyte1, tempbyte2)
+            Split_Int(CUInt((sync_time.Second * 1000 + sync_time.Millisecond)), tempbyte1, tempbyte2)
             ConfBuffer(13) = tempbyte1
             ConfBuffer(14) = tempbyte2
             ConfBuffer(15) = 0

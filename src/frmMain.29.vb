@@ -720,12 +720,13 @@ Partial Public Class FrmMain
 
             ' Same year rule as the configuration write: years before 2000 go out as &HA, and 2024
             ' goes out as 24.
-            If Now.Year < 2000 Then temp_bytes(8) = &HA Else temp_bytes(8) = Now.Year - 2000
-            temp_bytes(9) = Now.Month
-            temp_bytes(10) = Now.Day
-            temp_bytes(11) = Now.Hour
-            temp_bytes(12) = Now.Minute
-            Msec = Now.Second * 1000 + Now.Millisecond
+            Dim sync_time As DateTime = Now
+            If sync_time.Year < 2000 Then temp_bytes(8) = &HA Else temp_bytes(8) = sync_time.Year - 2000
+            temp_bytes(9) = sync_time.Month
+            temp_bytes(10) = sync_time.Day
+            temp_bytes(11) = sync_time.Hour
+            temp_bytes(12) = sync_time.Minute
+            Msec = sync_time.Second * 1000 + sync_time.Millisecond
             Split_Int(Msec, HiByte, LoByte)
             temp_bytes(13) = HiByte
             temp_bytes(14) = LoByte
@@ -893,14 +894,15 @@ Partial Public Class FrmMain
                 temp_bytes(6) = &H8
                 ' Before 2000, Year minus 2000 would be negative and fail the conversion to Byte,
                 ' so such years are sent as &HA. 2024 is sent as 24. Byte 7 stays zero.
-                If Now.Year < 2000 Then temp_bytes(8) = &HA Else temp_bytes(8) = Now.Year - 2000
-                temp_bytes(9) = Now.Month
-                temp_bytes(10) = Now.Day
-                temp_bytes(11) = Now.Hour
-                temp_bytes(12) = Now.Minute
+                Dim sync_time As DateTime = Now
+                If sync_time.Year < 2000 Then temp_bytes(8) = &HA Else temp_bytes(8) = sync_time.Year - 2000
+                temp_bytes(9) = sync_time.Month
+                temp_bytes(10) = sync_time.Day
+                temp_bytes(11) = sync_time.Hour
+                temp_bytes(12) = sync_time.Minute
                 ' Seconds and milliseconds form one two-byte value. 42 s 500 ms gives 42500, and
                 ' the largest normal value, 59999, fits in two bytes.
-                Dim Msec = Now.Second * 1000 + Now.Millisecond
+                Dim Msec = sync_time.Second * 1000 + sync_time.Millisecond
                 Split_Int(Msec, HiByte, LoByte)
                 temp_bytes(13) = HiByte
                 temp_bytes(14) = LoByte

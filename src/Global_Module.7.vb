@@ -17,9 +17,8 @@ Partial Module Global_Module
         f.ShowDialog()
 
         If f.FileName <> "" Then
+            Dim file As StreamWriter = Nothing
             Try
-                Dim file As StreamWriter
-
                 ' Append is False, so an existing file is replaced rather than extended.
                 file = My.Computer.FileSystem.OpenTextFileWriter(f.FileName, False)
 
@@ -149,6 +148,12 @@ Partial Module Global_Module
 
                 Return 1
             Catch ex As Exception
+                If file IsNot Nothing Then
+                    Try
+                        file.Close()
+                    Catch
+                    End Try
+                End If
                 MsgBox("File cannot be saved!" & Chr(13) & ex.Message, MsgBoxStyle.Exclamation)
 
                 Return 0

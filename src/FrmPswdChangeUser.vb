@@ -27,7 +27,12 @@ Public Class FrmPswdChangeUser
     Private Sub ctrBtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrBtnOK.Click
 
         If txtNewPwd.Text = txtConfirmNewPwd.Text Then
-            If txtNewPwd.TextLength < 129 Then
+            If Not PswdChange.is_ansi_password(txtNewPwd.Text) Then
+                MsgBox("New password contains characters that cannot be saved, please re-enter", MsgBoxStyle.Exclamation)
+                txtNewPwd.Clear()
+                txtConfirmNewPwd.Clear()
+                txtNewPwd.Focus()
+            ElseIf txtNewPwd.TextLength < 129 Then
                 Current_User_Pswd = txtNewPwd.Text
                 write_user_password()
                 If Current_User_Pswd = "" Then

@@ -55,7 +55,7 @@ Public Class PswdChange
 
     End Sub
 
-    Private Function is_ansi_password(pswd As String) As Boolean
+    Friend Shared Function is_ansi_password(pswd As String) As Boolean
 
         For Each ch As Char In pswd
 

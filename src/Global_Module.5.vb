@@ -604,17 +604,17 @@ Partial Module Global_Module
             If (Op2Link And &H20) Then
                 dt.Rows.Add("Thermal OL", "Yes")
             Else
-                dt.Rows.Add("Thermal OL (Alarm)", "No")
+                dt.Rows.Add("Thermal OL", "No")
             End If
             If (Op2Link And &H40) Then
                 dt.Rows.Add("Aux 1", "Yes")
             Else
-                dt.Rows.Add("Aux 1 (Alarm)", "No")
+                dt.Rows.Add("Aux 1", "No")
             End If
             If (Op2Link And &H80) Then
                 dt.Rows.Add("Aux 2", "Yes")
             Else
-                dt.Rows.Add("Aux 2 (Alarm)", "No")
+                dt.Rows.Add("Aux 2", "No")
             End If
             If (Op2Link And &H100) Then
                 dt.Rows.Add("Remote", "Yes")

@@ -780,17 +780,17 @@ Partial Module Global_Module
             If (Op2Link And &H20UI) <> 0 Then
                 tabel.Rows.Add("Thermal OL", "Yes")
             Else
-                tabel.Rows.Add("Thermal OL (Alarm)", "No")
+                tabel.Rows.Add("Thermal OL", "No")
             End If
             If (Op2Link And &H40UI) <> 0 Then
                 tabel.Rows.Add("Aux 1", "Yes")
             Else
-                tabel.Rows.Add("Aux 1 (Alarm)", "No")
+                tabel.Rows.Add("Aux 1", "No")
             End If
             If (Op2Link And &H80UI) <> 0 Then
                 tabel.Rows.Add("Aux 2", "Yes")
             Else
-                tabel.Rows.Add("Aux 2 (Alarm)", "No")
+                tabel.Rows.Add("Aux 2", "No")
             End If
             If (Op2Link And &H100UI) <> 0 Then
                 tabel.Rows.Add("Remote", "Yes")
@@ -906,17 +906,17 @@ Partial Module Global_Module
             If (Op3Link And &H20UI) <> 0 Then
                 tabel.Rows.Add("Thermal OL", "Yes")
             Else
-                tabel.Rows.Add("Thermal OL (Alarm)", "No")
+                tabel.Rows.Add("Thermal OL", "No")
             End If
             If (Op3Link And &H40UI) <> 0 Then
                 tabel.Rows.Add("Aux 1", "Yes")
             Else
-                tabel.Rows.Add("Aux 1 (Alarm)", "No")
+                tabel.Rows.Add("Aux 1", "No")
             End If
             If (Op3Link And &H80UI) <> 0 Then
                 tabel.Rows.Add("Aux 2", "Yes")
             Else
-                tabel.Rows.Add("Aux 2 (Alarm)", "No")
+                tabel.Rows.Add("Aux 2", "No")
             End If
             If (Op3Link And &H100UI) <> 0 Then
                 tabel.Rows.Add("Remote", "Yes")
@@ -1031,20 +1031,20 @@ Partial Module Global_Module
             If (Op4Link And &H20UI) <> 0 Then
                 tabel.Rows.Add("Thermal OL", "Yes")
             Else
-                tabel.Rows.Add("Thermal OL (Alarm)", "No")
+                tabel.Rows.Add("Thermal OL", "No")
             End If
 
 
             If (Op4Link And &H40UI) <> 0 Then
                 tabel.Rows.Add("Aux 1", "Yes")
             Else
-                tabel.Rows.Add("Aux 1 (Alarm)", "No")
+                tabel.Rows.Add("Aux 1", "No")
             End If
 
             If (Op4Link And &H80UI) <> 0 Then
                 tabel.Rows.Add("Aux 2", "Yes")
             Else
-                tabel.Rows.Add("Aux 2 (Alarm)", "No")
+                tabel.Rows.Add("Aux 2", "No")
             End If
 
             If (Op4Link And &H100UI) <> 0 Then

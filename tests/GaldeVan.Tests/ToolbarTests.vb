@@ -26,6 +26,26 @@ Public Class ToolbarTests
         End Using
     End Sub
 
+    ' A file whose phase IDMT curve lies past the five curves loads the last curve.
+    <Fact>
+    Public Sub SettingFileCurvePastTheListLoadsTheLastCurve()
+        Using relay As New Relay("x30"), app As New App()
+            Dim f = TempFile(".dat")
+            app.Open("GrpX30", "X30_Config")
+            app.Press(app.Form.tsbSave, f)
+            Dim lines = File.ReadAllLines(f), sum As UInteger = 0
+            lines(23) = "5"
+            For i = 2 To 103
+                sum += CUInt(lines(i))
+            Next
+            lines(104) = CStr((Not sum) And &HFFFFUI)
+            File.WriteAllLines(f, lines)
+            app.Press(app.Form.tsbLoad, f)
+            Assert.Equal("File Loading OK", app.Status())
+            Assert.Equal(4, Ui.Run(Function() app.Form.ctrILowIDMTCurve_G1_X30.SelectedIndex))
+        End Using
+    End Sub
+
     ' The X10 file has its own, shorter layout; a file of the other layout is refused on the X10
     ' page, and a changed value fails either layout's checksum.
     <Fact>

@@ -268,6 +268,24 @@ Public Class X30Tests
         End Using
     End Sub
 
+    ' An empty slot before the selected record: the record the row shows is deleted.
+    <Fact>
+    Public Sub DeleteSelectedAfterAnEmptySlotDeletesTheRecordShown()
+        Dim recs As String = Path.GetTempFileName()
+        File.WriteAllLines(recs, {"alarm 2024-05-02 08:15:30.250 2 1", "alarm -", "alarm 2024-04-28 11:03:45.500 20 1"})
+        Using relay As New Relay("x30", "--records " & recs), app As New App()
+            Dim f = app.Form
+            app.Open("GrpX30", "X30_Status")
+            app.Press(f.BtnUpdateStatus_X30)
+            Ui.Run(Sub()
+                       Dim grid = CType(f.GridEX_AlarmRecX30.Controls(0), DataGridView)
+                       grid.CurrentCell = grid.Rows(1).Cells(0)
+                   End Sub)
+            app.Press(f.btnDeleteSelectedRCRD_X30)
+            Assert.Contains("# alarm record 3 deleted", relay.Log())
+        End Using
+    End Sub
+
     ' The context menu's export: RTF for a name ending in rtf, plain text otherwise.
     <Fact>
     Public Sub ExportAlarmRecordsFromTheContextMenu()

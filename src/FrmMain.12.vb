@@ -61,10 +61,10 @@ Partial Public Class FrmMain
         If LCDOnTime > ctrLCDOnTime_X10.Maximum Then LCDOnTime = ctrLCDOnTime_X10.Maximum
         If LCDBrightness >= ctrLCDBrightness_X10.Items.Count Then LCDBrightness = ctrLCDBrightness_X10.Items.Count - 1
         If RstScroll >= ctrRstScroll_X10.Items.Count Then RstScroll = ctrRstScroll_X10.Items.Count - 1
-        If Sensitivity_G1_P1 < 30 Then Sensitivity_G1_P1 = TOTAL_ALARM_RCRD
-        If Sensitivity_G1_P2 < 30 Then Sensitivity_G1_P2 = TOTAL_ALARM_RCRD
-        If Sensitivity_G2_P1 < 30 Then Sensitivity_G2_P1 = TOTAL_ALARM_RCRD
-        If Sensitivity_G2_P2 < 30 Then Sensitivity_G2_P2 = TOTAL_ALARM_RCRD
+        If Sensitivity_G1_P1 < 30 Then Sensitivity_G1_P1 = 30
+        If Sensitivity_G1_P2 < 30 Then Sensitivity_G1_P2 = 30
+        If Sensitivity_G2_P1 < 30 Then Sensitivity_G2_P1 = 30
+        If Sensitivity_G2_P2 < 30 Then Sensitivity_G2_P2 = 30
     End Sub
 
     ''' <summary>
@@ -84,10 +84,10 @@ Partial Public Class FrmMain
         ' An out-of-range rate falls back to 1 rather than to the nearest bound, so 5 becomes 1,
         ' not 3.
         If EDM_MonitorRate > 3 Or EDM_MonitorRate < 1 Then EDM_MonitorRate = 1
-        If Sensitivity_G1_P1 < 30 Then Sensitivity_G1_P1 = TOTAL_ALARM_RCRD
-        If Sensitivity_G1_P2 < 30 Then Sensitivity_G1_P2 = TOTAL_ALARM_RCRD
-        If Sensitivity_G2_P1 < 30 Then Sensitivity_G2_P1 = TOTAL_ALARM_RCRD
-        If Sensitivity_G2_P2 < 30 Then Sensitivity_G2_P2 = TOTAL_ALARM_RCRD
+        If Sensitivity_G1_P1 < 30 Then Sensitivity_G1_P1 = 30
+        If Sensitivity_G1_P2 < 30 Then Sensitivity_G1_P2 = 30
+        If Sensitivity_G2_P1 < 30 Then Sensitivity_G2_P1 = 30
+        If Sensitivity_G2_P2 < 30 Then Sensitivity_G2_P2 = 30
     End Sub
 
     ''' <summary>
@@ -139,12 +139,12 @@ Partial Public Class FrmMain
         If ILowTms_G1 > 100.0 Then ILowTms_G1 = 100
         If ILowDly_G1 < 0 Then ILowDly_G1 = 0
         If ILowDly_G1 > 10000 Then ILowDly_G1 = 10000
-        If IHighThreshold_G1 < 50.0 Then IHighThreshold_G1 = TOTAL_FAULT_RCRD
+        If IHighThreshold_G1 < 50.0 Then IHighThreshold_G1 = 50
         If IHighThreshold_G1 > 4000 Then IHighThreshold_G1 = 4000
         If IHighDly_G1 < 0 Then IHighDly_G1 = 0
         If IHighDly_G1 > 10000 Then IHighDly_G1 = 10000
         If IxHighSample_G1 > 1 Then IxHighSample_G1 = 1
-        If IxHighThreshold_G1 < 50.0 Then IxHighThreshold_G1 = TOTAL_FAULT_RCRD
+        If IxHighThreshold_G1 < 50.0 Then IxHighThreshold_G1 = 50
         If IxHighThreshold_G1 > 4000 Then IxHighThreshold_G1 = 4000
         If IxHighDly_G1 < 0 Then IxHighDly_G1 = 0
         If IxHighDly_G1 > 10000 Then IxHighDly_G1 = 10000
@@ -168,9 +168,9 @@ Partial Public Class FrmMain
         If Thml_T_G1 > 200 Then Thml_T_G1 = 200
         If Thml_k_G1 < 100 Then Thml_k_G1 = 100
         If Thml_k_G1 > 150.0 Then Thml_k_G1 = 150
-        If Thml_Trip_G1 < 50 Then Thml_Trip_G1 = TOTAL_FAULT_RCRD
+        If Thml_Trip_G1 < 50 Then Thml_Trip_G1 = 50
         If Thml_Trip_G1 > 200 Then Thml_Trip_G1 = 200
-        If Thml_Alrm_G1 < 50 Then Thml_Alrm_G1 = TOTAL_FAULT_RCRD
+        If Thml_Alrm_G1 < 50 Then Thml_Alrm_G1 = 50
         If Thml_Alrm_G1 > 200 Then Thml_Alrm_G1 = 200
         If ILowThreshold_G2 < 10.0 Then ILowThreshold_G2 = 10
         If ILowThreshold_G2 > 2500 Then ILowThreshold_G2 = 2500
@@ -180,12 +180,12 @@ Partial Public Class FrmMain
         If ILowTms_G2 > 100.0 Then ILowTms_G2 = 100
         If ILowDly_G2 < 0 Then ILowDly_G2 = 0
         If ILowDly_G2 > 10000 Then ILowDly_G2 = 10000
-        If IHighThreshold_G2 < 50.0 Then IHighThreshold_G2 = TOTAL_FAULT_RCRD
+        If IHighThreshold_G2 < 50.0 Then IHighThreshold_G2 = 50
         If IHighThreshold_G2 > 4000 Then IHighThreshold_G2 = 4000
         If IHighDly_G2 < 0 Then IHighDly_G2 = 0
         If IHighDly_G2 > 10000 Then IHighDly_G2 = 10000
         If IxHighSample_G2 > 1 Then IxHighSample_G2 = 1
-        If IxHighThreshold_G2 < 50.0 Then IxHighThreshold_G2 = TOTAL_FAULT_RCRD
+        If IxHighThreshold_G2 < 50.0 Then IxHighThreshold_G2 = 50
         If IxHighThreshold_G2 > 4000 Then IxHighThreshold_G2 = 4000
         If IxHighDly_G2 < 0 Then IxHighDly_G2 = 0
         If IxHighDly_G2 > 10000 Then IxHighDly_G2 = 10000
@@ -207,9 +207,9 @@ Partial Public Class FrmMain
         If Thml_T_G2 > 200 Then Thml_T_G2 = 200
         If Thml_k_G2 < 100 Then Thml_k_G2 = 100
         If Thml_k_G2 > 150.0 Then Thml_k_G2 = 150
-        If Thml_Trip_G2 < 50 Then Thml_Trip_G2 = TOTAL_FAULT_RCRD
+        If Thml_Trip_G2 < 50 Then Thml_Trip_G2 = 50
         If Thml_Trip_G2 > 200 Then Thml_Trip_G2 = 200
-        If Thml_Alrm_G2 < 50 Then Thml_Alrm_G2 = TOTAL_FAULT_RCRD
+        If Thml_Alrm_G2 < 50 Then Thml_Alrm_G2 = 50
         If Thml_Alrm_G2 > 200 Then Thml_Alrm_G2 = 200
         ' Bit value 128 is a flag kept apart from the function code in the low seven bits. Codes
         ' from 0 up to Items.Count are accepted. A larger code is replaced by Items.Count and the

@@ -7,17 +7,8 @@ Imports System.Drawing.Printing
 Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' This constant is also assigned below as the leakage Sensitivity default, so changing it from
-    ''' 30 changes that default too.
-    ''' </summary>
     Public Const TOTAL_ALARM_RCRD As UInteger = 30
 
-    ''' <summary>
-    ''' This constant is also assigned below as a default setting value, to the MK2200L thermal trip
-    ''' and alarm fields and the leakage alarm thresholds. Changing it from 50 changes those
-    ''' defaults too.
-    ''' </summary>
     Public Const TOTAL_FAULT_RCRD As UInteger = 50
 
 #Region " VARIABLES "
@@ -92,8 +83,8 @@ Partial Public Class FrmMain
         ThmlThreshold_G1 = 100
         Thml_T_G1 = 100
         Thml_k_G1 = 100
-        Thml_Trip_G1 = TOTAL_FAULT_RCRD
-        Thml_Alrm_G1 = TOTAL_FAULT_RCRD
+        Thml_Trip_G1 = 50
+        Thml_Alrm_G1 = 50
 
         ILowYesNo_G2 = 1
         ILowThreshold_G2 = 200
@@ -123,8 +114,8 @@ Partial Public Class FrmMain
         ThmlThreshold_G2 = 100
         Thml_T_G2 = 100
         Thml_k_G2 = 100
-        Thml_Trip_G2 = TOTAL_FAULT_RCRD
-        Thml_Alrm_G2 = TOTAL_FAULT_RCRD
+        Thml_Trip_G2 = 50
+        Thml_Alrm_G2 = 50
 
     End Sub
 #End Region
@@ -304,35 +295,35 @@ Partial Public Class FrmMain
 
         LeakageYesNo_G1_P1 = 1
         InTripReset_G1_P1 = 0
-        Sensitivity_G1_P1 = TOTAL_ALARM_RCRD
+        Sensitivity_G1_P1 = 30
         TimeDelay_G1_P1 = 0
         Alarm_G1_P1 = 1
         AlarmReset_G1_P1 = 1
-        AlarmThreshold_G1_P1 = TOTAL_FAULT_RCRD
+        AlarmThreshold_G1_P1 = 50
 
         LeakageYesNo_G1_P2 = 0
         InTripReset_G1_P2 = 0
-        Sensitivity_G1_P2 = TOTAL_ALARM_RCRD
+        Sensitivity_G1_P2 = 30
         TimeDelay_G1_P2 = 0
         Alarm_G1_P2 = 0
         AlarmReset_G1_P2 = 0
-        AlarmThreshold_G1_P2 = TOTAL_FAULT_RCRD
+        AlarmThreshold_G1_P2 = 50
 
         LeakageYesNo_G2_P1 = 1
         InTripReset_G2_P1 = 0
-        Sensitivity_G2_P1 = TOTAL_ALARM_RCRD
+        Sensitivity_G2_P1 = 30
         TimeDelay_G2_P1 = 0
         Alarm_G2_P1 = 1
         AlarmReset_G2_P1 = 1
-        AlarmThreshold_G2_P1 = TOTAL_FAULT_RCRD
+        AlarmThreshold_G2_P1 = 50
 
         LeakageYesNo_G2_P2 = 0
         InTripReset_G2_P2 = 0
-        Sensitivity_G2_P2 = TOTAL_ALARM_RCRD
+        Sensitivity_G2_P2 = 30
         TimeDelay_G2_P2 = 0
         Alarm_G2_P2 = 0
         AlarmReset_G2_P2 = 0
-        AlarmThreshold_G2_P2 = TOTAL_FAULT_RCRD
+        AlarmThreshold_G2_P2 = 50
 
         ' This is a plain assignment, unlike the Or used for the MK2130 and MK2120, so every other
         ' bit of Ip1Func is cleared.
@@ -374,35 +365,35 @@ Partial Public Class FrmMain
 
         LeakageYesNo_G1_P1 = 1
         InTripReset_G1_P1 = 0
-        Sensitivity_G1_P1 = TOTAL_ALARM_RCRD
+        Sensitivity_G1_P1 = 30
         TimeDelay_G1_P1 = 0
         Alarm_G1_P1 = 1
         AlarmReset_G1_P1 = 1
-        AlarmThreshold_G1_P1 = TOTAL_FAULT_RCRD
+        AlarmThreshold_G1_P1 = 50
 
         LeakageYesNo_G1_P2 = 0
         InTripReset_G1_P2 = 0
-        Sensitivity_G1_P2 = TOTAL_ALARM_RCRD
+        Sensitivity_G1_P2 = 30
         TimeDelay_G1_P2 = 0
         Alarm_G1_P2 = 0
         AlarmReset_G1_P2 = 0
-        AlarmThreshold_G1_P2 = TOTAL_FAULT_RCRD
+        AlarmThreshold_G1_P2 = 50
 
         LeakageYesNo_G2_P1 = 1
         InTripReset_G2_P1 = 0
-        Sensitivity_G2_P1 = TOTAL_ALARM_RCRD
+        Sensitivity_G2_P1 = 30
         TimeDelay_G2_P1 = 0
         Alarm_G2_P1 = 1
         AlarmReset_G2_P1 = 1
-        AlarmThreshold_G2_P1 = TOTAL_FAULT_RCRD
+        AlarmThreshold_G2_P1 = 50
 
         LeakageYesNo_G2_P2 = 0
         InTripReset_G2_P2 = 0
-        Sensitivity_G2_P2 = TOTAL_ALARM_RCRD
+        Sensitivity_G2_P2 = 30
         TimeDelay_G2_P2 = 0
         Alarm_G2_P2 = 0
         AlarmReset_G2_P2 = 0
-        AlarmThreshold_G2_P2 = TOTAL_FAULT_RCRD
+        AlarmThreshold_G2_P2 = 50
 
         Ip1Func = 1
         Ip1Type = 0

@@ -158,7 +158,7 @@ Partial Public Class FrmMain
         End If
 
         If IHighThreshold_G1 < 50 Then
-            IHighThreshold_G1 = TOTAL_FAULT_RCRD
+            IHighThreshold_G1 = 50
         End If
 
         If IHighThreshold_G1 > 4000 Then
@@ -178,7 +178,7 @@ Partial Public Class FrmMain
         End If
 
         If IxHighThreshold_G1 < 50 Then
-            IxHighThreshold_G1 = TOTAL_FAULT_RCRD
+            IxHighThreshold_G1 = 50
         End If
 
         If IxHighThreshold_G1 > 4000 Then
@@ -271,7 +271,7 @@ Partial Public Class FrmMain
         End If
 
         If Thml_Trip_G1 < 50 Then
-            Thml_Trip_G1 = TOTAL_FAULT_RCRD
+            Thml_Trip_G1 = 50
         End If
 
         If Thml_Trip_G1 > 200 Then
@@ -279,7 +279,7 @@ Partial Public Class FrmMain
         End If
 
         If Thml_Alrm_G1 < 50 Then
-            Thml_Alrm_G1 = TOTAL_FAULT_RCRD
+            Thml_Alrm_G1 = 50
         End If
 
         If Thml_Alrm_G1 > 200 Then
@@ -322,7 +322,7 @@ Partial Public Class FrmMain
         End If
 
         If IHighThreshold_G2 < 50 Then
-            IHighThreshold_G2 = TOTAL_FAULT_RCRD
+            IHighThreshold_G2 = 50
         End If
 
         If IHighThreshold_G2 > 4000 Then
@@ -342,7 +342,7 @@ Partial Public Class FrmMain
         End If
 
         If IxHighThreshold_G2 < 50 Then
-            IxHighThreshold_G2 = TOTAL_FAULT_RCRD
+            IxHighThreshold_G2 = 50
         End If
 
         If IxHighThreshold_G2 > 4000 Then
@@ -430,7 +430,7 @@ Partial Public Class FrmMain
         End If
 
         If Thml_Trip_G2 < 50 Then
-            Thml_Trip_G2 = TOTAL_FAULT_RCRD
+            Thml_Trip_G2 = 50
         End If
 
         If Thml_Trip_G2 > 200 Then
@@ -438,7 +438,7 @@ Partial Public Class FrmMain
         End If
 
         If Thml_Alrm_G2 < 50 Then
-            Thml_Alrm_G2 = TOTAL_FAULT_RCRD
+            Thml_Alrm_G2 = 50
         End If
 
         If Thml_Alrm_G2 > 200 Then

@@ -565,7 +565,7 @@ StatusErr1:
 
         ' Shows at most 30 records. Slots with code 0 are empty and are skipped, but they keep
         ' their index, so the numbering can have gaps.
-        For i = 0 To 29
+        For i = 0 To TOTAL_ALARM_RCRD - 1
             If (RCRD_code(i) = 0) Then
                 Continue For
             End If

@@ -21,7 +21,7 @@ Partial Public Class FrmMain
         RecordX.Columns.Clear()
         RecordX.Columns.Add("Records", GetType(String))
 
-        For i = 0 To 29
+        For i = 0 To TOTAL_ALARM_RCRD - 1
             If RCRD_code(i) = 0 Then GoTo next_rcrd
 
             ' Numbers 1 to 9 get a leading space so they line up with two-digit numbers.
@@ -456,7 +456,7 @@ relay_error:
         RecordX.Columns.Clear()
         RecordX.Columns.Add("Records", GetType(String))
 
-        For i = 0 To 29
+        For i = 0 To TOTAL_ALARM_RCRD - 1
             If RCRD_code(i) = 0 Then GoTo next_rcrd
 
             If i < 9 Then
@@ -527,7 +527,7 @@ next_rcrd:
         RecordX.Columns.Clear()
         RecordX.Columns.Add("Records", GetType(String))
 
-        For i = 0 To 29
+        For i = 0 To TOTAL_ALARM_RCRD - 1
             If RCRD_code(i) = 0 Then GoTo next_rcrd
 
             If i < 9 Then

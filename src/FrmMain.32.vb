@@ -384,7 +384,7 @@ Err:
         Table.Columns.Add("Records", GetType(String))
 
         num = 0
-        For i = 0 To 49
+        For i = 0 To TOTAL_FAULT_RCRD - 1
 
             ' A day of 0 marks an empty slot. Numbering uses the slot index, so the numbers shown
             ' keep their slot positions even when earlier slots are empty or were dropped.
@@ -446,7 +446,7 @@ not_done:
 
 
         num = 0
-        For i = 0 To 49
+        For i = 0 To TOTAL_FAULT_RCRD - 1
 
             If RCRD_Day(i) <> 0 Then
                 If i < 9 Then
@@ -503,7 +503,7 @@ not_done:
         Table.Columns.Add("Records", GetType(String))
 
         num = 0
-        For i = 0 To 49
+        For i = 0 To TOTAL_FAULT_RCRD - 1
 
             If RCRD_Day(i) <> 0 Then
                 If i < 9 Then

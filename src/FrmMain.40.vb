@@ -1091,7 +1091,7 @@ WrongTarget:
 
         ' There are 30 record slots. A slot whose code is 0 is empty and skipped, so numbering
         ' keeps the slot position and can have gaps.
-        For i = 0 To 29
+        For i = 0 To TOTAL_ALARM_RCRD - 1
             If RCRD_code(i) Then
                 ' Numbers 1 to 9 get a leading space so they line up with 10 to 30. For example,
                 ' slot 0 gives " 1. " and slot 9 gives "10. ".

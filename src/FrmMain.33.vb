@@ -121,17 +121,17 @@ END_CAhR:
 
             Dim d As Date
             Try
-                Dim microsec As Integer
+                Dim second As Integer
                 ' mSecond holds milliseconds within the minute. Subtracting 499.5 before CInt
                 ' turns its round-to-nearest into a floor, and the quotient can never end in
                 ' exactly .5, so banker's rounding never applies. For example, 12345 gives
                 ' 11.8455, which rounds to 12; 999 gives 0.4995, which rounds to 0; 1000 gives
                 ' 0.5005, which rounds to 1.
-                microsec = CInt((RCRD_mSecond(i) - 499.5) / 1000)
+                second = CInt((RCRD_mSecond(i) - 499.5) / 1000)
                 ' The milliseconds argument is the remainder, 0 to 999, so 12345 becomes 12 s and
                 ' 345 ms. A value of 60000 or more gives 60 seconds or more, the Date constructor
                 ' throws and the Catch drops the row.
-                d = New Date(2000 + RCRD_Year(i), RCRD_Month(i), RCRD_Day(i), RCRD_Hour(i), RCRD_Minute(i), microsec, RCRD_mSecond(i) - microsec * 1000)
+                d = New Date(2000 + RCRD_Year(i), RCRD_Month(i), RCRD_Day(i), RCRD_Hour(i), RCRD_Minute(i), second, RCRD_mSecond(i) - second * 1000)
 
                 ' DateFormat 2 takes the date part from getPersianDateYYYY_MM_DD and appends the
                 ' time from d to the millisecond; every other value uses the day-first format.

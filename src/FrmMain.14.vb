@@ -343,7 +343,7 @@ StatusErr1:
             alarm_LED = 0
 
             lbl_AlrmLED_MK2200L.Text = ""
-            lbl_AlrmLED_MK2200L.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
+            lbl_AlrmLED_MK2200L.BackColor = Color.FromArgb(227, 238, 249)
 
             lbl_Rlystatus_MK2200L.BackColor = System.Drawing.Color.Red
             lbl_Rlystatus_MK2200L.ForeColor = System.Drawing.Color.White
@@ -404,7 +404,7 @@ StatusErr1:
                 alarm_LED = 0
 
                 lbl_AlrmLED_MK2200L.Text = ""
-                lbl_AlrmLED_MK2200L.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
+                lbl_AlrmLED_MK2200L.BackColor = Color.FromArgb(227, 238, 249)
 
             Else
 
@@ -422,7 +422,7 @@ StatusErr1:
                 If (RlyLEDStatus And 12UL) = &H0 Then
                     alarm_LED = 0
                     lbl_AlrmLED_MK2200L.Text = ""
-                    lbl_AlrmLED_MK2200L.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
+                    lbl_AlrmLED_MK2200L.BackColor = Color.FromArgb(227, 238, 249)
 
                 ElseIf (RlyLEDStatus And 12UL) = &H4 Then
                     alarm_LED = 1

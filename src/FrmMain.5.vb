@@ -33,7 +33,7 @@ Partial Public Class FrmMain
             ' In the error state the LED word is never read, so the alarm lamp is forced off
             ' whatever RlyLEDStatus holds.
             alarm_LED = 0
-            lbl_AlrmLED_X15.Text = "" : lbl_AlrmLED_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
+            lbl_AlrmLED_X15.Text = "" : lbl_AlrmLED_X15.BackColor = Color.FromArgb(227, 238, 249)
 
             ' The text is cleared first so the checks below can tell whether a message is the
             ' first one or must be added on a new line.
@@ -60,7 +60,7 @@ Partial Public Class FrmMain
                 lbl_TripLED_X15.BackColor = Color.Green
                 lbl_TripLED_X15.ForeColor = Color.WhiteSmoke
                 alarm_LED = 0
-                lbl_AlrmLED_X15.Text = "" : lbl_AlrmLED_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
+                lbl_AlrmLED_X15.Text = "" : lbl_AlrmLED_X15.BackColor = Color.FromArgb(227, 238, 249)
             Else
                 If (RlyLEDStatus And &H1UI) <> &H0 Then     '// TRIP happens
                     lbl_TripLED_X15.Text = "TRIP"
@@ -77,7 +77,7 @@ Partial Public Class FrmMain
                 ' Bits 2 and 3 choose the alarm lamp state: &H4 alone gives 1 and &H8 gives 2.
                 If (RlyLEDStatus And &HCUI) = &H0 Then
                     alarm_LED = 0
-                    lbl_AlrmLED_X15.Text = "" : lbl_AlrmLED_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
+                    lbl_AlrmLED_X15.Text = "" : lbl_AlrmLED_X15.BackColor = Color.FromArgb(227, 238, 249)
                 ElseIf (RlyLEDStatus And &HCUI) = &H4UI Then
                     alarm_LED = 1
                 Else
@@ -105,19 +105,19 @@ Partial Public Class FrmMain
         lbl_I0_X15.Text = (LeakageCurr / 1000).ToString("0.000")
 
         '========================================
-        lblLeakage1Alarm_X15.Text = _OFF : lblLeakage1Alarm_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
-        lblLeakage2Alarm_X15.Text = _OFF : lblLeakage2Alarm_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
-        BlockAlarm_X15.Text = _OFF : BlockAlarm_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
-        SettingConflict_X15.Text = _OFF : SettingConflict_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
-        ECM_Alarm_X15.Text = _OFF : ECM_Alarm_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
+        lblLeakage1Alarm_X15.Text = _OFF : lblLeakage1Alarm_X15.BackColor = Color.FromArgb(227, 238, 249)
+        lblLeakage2Alarm_X15.Text = _OFF : lblLeakage2Alarm_X15.BackColor = Color.FromArgb(227, 238, 249)
+        BlockAlarm_X15.Text = _OFF : BlockAlarm_X15.BackColor = Color.FromArgb(227, 238, 249)
+        SettingConflict_X15.Text = _OFF : SettingConflict_X15.BackColor = Color.FromArgb(227, 238, 249)
+        ECM_Alarm_X15.Text = _OFF : ECM_Alarm_X15.BackColor = Color.FromArgb(227, 238, 249)
 
-        lblZCT_Fault_X15.Text = _OFF : lblZCT_Fault_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
-        lblLeakage1Trip_X15.Text = _OFF : lblLeakage1Trip_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
-        lblLeakage2Trip_X15.Text = _OFF : lblLeakage2Trip_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
-        lblPanelTestTrip_X15.Text = _OFF : lblPanelTestTrip_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
-        lblInputTestTrip_X15.Text = _OFF : lblInputTestTrip_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
-        lblRemoteTestTrip_X15.Text = _OFF : lblRemoteTestTrip_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
-        lblAux1Trip_X15.Text = _OFF : lblAux1Trip_X15.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
+        lblZCT_Fault_X15.Text = _OFF : lblZCT_Fault_X15.BackColor = Color.FromArgb(227, 238, 249)
+        lblLeakage1Trip_X15.Text = _OFF : lblLeakage1Trip_X15.BackColor = Color.FromArgb(227, 238, 249)
+        lblLeakage2Trip_X15.Text = _OFF : lblLeakage2Trip_X15.BackColor = Color.FromArgb(227, 238, 249)
+        lblPanelTestTrip_X15.Text = _OFF : lblPanelTestTrip_X15.BackColor = Color.FromArgb(227, 238, 249)
+        lblInputTestTrip_X15.Text = _OFF : lblInputTestTrip_X15.BackColor = Color.FromArgb(227, 238, 249)
+        lblRemoteTestTrip_X15.Text = _OFF : lblRemoteTestTrip_X15.BackColor = Color.FromArgb(227, 238, 249)
+        lblAux1Trip_X15.Text = _OFF : lblAux1Trip_X15.BackColor = Color.FromArgb(227, 238, 249)
 
         ' AlarmStatus bits 0 to 4 each drive one indicator; higher bits are ignored.
         If (AlarmStatus And &H1UI) <> &H0 Then in_out_disp(lblLeakage1Alarm_X15, True) Else in_out_disp(lblLeakage1Alarm_X15, False)
@@ -152,7 +152,7 @@ Partial Public Class FrmMain
             lbl_TripLED_X20.BackColor = Color.Red
             lbl_TripLED_X20.ForeColor = Color.WhiteSmoke
             alarm_LED = 0
-            lbl_AlrmLED_X20.Text = "" : lbl_AlrmLED_X20.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
+            lbl_AlrmLED_X20.Text = "" : lbl_AlrmLED_X20.BackColor = Color.FromArgb(227, 238, 249)
 
             lbl_Rlystatus_X20.BackColor = Color.Red : lbl_Rlystatus_X20.ForeColor = Color.White : lbl_Rlystatus_X20.Text = ""
 
@@ -173,7 +173,7 @@ Partial Public Class FrmMain
                 lbl_TripLED_X20.BackColor = Color.Green
                 lbl_TripLED_X20.ForeColor = Color.WhiteSmoke
                 alarm_LED = 0
-                lbl_AlrmLED_X20.Text = "" : lbl_AlrmLED_X20.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
+                lbl_AlrmLED_X20.Text = "" : lbl_AlrmLED_X20.BackColor = Color.FromArgb(227, 238, 249)
             Else
                 If (RlyLEDStatus And &H1UI) <> &H0 Then     '// TRIP happens
                     lbl_TripLED_X20.Text = "TRIP"
@@ -187,7 +187,7 @@ Partial Public Class FrmMain
 
                 If (RlyLEDStatus And &HCUI) = &H0 Then
                     alarm_LED = 0
-                    lbl_AlrmLED_X20.Text = "" : lbl_AlrmLED_X20.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
+                    lbl_AlrmLED_X20.Text = "" : lbl_AlrmLED_X20.BackColor = Color.FromArgb(227, 238, 249)
                 ElseIf (RlyLEDStatus And &HCUI) = &H4UI Then
                     alarm_LED = 1
                 Else

@@ -38,9 +38,13 @@ Public Class ElrTests
     <Fact>
     Public Sub AutoUpdatePollsWithTimer7()
         Using relay As New Relay("elr"), app As App = Open(New App("LanreBex_ELR"))
+            ' An interval longer than a read, so that no tick has begun the next read when the
+            ' status is looked at.
+            Ui.Run(Sub() app.Form.ctrAutoUpdateInterval_MerCsELR.Value = 10D)
             Ui.Run(Sub() app.Form.ctrAutoUpdate_MerCsELR.Checked = True)
             Assert.Equal("Read OK", app.Status())
             Assert.True(Ui.Run(Function() app.Form.Timer7.Enabled And Not app.Form.BtnUpdateStatus_MerCs_ELR.Enabled))
+            Ui.Run(Sub() app.Form.ctrAutoUpdateInterval_MerCsELR.Value = 0.5D)
             Ui.Run(Sub() app.Form.ctrAutoUpdate_MerCsELR.Checked = False)
             Assert.False(Ui.Run(Function() app.Form.Timer7.Enabled))
         End Using

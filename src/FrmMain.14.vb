@@ -343,7 +343,7 @@ StatusErr1:
             alarm_LED = 0
 
             lbl_AlrmLED_MK2200L.Text = ""
-            lbl_AlrmLED_MK2200L.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
+            lbl_AlrmLED_MK2200L.BackColor = Color.FromArgb(227, 238, 249)
 
             lbl_Rlystatus_MK2200L.BackColor = System.Drawing.Color.Red
             lbl_Rlystatus_MK2200L.ForeColor = System.Drawing.Color.White
@@ -404,7 +404,7 @@ StatusErr1:
                 alarm_LED = 0
 
                 lbl_AlrmLED_MK2200L.Text = ""
-                lbl_AlrmLED_MK2200L.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
+                lbl_AlrmLED_MK2200L.BackColor = Color.FromArgb(227, 238, 249)
 
             Else
 
@@ -418,17 +418,16 @@ StatusErr1:
                     lbl_TripLED_MK2200L.ForeColor = System.Drawing.Color.Black
                 End If
 
-                ' Bits 2 and 3 encode the alarm state. A value of 12 (both bits set) matches no
-                ' branch and leaves alarm_LED and the alarm label unchanged.
+                ' Bits 2 and 3 encode the alarm state: 4 alone gives 1, and 8 or 12 gives 2.
                 If (RlyLEDStatus And 12UL) = &H0 Then
                     alarm_LED = 0
                     lbl_AlrmLED_MK2200L.Text = ""
-                    lbl_AlrmLED_MK2200L.BackColor = System.Drawing.Color.FromArgb(CType(CType(227, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(249, Byte), Integer))
+                    lbl_AlrmLED_MK2200L.BackColor = Color.FromArgb(227, 238, 249)
 
                 ElseIf (RlyLEDStatus And 12UL) = &H4 Then
                     alarm_LED = 1
 
-                ElseIf (RlyLEDStatus And 12UL) = &H8 Then
+                Else
                     alarm_LED = 2
 
                 End If
@@ -566,7 +565,7 @@ StatusErr1:
 
         ' Shows at most 30 records. Slots with code 0 are empty and are skipped, but they keep
         ' their index, so the numbering can have gaps.
-        For i = 0 To 29
+        For i = 0 To TOTAL_ALARM_RCRD - 1
             If (RCRD_code(i) = 0) Then
                 Continue For
             End If

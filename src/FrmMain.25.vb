@@ -21,7 +21,7 @@ Partial Public Class FrmMain
         RecordX.Columns.Clear()
         RecordX.Columns.Add("Records", GetType(String))
 
-        For i = 0 To 29
+        For i = 0 To TOTAL_ALARM_RCRD - 1
             If RCRD_code(i) = 0 Then GoTo next_rcrd
 
             ' Numbers 1 to 9 get a leading space so they line up with two-digit numbers.
@@ -233,8 +233,9 @@ write_failed:
         If Not found_relay Then GoTo write_failed
         found_relay = False
         For i = 0 To 5
-            ' The sixth byte is the grid row position plus one. Delete-all sends 0 in that byte.
-            cmd = {RelayAddress, &H6, &H1, &H0, &HA, GridEX_AlarmRecX30.CurrentRow.RowIndex + 1, &H0, &H0}
+            ' The sixth byte is the record's slot number, taken from the row text. Delete-all sends 0
+            ' in that byte.
+            cmd = {RelayAddress, &H6, &H1, &H0, &HA, CInt(Trim(CStr(GridEX_AlarmRecX30.CurrentRow.Cells(0).Value).Split("."c)(0))), &H0, &H0}
             result = SendSerialData(cmd)
             ' A reply of 80 ends the retries like a success but is reported below as a failed
             ' delete.
@@ -455,7 +456,7 @@ relay_error:
         RecordX.Columns.Clear()
         RecordX.Columns.Add("Records", GetType(String))
 
-        For i = 0 To 29
+        For i = 0 To TOTAL_ALARM_RCRD - 1
             If RCRD_code(i) = 0 Then GoTo next_rcrd
 
             If i < 9 Then
@@ -526,7 +527,7 @@ next_rcrd:
         RecordX.Columns.Clear()
         RecordX.Columns.Add("Records", GetType(String))
 
-        For i = 0 To 29
+        For i = 0 To TOTAL_ALARM_RCRD - 1
             If RCRD_code(i) = 0 Then GoTo next_rcrd
 
             If i < 9 Then
@@ -751,7 +752,7 @@ write_failed:
         If Not found_relay Then GoTo write_failed
         found_relay = False
         For i = 0 To 5
-            cmd = {RelayAddress, &H6, &H1, &H0, &HA, GridEX_AlarmRecX20.CurrentRow.RowIndex + 1, &H0, &H0}
+            cmd = {RelayAddress, &H6, &H1, &H0, &HA, CInt(Trim(CStr(GridEX_AlarmRecX20.CurrentRow.Cells(0).Value).Split("."c)(0))), &H0, &H0}
             result = SendSerialData(cmd)
             If result = 1 Or result = 80 Then
                 found_relay = True

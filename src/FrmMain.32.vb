@@ -267,7 +267,7 @@ write_err:
             tmp_data(4) = 8
             ' Records are addressed from 1 because delete-all sends 0 in this same byte. The event
             ' list tops out at index 250, which still fits in a Byte.
-            tmp_data(5) = GridEX1.CurrentRow.RowIndex + 1
+            tmp_data(5) = CInt(Split(CStr(GridEX1.CurrentRow.Cells(0).Value).Trim(), ".")(0))
             tmp_data(6) = 0
             tmp_data(7) = 0
 
@@ -384,7 +384,7 @@ Err:
         Table.Columns.Add("Records", GetType(String))
 
         num = 0
-        For i = 0 To 49
+        For i = 0 To TOTAL_FAULT_RCRD - 1
 
             ' A day of 0 marks an empty slot. Numbering uses the slot index, so the numbers shown
             ' keep their slot positions even when earlier slots are empty or were dropped.
@@ -446,7 +446,7 @@ not_done:
 
 
         num = 0
-        For i = 0 To 49
+        For i = 0 To TOTAL_FAULT_RCRD - 1
 
             If RCRD_Day(i) <> 0 Then
                 If i < 9 Then
@@ -503,7 +503,7 @@ not_done:
         Table.Columns.Add("Records", GetType(String))
 
         num = 0
-        For i = 0 To 49
+        For i = 0 To TOTAL_FAULT_RCRD - 1
 
             If RCRD_Day(i) <> 0 Then
                 If i < 9 Then
@@ -596,7 +596,7 @@ not_done:
             tmp_data(2) = 1
             tmp_data(3) = 0
             tmp_data(4) = 9
-            tmp_data(5) = GridEX3.CurrentRow.RowIndex + 1
+            tmp_data(5) = CInt(Split(CStr(GridEX3.CurrentRow.Cells(0).Value).Trim(), ".")(0))
             tmp_data(6) = 0
             tmp_data(7) = 0
 
@@ -627,6 +627,10 @@ Err:
         Dim num As Integer = 0
         If busy_reading Then Exit Sub
         Dim msgStype As MsgBoxStyle = vbYesNo Or vbDefaultButton2
+        Dim msgboxres As MsgBoxResult = MsgBox("Are you sure you want to clear ALL records?", msgStype, "Comfirm Record Clear")
+        If msgboxres <> vbYes Then
+            Exit Sub
+        End If
 
         If Not OpenSerialPort() Then GoTo err1
 

@@ -151,6 +151,16 @@ cannot_write:
 #End Region
 
 #Region "Delete Selected Alarm Record(s)"
+    ''' <summary>
+    ''' The record number the current row of a record grid shows before its dot: " 3. 28/04/24 ..."
+    ''' gives 3. The lists number rows by record slot and skip empty slots, so it can differ from
+    ''' the row position.
+    ''' </summary>
+    Private Function Get_RecordNo(ByVal grid As Janus.Windows.GridEX.GridEX) As Integer
+        Dim shown As String = grid.CurrentRow.Cells("Records").Value.ToString()
+        Return CInt(shown.Substring(0, shown.IndexOf(".")))
+    End Function
+
     Private Sub btnDeleteSelectedRCRD_MK2200L_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDeleteSelectedRCRD_MK2200L.Click
         ClearSelected_MK2200L()
         enabledAlarmButton_MK2200L()
@@ -203,7 +213,7 @@ cannot_write:
             tx_data(4) = 10 'Delete selected alarm record(s)
             ' The record number shown at the start of the row, which counts slots from 1. Byte
             ' assignment throws OverflowException above 255.
-            tx_data(5) = CInt(Split(CStr(GridEX_AlarmRecMK2200L.CurrentRow.Cells(0).Value).Trim(), ".")(0))
+            tx_data(5) = Get_RecordNo(GridEX_AlarmRecMK2200L)
             tx_data(6) = 0
             tx_data(7) = 0
             ZIX = SendSerialData(tx_data)
@@ -291,7 +301,7 @@ cannot_write:
             tx_data(2) = 1
             tx_data(3) = 0
             tx_data(4) = 10 'Delete selected alarm record(s)
-            tx_data(5) = CInt(Split(CStr(GridEX_AlarmRecMerCsELR.CurrentRow.Cells(0).Value).Trim(), ".")(0))
+            tx_data(5) = Get_RecordNo(GridEX_AlarmRecMerCsELR)
             tx_data(6) = 0
             tx_data(7) = 0
             ZIX = SendSerialData(tx_data)

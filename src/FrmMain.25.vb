@@ -235,7 +235,7 @@ write_failed:
         For i = 0 To 5
             ' The sixth byte is the record's slot number, taken from the row text. Delete-all sends 0
             ' in that byte.
-            cmd = {RelayAddress, &H6, &H1, &H0, &HA, CInt(Trim(CStr(GridEX_AlarmRecX30.CurrentRow.Cells(0).Value).Split("."c)(0))), &H0, &H0}
+            cmd = {RelayAddress, &H6, &H1, &H0, &HA, Get_RecordNo(GridEX_AlarmRecX30), &H0, &H0}
             result = SendSerialData(cmd)
             ' A reply of 80 ends the retries like a success but is reported below as a failed
             ' delete.
@@ -752,7 +752,7 @@ write_failed:
         If Not found_relay Then GoTo write_failed
         found_relay = False
         For i = 0 To 5
-            cmd = {RelayAddress, &H6, &H1, &H0, &HA, CInt(Trim(CStr(GridEX_AlarmRecX20.CurrentRow.Cells(0).Value).Split("."c)(0))), &H0, &H0}
+            cmd = {RelayAddress, &H6, &H1, &H0, &HA, Get_RecordNo(GridEX_AlarmRecX20), &H0, &H0}
             result = SendSerialData(cmd)
             If result = 1 Or result = 80 Then
                 found_relay = True

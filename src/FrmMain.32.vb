@@ -267,7 +267,7 @@ write_err:
             tmp_data(4) = 8
             ' Records are addressed from 1 because delete-all sends 0 in this same byte. The event
             ' list tops out at index 250, which still fits in a Byte.
-            tmp_data(5) = CInt(Split(CStr(GridEX1.CurrentRow.Cells(0).Value).Trim(), ".")(0))
+            tmp_data(5) = Get_RecordNo(GridEX1)
             tmp_data(6) = 0
             tmp_data(7) = 0
 
@@ -596,7 +596,7 @@ not_done:
             tmp_data(2) = 1
             tmp_data(3) = 0
             tmp_data(4) = 9
-            tmp_data(5) = CInt(Split(CStr(GridEX3.CurrentRow.Cells(0).Value).Trim(), ".")(0))
+            tmp_data(5) = Get_RecordNo(GridEX3)
             tmp_data(6) = 0
             tmp_data(7) = 0
 

@@ -698,7 +698,7 @@ WriteError:
             ' The record number shown at the start of the row; relay record numbers start at 1 and 0
             ' is used for delete all. A current row must exist, and the number must stay within 255
             ' or the Byte assignment overflows.
-            SerialMsg(5) = CInt(Split(CStr(GridEX_AlarmRecX10.CurrentRow.Cells(0).Value).Trim(), ".")(0))
+            SerialMsg(5) = Get_RecordNo(GridEX_AlarmRecX10)
             SerialMsg(6) = 0
             SerialMsg(7) = 0
             sendres = SendSerialData(SerialMsg)
@@ -787,7 +787,7 @@ WriteError:
             SerialMsg(3) = 0
             SerialMsg(4) = 10 'Address 10, delete records
             ' X15 copy of the delete; the record number comes from the X15 grid.
-            SerialMsg(5) = CInt(Split(CStr(GridEX_AlarmRecX15.CurrentRow.Cells(0).Value).Trim(), ".")(0))
+            SerialMsg(5) = Get_RecordNo(GridEX_AlarmRecX15)
             SerialMsg(6) = 0
             SerialMsg(7) = 0
             sendres = SendSerialData(SerialMsg)

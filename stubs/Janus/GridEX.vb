@@ -95,13 +95,6 @@ Namespace Janus.Windows.GridEX
                 Return New GridEXCell(grid.Rows(RowIndex).Cells(col.Index))
             End Get
         End Property
-
-        ''' <summary>The cell of the column at this position in the layout.</summary>
-        Public ReadOnly Property Cells(index As Integer) As GridEXCell
-            Get
-                Return New GridEXCell(grid.Rows(RowIndex).Cells(index))
-            End Get
-        End Property
     End Class
 
     Public Class GridEXCell

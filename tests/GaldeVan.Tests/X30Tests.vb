@@ -247,17 +247,23 @@ Public Class X30Tests
         End Using
     End Sub
 
+    ' Reads the status page and deletes its second record row with Clear Selected.
+    Private Shared Sub DeleteSecondRow(ByVal app As App)
+        Dim f = app.Form
+        app.Open("GrpX30", "X30_Status")
+        app.Press(f.BtnUpdateStatus_X30)
+        Ui.Run(Sub()
+                   Dim grid = CType(f.GridEX_AlarmRecX30.Controls(0), DataGridView)
+                   grid.CurrentCell = grid.Rows(1).Cells(0)
+               End Sub)
+        app.Press(f.btnDeleteSelectedRCRD_X30)
+    End Sub
+
     <Fact>
     Public Sub DeleteSelectedAndAllAlarmRecords()
         Using relay As New Relay("x30", "--records " & Records), app As New App()
             Dim f = app.Form
-            app.Open("GrpX30", "X30_Status")
-            app.Press(f.BtnUpdateStatus_X30)
-            Ui.Run(Sub()
-                       Dim grid = CType(f.GridEX_AlarmRecX30.Controls(0), DataGridView)
-                       grid.CurrentCell = grid.Rows(1).Cells(0)
-                   End Sub)
-            app.Press(f.btnDeleteSelectedRCRD_X30)
+            DeleteSecondRow(app)
             Assert.Equal("Delete 1 Record OK", app.Status())
             Assert.Contains("# alarm record 2 deleted", relay.Log())
             Assert.Equal(3, Ui.Run(Function() f.GridEX_AlarmRecX30.RecordCount))
@@ -274,14 +280,7 @@ Public Class X30Tests
         Dim recs As String = Path.GetTempFileName()
         File.WriteAllLines(recs, {"alarm 2024-05-02 08:15:30.250 2 1", "alarm -", "alarm 2024-04-28 11:03:45.500 20 1"})
         Using relay As New Relay("x30", "--records " & recs), app As New App()
-            Dim f = app.Form
-            app.Open("GrpX30", "X30_Status")
-            app.Press(f.BtnUpdateStatus_X30)
-            Ui.Run(Sub()
-                       Dim grid = CType(f.GridEX_AlarmRecX30.Controls(0), DataGridView)
-                       grid.CurrentCell = grid.Rows(1).Cells(0)
-                   End Sub)
-            app.Press(f.btnDeleteSelectedRCRD_X30)
+            DeleteSecondRow(app)
             Assert.Contains("# alarm record 3 deleted", relay.Log())
         End Using
     End Sub

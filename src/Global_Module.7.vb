@@ -177,8 +177,9 @@ Partial Module Global_Module
             file.ReadLine()
 
             ' The older model's file has 53 values after two header lines, then the checksum, so
-            ' buffer1 needs at least 53 entries. This pass and the sum below run outside the Try,
-            ' so a conversion error here reaches the caller instead of showing "Cannot read file".
+            ' buffer1 needs at least 53 entries. This pass and the sum below run outside the Try that
+            ' shows "Cannot read file", so a conversion error here reaches the caller (the file is
+            ' closed first).
             Dim cksum1 As UInt32
             Try
                 For i = 0 To 52
